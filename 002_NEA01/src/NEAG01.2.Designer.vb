@@ -1,0 +1,4 @@
+Partial Class NEAG01
+    Inherits System.Windows.Forms.Form
+
+End Class

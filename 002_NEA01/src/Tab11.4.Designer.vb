@@ -1,0 +1,4 @@
+Partial Class Tab11
+    Inherits System.Windows.Forms.UserControl
+
+End Class

@@ -1,0 +1,4 @@
+Partial Class Tab13
+    Inherits System.Windows.Forms.UserControl
+
+End Class
