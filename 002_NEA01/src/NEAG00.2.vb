@@ -30,9 +30,9 @@ Partial Friend Class NEAG00
                 ' becomes FirstNode. With zero children the body never runs. Find(...)(0) throws
                 ' if no node has this key.
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C5C2", True)(0).GetNodeCount(False)
-                    ' Remove on the root collection still takes the node out of its own parent, so
-                    ' children nested deep in the tree are removed too.
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C5C2", True)(0).FirstNode)
+                    ' The node removes itself from its own parent (Mono's root collection Remove
+                    ' leaves nested nodes in place).
+                    tvTreeView.Nodes.Find("R1C5C2", True)(0).FirstNode.Remove()
                 Next
                 ' The C2 node's children were cleared just above, so the rebuild starts from an
                 ' empty parent. If this step fails, the C2 node stays empty until a later
@@ -59,7 +59,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C1C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C1C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C1C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C1C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -75,7 +75,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C3C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C3C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C3C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C3C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -92,7 +92,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C2C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C2C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C2C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C2C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -108,7 +108,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C4C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C4C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C4C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C4C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -126,7 +126,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C6C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C6C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C6C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C6C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -143,7 +143,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C7C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C7C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C7C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C7C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -160,7 +160,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C8C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C8C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C8C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C8C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -176,7 +176,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1C9C2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1C9C2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1C9C2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C9C2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -193,7 +193,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1CAC2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1CAC2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1CAC2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1CAC2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -210,7 +210,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1CBC2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1CBC2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1CBC2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1CBC2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -228,7 +228,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1CCC2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1CCC2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1CCC2", True)(0).FirstNode.Remove()
                 Next
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1CCC2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
@@ -245,7 +245,7 @@ Partial Friend Class NEAG00
                     Exit Sub
                 End If
                 For intCnt = 1 To tvTreeView.Nodes.Find("R1CDC2", True)(0).GetNodeCount(False)
-                    tvTreeView.Nodes.Remove(tvTreeView.Nodes.Find("R1CDC2", True)(0).FirstNode)
+                    tvTreeView.Nodes.Find("R1CDC2", True)(0).FirstNode.Remove()
                 Next
 
                 ' The same rule applies here as in the other branches: on failure, the C2 node

@@ -1847,7 +1847,7 @@ Partial Friend Class NEAG00
 
                 g_SQL = g_SQL & "WHERE A.N9012_TRANSKBN='0' "
 
-                g_SQL = g_SQL & " AND A.N9012_FUKUSJMSNO='" & Replace(strHihknNo, "'", "''") & " 'AND B.N9010_CODEKBN=26"
+                g_SQL = g_SQL & " AND A.N9012_FUKUSJMSNO='" & Replace(strHihknNo, "'", "''") & "' AND B.N9010_CODEKBN=26"
                 g_SQL = g_SQL & " AND B.N9010_CODEDATA="
                 g_SQL = g_SQL & "  A.N9012_TEISEIKBN "
                 g_SQL = g_SQL & "GROUP BY A.N9012_TEISEIYMD,"
@@ -3012,7 +3012,7 @@ Partial Friend Class NEAG00
                     g_SQL = g_SQL & "WHERE A.N9012_TRANSKBN='1' "
                     g_SQL = g_SQL & " AND N9012_TRANSDATE =#" & Replace(strNode, "#", "")
                     g_SQL = g_SQL & " # AND A.N9012_FUKUSJMSNO='" & Replace(strHihknNo, "'", "''")
-                    g_SQL = g_SQL & " ' AND B.N9010_CODEKBN=26"
+                    g_SQL = g_SQL & "' AND B.N9010_CODEKBN=26"
                     g_SQL = g_SQL & " AND B.N9010_CODEDATA="
                     g_SQL = g_SQL & "  A.N9012_TEISEIKBN "
                     g_SQL = g_SQL & "GROUP BY A.N9012_TEISEIYMD,"

@@ -777,7 +777,7 @@ ErrorHandler:
         g_strChange = g_strChange & "NEAG03"
         'マウスカーソルを元に戻す
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Dispose()
+        Me.Close()
         Exit Sub
 ErrorHandler: 
         strErrMessage = "NEAG03(NEAG03_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description

@@ -421,7 +421,7 @@ L0:
     End Function
 
 
-    Private Sub NEAG04_optSyuuSei_KeyDown(eventSender As Object, eventArgs As KeyEventArgs)
+    Private Sub NEAG04_optSyuuSei_KeyDown(eventSender As Object, eventArgs As KeyEventArgs) Handles NEAG04_optSyuuSei.KeyDown
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 

@@ -40,7 +40,7 @@ Partial Class NEAG05
             'ファイルオープン（書き出すファイル - 出力モード）
             f = FreeFile()
             ' Output mode overwrites any existing file with the same name.
-            FileOpen(f, g_strValderiaCsvFileName, OpenMode.Output)
+            FileOpen(f, g_strDensoCsvFileName, OpenMode.Output)
 
             Dim x As Short
             Dim strLineData As String

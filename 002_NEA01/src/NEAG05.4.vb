@@ -58,16 +58,16 @@ Partial Friend Class NEAG05
         '提出先地方公共団体コード
         strOutCsvBuf = strOutCsvBuf & """821"","
         '総括表情報
-        If Left(g_strHihknNo, 1) = "H" Then
+        If Microsoft.VisualBasic.Left(g_strHihknNo, 1) = "H" Then
             '保険者法別番号
             strOutCsvBuf = strOutCsvBuf & "00,"
             '保険者番号
-            strOutCsvBuf = strOutCsvBuf & """" & Right(g_strOwnNo, 6) & ""","
+            strOutCsvBuf = strOutCsvBuf & """" & Microsoft.VisualBasic.Right(g_strOwnNo, 6) & ""","
         Else
             '保険者法別番号
             strOutCsvBuf = strOutCsvBuf & Mid(g_strHihknNo, 4, 2) & ","
             '保険者番号
-            strOutCsvBuf = strOutCsvBuf & """" & Right(g_strOwnNo, 6) & ""","
+            strOutCsvBuf = strOutCsvBuf & """" & Microsoft.VisualBasic.Right(g_strOwnNo, 6) & ""","
         End If
         '医療機関コード
         strOutCsvBuf = strOutCsvBuf & "0000000000,"

@@ -88,7 +88,7 @@ Partial Friend Class NEAG05
             strCsvLine = strCsvLine & "12,"
 
             '証番号（事業者番号）
-            strCsvLine = strCsvLine & Chr(34) & Right(g_strOwnNo, 6) & Chr(34) & ","
+            strCsvLine = strCsvLine & Chr(34) & VB.Right(g_strOwnNo, 6) & Chr(34) & ","
 
             '相手先証番号 ※ブランク
             strCsvLine = strCsvLine & Chr(34) & "0000000000" & Chr(34) & ","

@@ -295,7 +295,7 @@ NEAG11_SetCreateDate_err:
                         End If
                     Next j
                     'サービス項目を設定
-                    .Cells(i, 2).Text = Trim(m_retNEAG11info.Fields("N9005_SVCEKOCD").Value & ":" & m_retNEAG11info.Fields("N9005_SVCEKONM").Value)
+                    .Cells(i, 2).Text = Trim(m_retNEAG11info.Fields("N9005_SVCEKOCD").Value)
                     '異動区分を設定
                     .Cells(i, 3).CellType = cmbIdokbnType
                     .Cells(i, 3).Text = Trim(m_retNEAG11info.Fields("N9005_IDOKBNCD").Value & ":" & m_retNEAG11info.Fields("N9005_IDOKBNNM").Value)

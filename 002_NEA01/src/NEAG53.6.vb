@@ -176,15 +176,15 @@ ErrorHandler:
 						' exit, so changes to that string apply at the next cell exit.
 						NEA_Comn.g_arrNengou = Split(NEA_Comn.g_strNengou, "/")
 						For i As Integer = 0 To UBound(NEA_Comn.g_arrNengou)
-							If Left(strDisptmp, 1) = Left(NEA_Comn.g_arrNengou(i), 1) Then
+							If Microsoft.VisualBasic.Left(strDisptmp, 1) = Microsoft.VisualBasic.Left(NEA_Comn.g_arrNengou(i), 1) Then
 								' A 7-character entry is an era letter followed by two digits each
 								' of year, month and day. A letter plus 010203 becomes the era
 								' name & "01年02月03日".
-								strOld = NEA_Comn.g_arrNengou(i) & Mid(strDisptmp, 2, 2) & "年" & Mid(strDisptmp, 4, 2) & "月" & Right(strDisptmp, 2) & "日"
+								strOld = NEA_Comn.g_arrNengou(i) & Mid(strDisptmp, 2, 2) & "年" & Mid(strDisptmp, 4, 2) & "月" & Microsoft.VisualBasic.Right(strDisptmp, 2) & "日"
 								' Dropping the first two characters assumes a two-character era
 								' name. If the date test fails, the next era with the same first
 								' letter is tried; with none left the typed text stays as it is.
-								If NEA_Comn.IsDate_Check(Right(strOld, Len(strOld) - 2)) Then
+								If NEA_Comn.IsDate_Check(Microsoft.VisualBasic.Right(strOld, Len(strOld) - 2)) Then
 									.Cells(Row, x).Text = strOld
 									Exit For
 								End If
@@ -202,11 +202,11 @@ ErrorHandler:
 						
 						NEA_Comn.g_arrNengou = Split(NEA_Comn.g_strNengou, "/")
 						For i As Integer = 0 To UBound(NEA_Comn.g_arrNengou)
-							If Left(strDisptmp, 1) = Left(NEA_Comn.g_arrNengou(i), 1) Then
+							If Microsoft.VisualBasic.Left(strDisptmp, 1) = Microsoft.VisualBasic.Left(NEA_Comn.g_arrNengou(i), 1) Then
 								' This is the 5-character year-month form: a letter plus 0104
 								' becomes the era name & "01年04月".
 								strOld = NEA_Comn.g_arrNengou(i) & Mid(strDisptmp, 2, 2) & "年" & Mid(strDisptmp, 4, 2) & "月"
-								If NEA_Comn.IsDate_Check(Right(strOld, Len(strOld) - 2)) Then
+								If NEA_Comn.IsDate_Check(Microsoft.VisualBasic.Right(strOld, Len(strOld) - 2)) Then
 									.Cells(Row, x).Text = strOld
 									Exit For
 								End If
@@ -228,7 +228,7 @@ ErrorHandler:
 						If IsDate(NEAG00.FormatDate(Mid(.Cells(NewRow, y).Text, 3, Len(.Cells(NewRow, y).Text) - 1), "yyyy/MM/dd")) Then
 							' This yields 7 characters only when the cell text is at least 12
 							' long; the length check returns shorter text unchanged.
-							strDisptmp = Left(.Cells(NewRow, y).Text, 1) & Mid(.Cells(NewRow, y).Text, 5, 2) & Mid(.Cells(NewRow, y).Text, 8, 2) & Mid(.Cells(NewRow, y).Text, 11, 2)
+							strDisptmp = Microsoft.VisualBasic.Left(.Cells(NewRow, y).Text, 1) & Mid(.Cells(NewRow, y).Text, 5, 2) & Mid(.Cells(NewRow, y).Text, 8, 2) & Mid(.Cells(NewRow, y).Text, 11, 2)
 							If Len(strDisptmp) = 7 Then
 								.Cells(NewRow, y).Text = strDisptmp
 							Else
@@ -249,7 +249,7 @@ ErrorHandler:
 						If IsDate(NEAG00.FormatDate(Mid(.Cells(NewRow, y).Text, 3, Len(.Cells(NewRow, y).Text) - 1), "yyyy/MM")) Then
 							' Likewise this yields 5 characters only when the text is at least 9
 							' long.
-							strDisptmp = Left(.Cells(NewRow, y).Text, 1) & Mid(.Cells(NewRow, y).Text, 5, 2) & Mid(.Cells(NewRow, y).Text, 8, 2)
+							strDisptmp = Microsoft.VisualBasic.Left(.Cells(NewRow, y).Text, 1) & Mid(.Cells(NewRow, y).Text, 5, 2) & Mid(.Cells(NewRow, y).Text, 8, 2)
 							If Len(strDisptmp) = 5 Then
 								.Cells(NewRow, y).Text = strDisptmp
 							Else
@@ -291,13 +291,13 @@ ErrorHandler:
 				' its first character. For example, keys 3, 5, 7 give "3", "35", "57", which match
 				' on 3, 3, then 5.
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				' The lookup arrays must be filled before keys reach these columns; LBound on an
 				' unassigned array raises an error that the handler reports.
 				For i As Integer = LBound(arrTeiseikbn) To UBound(arrTeiseikbn)
-					If Left(strCode, 1) = Left(arrTeiseikbn(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrTeiseikbn(i), 1) Then
 						' The loop does not stop at a match, so when several entries share the
 						' prefix the last one wins.
 						.Cells(.ActiveRowIndex, 2).Text = arrTeiseikbn(i)
@@ -324,11 +324,11 @@ ErrorHandler:
 				' key. For example, keys 1, 2, 3, 4 give "1", "12", "123", "34", which match on
 				' "1", "12", "12", "34".
 				If Len(strCode) > 2 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrSvcesr) To UBound(arrSvcesr)
-					If Left(strCode, 2) = Left(arrSvcesr(i), 2) Then
+					If Microsoft.VisualBasic.Left(strCode, 2) = Microsoft.VisualBasic.Left(arrSvcesr(i), 2) Then
 						.Cells(.ActiveRowIndex, 4).Text = arrSvcesr(i)
 						bCheck = True
 					End If
@@ -348,11 +348,11 @@ ErrorHandler:
 					End If
 				End If
 				If Len(strCode) > 2 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrSougojgstty) To UBound(arrSougojgstty)
-					If Left(strCode, 2) = Left(arrSougojgstty(i), 2) Then
+					If Microsoft.VisualBasic.Left(strCode, 2) = Microsoft.VisualBasic.Left(arrSougojgstty(i), 2) Then
 						.Cells(.ActiveRowIndex, 10).Text = arrSougojgstty(i)
 						bCheck = True
 					End If
@@ -372,11 +372,11 @@ ErrorHandler:
 					End If
 				End If
 				If Len(strCode) > 2 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrSanteikys) To UBound(arrSanteikys)
-					If Left(strCode, 2) = Left(arrSanteikys(i), 2) Then
+					If Microsoft.VisualBasic.Left(strCode, 2) = Microsoft.VisualBasic.Left(arrSanteikys(i), 2) Then
 						.Cells(.ActiveRowIndex, 12).Text = arrSanteikys(i)
 						bCheck = True
 					End If
@@ -391,11 +391,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 13 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrSikyugd) To UBound(arrSikyugd)
-					If Left(strCode, 1) = Left(arrSikyugd(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrSikyugd(i), 1) Then
 						.Cells(.ActiveRowIndex, 13).Text = arrSikyugd(i)
 						bCheck = True
 					End If
@@ -411,11 +411,11 @@ ErrorHandler:
 			' Columns 16 to 23 share the same one-character rule and the same lookup list.
 			If .ActiveColumnIndex = 16 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 16).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -430,11 +430,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 17 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 17).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -449,11 +449,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 18 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 18).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -468,11 +468,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 19 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 19).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -487,11 +487,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 20 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 20).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -506,11 +506,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 21 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 21).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -525,11 +525,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 22 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 22).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -544,11 +544,11 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 23 Then
 				If Len(strCode) > 1 Then
-					strCode = Right(strCode, 1)
+					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Left(strCode, 1) = Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 23).Text = arrJissiKBN(i)
 						bCheck = True
 					End If

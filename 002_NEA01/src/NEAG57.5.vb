@@ -48,7 +48,7 @@ Partial Public Class NEAG57
 
             ' If the era is not in g_arrNengou, Find returns Nothing and ToString throws, so an
             ' unknown era ends in the Catch.
-            strArrGYMD(0) = Array.Find(NEA_Comn.g_arrNengou, Function(strEle) strEle = strArrGYMD(0)).ToString()
+            strArrGYMD(0) = Array.Find(NEA_Comn.g_arrNengou, Function(strEle) strEle.Contains(strArrGYMD(0))).ToString()
 
             Return strArrGYMD
 

@@ -84,7 +84,7 @@ Public Class NEAG60
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 				
 				'NEAG60を閉じる
-				Me.Dispose()
+				Me.Hide()
 				NEAG00.Visible = False
 				NEAG61.ShowDialog()
 				NEAG61.Dispose()
@@ -96,7 +96,7 @@ Public Class NEAG60
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 				
 				'NEAG60を閉じる
-				Me.Dispose()
+				Me.Hide()
 				NEAG00.Visible = False
 				NEAG62.ShowDialog()
 				NEAG62.Dispose()
@@ -110,7 +110,7 @@ Public Class NEAG60
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 				
 				'NEAG60を閉じる
-				Me.Dispose()
+				Me.Hide()
 				NEAG00.Visible = False
 				NEAG62.ShowDialog()
 				NEAG62.Dispose()

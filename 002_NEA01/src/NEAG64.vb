@@ -73,7 +73,7 @@ Partial Public Class NEAG64
 				'デフォルトのポインターに戻す
 				Cursor = System.Windows.Forms.Cursors.Default
 				
-				Call Dispose()
+				Call Hide()
 				NEAG00.Visible = False
 				
 				NEAG65.ShowDialog()
@@ -90,7 +90,7 @@ Partial Public Class NEAG64
 				'デフォルトのポインターに戻す
 				Cursor = System.Windows.Forms.Cursors.Default
 				
-				Call Dispose()
+				Call Hide()
 				NEAG00.Visible = False
 				
 				NEAG66.ShowDialog()
@@ -106,7 +106,7 @@ Partial Public Class NEAG64
 				'デフォルトのポインターに戻す
 				Cursor = System.Windows.Forms.Cursors.Default
 				
-				Call Dispose()
+				Call Hide()
 				NEAG00.Visible = False
 				
 				NEAG66.ShowDialog()

@@ -91,7 +91,7 @@ Friend Class NEAG99
             wRtn = MsgBox("データベースの最適化・保存を実行していいですか？", MsgBoxStyle.Question + MsgBoxStyle.OKCancel, Me.Text)
             If wRtn <> MsgBoxResult.OK Then
                 ' Cancel skips compaction but still opens the main screen.
-                Me.Dispose()
+                Me.Hide()
                 NEAG00.ShowDialog()
                 NEAG00.Dispose()
                 Exit Sub
@@ -121,7 +121,7 @@ Friend Class NEAG99
 
         End If
 
-        Me.Dispose()
+        Me.Hide()
         NEAG00.ShowDialog()
         NEAG00.Dispose()
 

@@ -5,12 +5,6 @@ Imports VB = Microsoft.VisualBasic
 
 Partial Module NEA_Comn
 
-    Public Const NEA_MSG_MILTI_ERR As String = "二重に処理が起動されました。" & vbCrLf & "処理を終了します。"
-    Public Const NEA_MSG_USERID_NONERR As String = "ユーザ情報が設定されていません。" & vbCrLf & _
-                                                       "伝送通信ソフトの環境設定情報画面にて、" & vbCrLf & _
-                                                       "ユーザIDの登録を行ってください。 " & vbCrLf & _
-                                                       "処理を終了します。"
-
     Public Sub Main()
         Dim intErrCode As Integer
         Dim strErrMsg As String
@@ -71,7 +65,6 @@ Partial Module NEA_Comn
             End
         End If
 
-        NEAGWT.ShowDialog()
         If NEAP01_N2010_UserID_Get(intErrCode, strErrMsg) = False Then
             MsgBox("ユーザ情報取得でエラーが発生しました。" & vbCrLf & _
                    "処理を終了します。" & vbCrLf & vbCrLf & _
@@ -85,6 +78,7 @@ Partial Module NEA_Comn
             MsgBox(NEA_MSG_USERID_NONERR, MsgBoxStyle.Critical, NEA_MSG_ID)
             End
         End If
+        NEAGWT.ShowDialog()
         ' The user table has already been read from N_DensoDB, so this order must stay. After this
         ' call g_objADOCn points at N_EntryDB for the rest of the run.
         g_objADOCn = Nothing

@@ -474,4 +474,31 @@ Partial Friend Class Tab13
         m_BorderStyle = PropBag.ReadProperty("BorderStyle", 0S)
     End Sub
 
+    Private Sub Tab13_KeyPress(ByVal eventSender As System.Object, ByVal eventArgs As System.Windows.Forms.KeyPressEventArgs) Handles NEAG04_txtTokSyokugenGakTan.KeyPress, NEAG04_txtTokSin2GenGak.KeyPress, NEAG04_txtTokSin3GenGak.KeyPress
+        If Asc(eventArgs.KeyChar) = System.Windows.Forms.Keys.Enter Then
+            Me.SelectNextControl(eventSender, True, True, True, True)
+        End If
+    End Sub
+
+    Private Sub SharedEventHandler_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        NEAG04_cboTokSinchuKbn.LostFocus, NEAG04_cboTokKaisaKbn.LostFocus, NEAG04_cboTokGenTai.LostFocus, _
+        NEAG04_txtTokSyokugenGak.LostFocus, NEAG04_txtTokSyokugenGakTan.LostFocus, _
+        NEAG04_txtTokUniKoGenGak.LostFocus, NEAG04_txtTokUniJunGenGak.LostFocus, NEAG04_txtTokJurTokGenGak.LostFocus, _
+        NEAG04_txtTokJurRouGenGak.LostFocus, NEAG04_txtTokTatoGenGak.LostFocus, _
+        NEAG04_txtTokSin2GenGak.LostFocus, NEAG04_txtTokSin3GenGak.LostFocus
+        If g_intTeiseiInfKbn = 3 Then
+            NEAG04.NEAG04_SharedEventHandler(sender)
+        End If
+    End Sub
+
+    Private Sub SharedEventHandlerYMD_LostFocus(ByVal sender As Object, ByVal e As System.EventArgs) Handles _
+        NEAG04_cboTokStrYMDGG.LostFocus, NEAG04_cboTokStrYMDYY.LostFocus, NEAG04_cboTokStrYMDMM.LostFocus, NEAG04_cboTokStrYMDDD.LostFocus, _
+        NEAG04_cboTokEndYMDGG.LostFocus, NEAG04_cboTokEndYMDYY.LostFocus, NEAG04_cboTokEndYMDMM.LostFocus, NEAG04_cboTokEndYMDDD.LostFocus, _
+        NEAG04_cboFukuStrYMDGG.LostFocus, NEAG04_cboFukuStrYMDYY.LostFocus, NEAG04_cboFukuStrYMDMM.LostFocus, NEAG04_cboFukuStrYMDDD.LostFocus, _
+        NEAG04_cboFukuEndYMDGG.LostFocus, NEAG04_cboFukuEndYMDYY.LostFocus, NEAG04_cboFukuEndYMDMM.LostFocus, NEAG04_cboFukuEndYMDDD.LostFocus
+        If g_intTeiseiInfKbn = 3 Then
+            NEAG04.NEAG04_SharedEventHandlerYMD(sender)
+        End If
+    End Sub
+
 End Class

@@ -395,15 +395,6 @@ Partial Friend Class Tab14
         End If
     End Sub
 
-    Private Sub Tab14_KeyPress(ByVal Sender As System.Object, ByVal e As Tab14.KeyPressEventArgs) Handles _
-        Me.KeyPress, _
-        NEAG04_cboSanwariEndYMDYY.KeyPress, NEAG04_cboSanwariEndYMDMM.KeyPress, NEAG04_cboSanwariEndYMDDD.KeyPress, _
-        NEAG04_cboSanwariEndYMDGG.KeyPress, _
-        NEAG04_cboSanwariStrYMDYY.KeyPress, NEAG04_cboSanwariStrYMDMM.KeyPress, NEAG04_cboSanwariStrYMDDD.KeyPress, _
-        NEAG04_cboSanwariStrYMDGG.KeyPress, _
-        NEAG04_txtPostCode3Bit.KeyPress, NEAG04_txtPostCode4Bit.KeyPress
-
-    End Sub
 
     Private Sub NEAG04_cboTokureiKBN_KeyPress(ByVal sender As System.Object, ByVal e As System.Windows.Forms.KeyPressEventArgs) Handles NEAG04_cboTokureiKBN.KeyPress
         Dim KeyAscii As Short = Microsoft.VisualBasic.Strings.Asc(e.KeyChar)
