@@ -1,0 +1,41 @@
+Imports System.Drawing
+Imports System.Reflection
+
+' Issue 7: the recipient correction notice (NEAG04 with tabs Tab11..Tab14), filled from the ledger search
+' (NEAG41 -> NEAG42 -> NEAG43 over HCAJukyuusha and VALNENIXJukyuusha) and saved from NEAG00.
+Public Class RecipientCorrectionTests
+    <Fact>
+    Public Sub LedgerSearchFillsTheTabsAndTheChangedFieldIsSaved()
+        Dim shown As String = Nothing
+        Dim colour As Color
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Insurer, Sub(main)
+                       Dim tv = DirectCast(Ui.Ctl(main, "tvTreeView"), TreeView)
+                       tv.SelectedNode = tv.Nodes.Find("R1C5C1", True)(0)
+                       Ui.OnShown("NEAG04", Sub(f)
+                           Ui.OnShown("NEAG41", Sub(s)
+                               Ui.Ctl(s, "NEAG41_txtHiHKNNo").Text = "0000000001"
+                               DirectCast(Ui.Ctl(s, "NEAG41_chkSaisin"), CheckBox).Checked = True
+                               Ui.Click(s, "NEAG41_cmdSearch")
+                           End Sub)
+                           Ui.OnShown("NEAG43", Sub(l) Ui.Click(l, "NEAG43_cmdSearch"))
+                           Ui.Click(f, "NEAG04_cmdSearch")
+                           shown = String.Join("|", {"NEAG04_txtHiHKNKaNa", "NEAG04_cboSKAKGetYMDGG", "NEAG04_cboYoKaiGKBN",
+                                                     "NEAG04_txtHMNGNDGK", "NEAG04_txtPostCode3Bit"}.Select(Function(n) Ui.Ctl(f, n).Text))
+                           Dim tato = Ui.Ctl(f, "NEAG04_txtTokTatoGenGak")
+                           tato.Text = "500"
+                           GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tato, {EventArgs.Empty})
+                           colour = tato.ForeColor
+                           DirectCast(Ui.Ctl(f, "NEAG04_optSyuuSei"), RadioButton).Checked = True
+                           Ui.Click(f, "NEAG04_cmdExec")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal("ﾔﾏﾀﾞ ﾀﾛｳ|4:平成|22:要介護２|19705|100", shown)
+        Assert.Equal(Color.Blue, colour)
+        Assert.Equal("0000131011|2|0000000001|20240901|500|", Nea.Sql("N_EntryDB",
+            "SELECT N9004_HOKENSYANO||'|'||N9004_TEISEIKBN||'|'||N9004_HIHKNNO||'|'||N9004_IDOYMD||'|'||N9004_TOKTATOGENGAK||'|'||N9004_HIHKNKANA FROM N9004_TEISEITBL"))
+    End Sub
+End Class

@@ -1,0 +1,82 @@
+' Issue 7: the welfare office's two per-person notices (NEAG56 異動, NEAG57 訂正), entered from NEAG00.
+Public Class WelfareNoticeTests
+    Private Shared Sub Fill(f As Form, ParamArray pairs As String())
+        For Each p In pairs
+            Dim i = p.IndexOf("="c)
+            Ui.Ctl(f, p.Substring(0, i)).Text = p.Substring(i + 1)
+        Next
+    End Sub
+
+    Private Shared Function List(main As Form, node As String) As ListView
+        Dim tv = DirectCast(Ui.Ctl(main, "tvTreeView"), TreeView)
+        tv.SelectedNode = tv.Nodes.Find(node, True)(0)
+        Return DirectCast(Ui.Ctl(main, "lstListView"), ListView)
+    End Function
+
+    <Fact>
+    Public Sub ChangeNoticeIsCheckedSavedListedAndEdited()
+        Dim kana As String = Nothing
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Welfare, Sub(main)
+                       Dim lv = List(main, "R1CAC1")
+                       Ui.OnShown("NEAG56", Sub(f)
+                           Ui.Click(f, "NEAG56_cmdExec")
+                           Fill(f, "NEAG56_txtHiHKNNo=H00000001X")
+                           Ui.Click(f, "NEAG56_cmdExec")
+                           Fill(f, "NEAG56_txtHiHKNNo=H000000011", "NEAG56_txtKiSaiHKNNo=131011", "NEAG56_txtKouhiFutanNo=12131029",
+                                "NEAG56_cboIDoYMDGG=5:令和", "NEAG56_cboIDoYMDYY=06", "NEAG56_cboIDoYMDMM=06", "NEAG56_cboIDoYMDDD=01",
+                                "NEAG56_cboIdouKBN=3:終了", "NEAG56_cboIDoJiYu=04:資格喪失", "NEAG56_txtHiHKNKaNa=ﾃｽﾄ ﾊﾅｺ",
+                                "NEAG56_cboBirthdayGG=3:昭和", "NEAG56_cboBirthdayYY=22", "NEAG56_cboBirthdayMM=02",
+                                "NEAG56_cboBirthdayDD=03", "NEAG56_cboSex=2:女")
+                           Ui.Click(f, "NEAG56_cmdExec")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       Assert.Equal(1, lv.Items.Count)
+                       lv.Items(0).Selected = True
+                       Ui.OnShown("NEAG56", Sub(f)
+                           kana = Ui.Ctl(f, "NEAG56_txtHiHKNKaNa").Text
+                           Fill(f, "NEAG56_txtHiHKNKaNa=ﾃｽﾄ ｲﾁﾛｳ")
+                           Ui.Click(f, "NEAG56_cmdExec")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button2")
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal({"被保険者番号が設定されていません。設定してください。", "被保険者番号に誤りがあります。訂正してください。"},
+                     Ui.Messages.Take(2).Select(Function(m) m.Text.Split({vbCrLf}, StringSplitOptions.None).Last()))
+        Assert.Equal("ﾃｽﾄ ﾊﾅｺ", kana)
+        Assert.Equal("0000131029|ﾃｽﾄ ｲﾁﾛｳ|20240601|3|131011|1", Nea.Sql("N_EntryDB",
+            "SELECT N9011_FUKUSJMSNO||'|'||N9011_HIHKNKANA||'|'||N9011_IDOYMD||'|'||N9011_IDOKBNCD||'|'||N9011_KISAIHKNNO||'|'||COUNT(*) FROM N9011_HIHGSIDOTBL"))
+    End Sub
+
+    <Fact>
+    Public Sub CorrectionNoticeIsListedAndReopenedWithItsDates()
+        Dim era As String = Nothing
+        Dim row As String = Nothing
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Welfare, Sub(main)
+                       Dim lv = List(main, "R1CBC1")
+                       Ui.OnShown("NEAG57", Sub(f)
+                           DirectCast(Ui.Ctl(f, "NEAG57_optSaKuJyo"), RadioButton).Checked = True
+                           Fill(f, "NEAG57_cboTeiSeiYMDGG=5:令和", "NEAG57_cboTeiSeiYMDYY=06", "NEAG57_cboTeiSeiYMDMM=07",
+                                "NEAG57_cboTeiSeiYMDDD=01", "NEAG57_txtHiHKNNo=H000000022", "NEAG57_txtKiSaiHKNNo=131011", "NEAG57_cboIDoYMDGG=5:令和",
+                                "NEAG57_cboIDoYMDYY=06", "NEAG57_cboIDoYMDMM=06", "NEAG57_cboIDoYMDDD=01")
+                           Ui.Click(f, "NEAG57_cmdExec")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       row = String.Join("|", lv.Items(0).SubItems.Cast(Of ListViewItem.ListViewSubItem)().Skip(1).Take(4).Select(Function(s) s.Text))
+                       lv.Items(0).Selected = True
+                       Ui.OnShown("NEAG57", Sub(f)
+                           era = Ui.Ctl(f, "NEAG57_cboTeiSeiYMDGG").Text
+                           Ui.Click(f, "NEAG57_cmdExec")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button2")
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal("2024年07月01日|削除|2024年06月01日|H000000022", row)
+        Assert.Equal("5:令和", era)
+        Assert.Equal("20240701|3|1", Nea.Sql("N_EntryDB",
+            "SELECT N9012_TEISEIYMD||'|'||N9012_TEISEIKBN||'|'||COUNT(*) FROM N9012_HIHGSTSTBL"))
+    End Sub
+End Class
