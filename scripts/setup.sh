@@ -60,4 +60,6 @@ fi
 if [ -f "$ROOT/scripts/setup-windows.sh" ]; then
     bash "$ROOT/scripts/setup-windows.sh" "$DIR"
 fi
+# The transmission software's install makes its CSV folders (N_Denso.ini's defaults: <exe>\Csv\入力, 出力).
+mkdir -p "$DIR/Csv/入力" "$DIR/Csv/出力"
 echo "setup: $DIR ready"
