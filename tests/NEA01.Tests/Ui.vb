@@ -13,7 +13,8 @@
 '   Assert.Equal("ユーザＩＤが正しくありません。もう一度入力してください。", Ui.Messages(0).Text)
 ' - Ui.Messages lists every message box shown during the last Run (Caption, Text), in order.
 ' - A Run fails with the messages and open forms named when it takes longer than its timeout
-'   (a form left open with no handler, a message box that is not a MessageBoxForm...).
+'   (a form left open with no handler, a message box that is not a MessageBoxForm...); the forms are then
+'   hidden and message boxes answered until the action returns, so that later tests can run.
 ' - Ui.Value(obj, "name") / Ui.SetValue(obj, "name", v) read and write a field or property, public or
 '   not (designer controls are Friend WithEvents); Ui.Ctl(form, "name") finds a control by Name.
 ' - Code that ends the process (VB End) runs in a child process: Ui.Child("Class.Method", env) starts
@@ -42,10 +43,13 @@ Public NotInheritable Class Ui
     Private Shared ReadOnly Handlers As New Dictionary(Of String, Action(Of Form))
     Private Shared ReadOnly Seen As New List(Of Form)
     Private Shared UiThread As Thread
+    Private Shared Rescue As Boolean
+    Private Shared Dead As String
     Private Shared WithEvents Poll As System.Windows.Forms.Timer
 
     ''' <summary>Runs action on the UI thread and waits; rethrows what it throws.</summary>
     Public Shared Sub Run(action As Action, Optional timeoutSeconds As Integer = 60)
+        If Dead IsNot Nothing Then Throw New InvalidOperationException("UI thread stuck since an earlier test: " & Dead)
         Start()
         Dim failure As Exception = Nothing
         Dim done As New ManualResetEventSlim(False)
@@ -60,8 +64,14 @@ Public NotInheritable Class Ui
                      End Try
                  End Sub)
         If Not done.Wait(timeoutSeconds * 1000) Then
-            Throw New TimeoutException("UI action did not finish in " & timeoutSeconds & " s. Messages: " &
-                                       String.Join(" / ", Messages) & ". Open forms: " & OpenFormNames())
+            Dim stuck = "UI action did not finish in " & timeoutSeconds & " s. Messages: " &
+                        String.Join(" / ", Messages) & ". Open forms: " & OpenFormNames()
+            ' Rescue: the poll hides every form and answers every message box until the action returns.
+            Rescue = True
+            Dim freed = done.Wait(30000)
+            Rescue = False
+            If Not freed Then Dead = stuck
+            Throw New TimeoutException(stuck & If(freed, "", " (the UI thread stays stuck: later tests fail at once)"))
         End If
         If failure IsNot Nothing Then
             If TypeOf failure Is TargetInvocationException AndAlso failure.InnerException IsNot Nothing Then
@@ -86,7 +96,7 @@ Public NotInheritable Class Ui
         If TypeOf c Is ToolStripItem Then
             DirectCast(c, ToolStripItem).PerformClick()
         Else
-            DirectCast(c, Button).PerformClick()
+            DirectCast(c, IButtonControl).PerformClick()
         End If
     End Sub
 
@@ -224,7 +234,13 @@ Public NotInheritable Class Ui
     Private Shared Sub Poll_Tick(sender As Object, e As EventArgs) Handles Poll.Tick
         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
             If Seen.Contains(f) OrElse Not f.Visible OrElse f.IsDisposed Then Continue For
-            If f.GetType().FullName = "System.Windows.Forms.MessageBox+MessageBoxForm" Then
+            Dim isMessage = f.GetType().FullName = "System.Windows.Forms.MessageBox+MessageBoxForm"
+            If Rescue Then
+                Answers.Clear()
+                ' Hiding a modal form ends its ShowDialog (under Mono, Dispose would not).
+                If Not isMessage Then f.Hide() : Continue For
+            End If
+            If isMessage Then
                 Seen.Add(f)
                 Dim m As New Msg With {.Caption = f.Text, .Text = CStr(Value(f, "msgbox_text"))}
                 Messages.Add(m)
@@ -237,7 +253,7 @@ Public NotInheritable Class Ui
                 wanted.AddRange({DialogResult.No, DialogResult.Cancel, DialogResult.OK})
                 ' Setting DialogResult ends the message box's modal loop, as its buttons do.
                 f.DialogResult = wanted.First(Function(w) choices.Contains(w))
-            ElseIf Handlers.ContainsKey(f.Name) Then
+            ElseIf Handlers.ContainsKey(f.Name) AndAlso Not Rescue Then
                 Seen.Add(f)
                 Dim h = Handlers(f.Name)
                 ' Outside the Tick, so that message boxes the handler opens are answered too.

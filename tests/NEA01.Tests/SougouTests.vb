@@ -1,0 +1,131 @@
+' Issue 7: 総合事業 slips (R1C6 過誤申立書 NEAG51, R1C7 サービスコード異動 NEAG52, R1C8 サービスコード訂正 NEAG53),
+' entered, edited and checked through NEAG00's toolbar as a user does.
+Public Class SougouTests
+    Shared ReadOnly Row51 As String()() = {
+        New String() {"1310100011", "131011", "0000000001", Nothing, "5:令和06年04月", "@arrNumber:0", "@arrSaisin:0"},
+        New String() {"1310100029", "131011", "0000000002", Nothing, "5:令和06年05月", "@arrNumber:1", "@arrSaisin:1"}}
+    Shared ReadOnly Row52 As String()() = {
+        New String() {"5:令和06年04月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100"},
+        New String() {"5:令和06年05月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "5:令和07年03月", "", "200"}}
+    Shared ReadOnly Row53 As String()() = {
+        New String() {"5:令和06年04月01日", "5:令和06年04月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100"},
+        New String() {"5:令和06年05月01日", "5:令和06年05月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "", "", "200"}}
+
+    ' New slip of two rows, then データ修正 on it changes row 2's column col.
+    Shared Sub NewThenEdit(node As String, form As String, rows As String()(), col As Integer, value As String)
+        Slip.OnMain(Sub(main)
+                        Ui.OnShown(form, Sub(f)
+                                             Slip.FillTwo(f, rows(0), rows(1))
+                                             Slip.Exec(f)
+                                         End Sub)
+                        Slip.NewEntry(main, node)
+                        Assert.Equal(1, Slip.ListCount(main))
+                        Ui.OnShown(form, Sub(f)
+                                             Assert.Equal(Slip.Item(f, rows(1)(col)), Slip.Sheet(f).Cells(1, col).Text)
+                                             Slip.Sheet(f).Cells(1, col).Text = value
+                                             Slip.Exec(f)
+                                         End Sub)
+                        Slip.Edit(main, 0)
+                        Assert.Equal(1, Slip.ListCount(main))
+                    End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub Neag51_SavesNewRequestAndEditReplacesIt()
+        Ui.Run(Sub() NewThenEdit("R1C6C1", "NEAG51", Row51, 2, "0000000003"))
+        Assert.Empty(Ui.Messages)
+        Assert.Equal("0000000001,0000000003", Nea.Sql("N_EntryDB", "SELECT group_concat(N9007_HIHKNNO) FROM (SELECT N9007_HIHKNNO FROM N9007_SGKAGOTBL WHERE N9007_TRANSKBN='0' ORDER BY N9007_RECSEQ)"))
+        Assert.Equal("202405|31|02", Nea.Sql("N_EntryDB", "SELECT N9007_SVCETEIKYOYM||'|'||N9007_KAGOYOSIKINO||'|'||N9007_KAGORIYUCD FROM N9007_SGKAGOTBL WHERE N9007_RECSEQ='0002'"))
+    End Sub
+
+    <Fact>
+    Public Sub Neag52_SavesNewNoticeAndEditReplacesIt()
+        Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "3333"))
+        Assert.Empty(Ui.Messages)
+        Assert.Equal("1111,3333", Nea.Sql("N_EntryDB", "SELECT group_concat(N9006_SVCEKOCD) FROM (SELECT N9006_SVCEKOCD FROM N9006_SGSARVIDOTBL WHERE N9006_TRANSKBN='0' ORDER BY N9006_RECSEQ)"))
+        Assert.Equal("20240501|A2|202405|202503|200", Nea.Sql("N_EntryDB", "SELECT N9006_IDOYMD||'|'||N9006_SVCESRCD||'|'||N9006_TEKIYOUSTRYM||'|'||N9006_TEKIYOUENDYM||'|'||N9006_TANNISU FROM N9006_SGSARVIDOTBL WHERE N9006_RECSEQ='0002'"))
+    End Sub
+
+    <Fact>
+    Public Sub Neag53_SavesNewNoticeAndEditReplacesIt()
+        Ui.Run(Sub() NewThenEdit("R1C8C1", "NEAG53", Row53, 5, "3333"))
+        Assert.Empty(Ui.Messages)
+        Assert.Equal("1111,3333", Nea.Sql("N_EntryDB", "SELECT group_concat(N9008_SVCEKOCD) FROM (SELECT N9008_SVCEKOCD FROM N9008_SGSARVTSTBL WHERE N9008_TRANSKBN='0' ORDER BY N9008_RECSEQ)"))
+        Assert.Equal("20240501|20240502|A2|200", Nea.Sql("N_EntryDB", "SELECT N9008_IDOYMD||'|'||N9008_TEISEIYMD||'|'||N9008_SVCESRCD||'|'||N9008_TANNISU FROM N9008_SGSARVTSTBL WHERE N9008_RECSEQ='0002'"))
+    End Sub
+
+    ' Each case: (column, value...) on row 2 and the message 実行 gives; nothing is saved.
+    Shared Sub AssertChecks(node As String, form As String, rows As String()(), table As String, cases As Object()())
+        Dim seen As List(Of String) = Nothing
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Ui.OnShown(form, Sub(f) seen = Slip.Checks(f, rows(0), rows(1), cases.Select(Function(c) c.Take(c.Length - 1).ToArray()).ToArray()))
+                                     Slip.NewEntry(main, node)
+                                 End Sub))
+        Assert.Equal(cases.Select(Function(c) Slip.Err & CStr(c.Last())), seen)
+        Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM " & table))
+    End Sub
+
+    <Fact>
+    Public Sub Neag51_RowChecksStopTheSave()
+        AssertChecks("R1C6C1", "NEAG51", Row51, "N9007_SGKAGOTBL", {
+            New Object() {0, "", "事業所番号が設定されていません。設定してください。"},
+            New Object() {0, "12O1234567", "事業所番号に規定英数字以外の値が入力されています。もう一度入力してください。"},
+            New Object() {1, "12a456", "証記載保険者番号に数字以外の値が入力されています。もう一度入力してください。"},
+            New Object() {1, "1310", "証記載保険者番号の桁数に誤りがあります。もう一度入力してください。"},
+            New Object() {2, "12345", "被保険者番号の桁数に誤りがあります。もう一度入力してください。"},
+            New Object() {4, "5:令和06年13月", "入力したサービス提供年月が日付形式ではありません。もう一度入力してください。"},
+            New Object() {5, "", "様式番号が設定されていません。設定してください。"},
+            New Object() {6, "", "申立理由が設定されていません。設定してください。"}})
+    End Sub
+
+    <Fact>
+    Public Sub Neag52_RowChecksStopTheSave()
+        AssertChecks("R1C7C1", "NEAG52", Row52, "N9006_SGSARVIDOTBL", {
+            New Object() {0, "", "異動年月日が設定されていません。設定してください。"},
+            New Object() {0, "5060401", "入力した異動年月日が日付形式ではありません。もう一度入力してください。"},
+            New Object() {1, "9:不明", "異動区分に誤りがあります。もう一度入力してください。"},
+            New Object() {2, "12a456", "証記載保険者番号は数字以外の値が入力されています。もう一度入力してください。"},
+            New Object() {4, "12", "サービス項目コードの桁数に誤りがあります。もう一度入力してください。"},
+            New Object() {5, "", "適用開始年月が設定されていません。設定してください。"},
+            New Object() {6, "5:令和05年01月", "適用開始年月と適用終了年月の前後関係に誤りがあります。もう一度入力してください。"},
+            New Object() {8, "1a0", "単位数は数字以外の値が入力されています。もう一度入力してください。"},
+            New Object() {13, "101", "入力した給付率が有効範囲を超えています。もう一度入力してください。"},
+            New Object() {15, "1:実施不可", 16, "1:実施不可", 17, "1:実施不可", "項目間の関連に誤りがあります。もう一度入力してください。"}})
+    End Sub
+
+    <Fact>
+    Public Sub Neag53_RowChecksStopTheSave()
+        AssertChecks("R1C8C1", "NEAG53", Row53, "N9008_SGSARVTSTBL", {
+            New Object() {1, "", "訂正年月日が設定されていません。設定してください。"},
+            New Object() {1, "5:令和06年02月30日", "入力した訂正年月日が日付形式ではありません。もう一度入力してください。"},
+            New Object() {2, "", "訂正区分が設定されていません。設定してください。"},
+            New Object() {3, "12a456", "証記載保険者番号は数字以外の値が入力されています。もう一度入力してください。"},
+            New Object() {9, "1a0", "単位数は数字以外の値が入力されています。もう一度入力してください。"},
+            New Object() {16, "1:実施不可", 17, "1:実施不可", 18, "1:実施不可", "項目間の関連に誤りがあります。もう一度入力してください。"}})
+    End Sub
+
+    Public Const Replace As String = "既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？"
+
+    ' Entered and sent rows of table (key column col, in row order) for insurer 0000131011.
+    Public Shared Function Keys(table As String, col As String, transKbn As String, Optional where As String = "") As String
+        Dim p = table.Substring(0, 5)
+        Return Nea.Sql("N_EntryDB", "SELECT group_concat(" & col & ") FROM (SELECT " & col & " FROM " & table & " WHERE " & p &
+                       "_HOKENSYANO='0000131011' AND " & p & "_TRANSKBN='" & transKbn & "'" & where & " ORDER BY " & p & "_RECSEQ)")
+    End Function
+
+    <Fact>
+    Public Sub SentBatchesComeBackAsEnteredSlips()
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Slip.SentBack(main, "R1C6C1", Nothing, Nothing, "NEAG51", Row51, "N9007_SGKAGOTBL", "2024-05-01 10:00:00.000")
+                                     Slip.SentBack(main, "R1C7C1", Nothing, Nothing, "NEAG52", Row52, "N9006_SGSARVIDOTBL", "2024-05-01 10:00:00.000")
+                                     Slip.SentBack(main, "R1C8C1", Nothing, Nothing, "NEAG53", Row53, "N9008_SGSARVTSTBL", "2024-05-01 10:00:00.000")
+                                 End Sub), 180)
+        Assert.Equal({Replace, Replace, Replace}, Ui.Messages.Select(Function(m) m.Text))
+        For Each t In {New String() {"N9007_SGKAGOTBL", "N9007_HIHKNNO", "0000000001,0000000002"},
+                       New String() {"N9006_SGSARVIDOTBL", "N9006_SVCEKOCD", "1111,2222"},
+                       New String() {"N9008_SGSARVTSTBL", "N9008_SVCEKOCD", "1111,2222"}}
+            Assert.Equal(t(2), Keys(t(0), t(1), "1"))
+            Assert.Equal(t(2), Keys(t(0), t(1), "0"))
+        Next
+    End Sub
+End Class
