@@ -24,18 +24,12 @@ dotnet_runner() {
           "$(sed -E 's/.*Failed: +([0-9]+).*/\1/' <<< "$line")"
 }
 
-# mono_runner DIR NAME: an xunit project built for net48, run under Mono by xunit.runner.console
-# (which the project references) in a virtual display.
+# mono_runner DIR: an xunit project built for net48, run under Mono in a virtual display by its own
+# run.sh (fresh databases next to NEA01.exe; xunit.runner.console).
 mono_runner() {
     [ -d "$1" ] || return 0
     echo "== $1"
-    local console
-    if dotnet build "$1" -nologo -v q -o "out/$2" > "$OUT" 2>&1 &&
-        console=$(ls ~/.nuget/packages/xunit.runner.console/*/tools/net48/xunit.console.exe | tail -1); then
-        xvfb-run -a mono "$console" "out/$2/$2.dll" 2>&1 | tee "$OUT"
-    else
-        cat "$OUT"
-    fi
+    bash "$1/run.sh" 2>&1 | tee "$OUT"
     local line
     line=$(grep -E 'Total: +[0-9]+, Errors: +[0-9]+, Failed: +[0-9]+, Skipped: +[0-9]+' "$OUT" | tail -1)
     if [ -z "$line" ]; then count 0 1; return; fi
@@ -51,7 +45,7 @@ fi
 
 dotnet_runner tests/Tools.Tests
 dotnet_runner tests/NUTSUB.Tests
-mono_runner tests/NEA01.Tests NEA01.Tests
+mono_runner tests/NEA01.Tests
 
 echo "$PASSED passed, $FAILED failed"
 [ "$FAILED" -eq 0 ]

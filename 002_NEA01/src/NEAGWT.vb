@@ -94,7 +94,7 @@ Public Class NEAGWT
         g_blnRunFlag = True
         'INIファイルより設定内容を取得する。
         If NEAP01_ReadIni(intErrCode, strErrMsg) = False Then
-            Me.Dispose()
+            Me.Hide()
             MsgBox("iniファイルの読み込みでエラーが発生しました。" & vbCrLf & _
                    "処理を終了します。" & vbCrLf & _
                    " Code=" & CStr(intErrCode) & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Critical, "保険者エントリー機能")
@@ -103,7 +103,7 @@ Public Class NEAGWT
 
         'レジストリよりバージョン情報を取得する。
         If NEAP01_Registry_Set(intErrCode, strErrMsg) = False Then
-            Me.Dispose()
+            Me.Hide()
             MsgBox("レジストリよりバージョン情報の取得でエラーが発生しました。" & vbCrLf & _
                    "処理を終了します。" & vbCrLf & _
                    " Code=" & CStr(intErrCode) & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Critical, "保険者エントリー機能")
@@ -398,7 +398,7 @@ NEAP01_N9010_VERSION_Get_Exit:
         'UPDATE.datの存在チェック
         If System.IO.File.Exists(g_strAppPath & NAA01_CNSDAT) = False Then
             Me.Cursor = System.Windows.Forms.Cursors.Default
-            Me.Dispose()
+            Me.Hide()
             MsgBox("UpDate.datファイルが存在しません。", MsgBoxStyle.Critical, "保険者エントリー機能")
             Exit Sub
         End If
@@ -422,7 +422,7 @@ NEAP01_N9010_VERSION_Get_Exit:
         'バッチ実行
         If NEAP01_ShellExec_Proc("""" & strBatchFileName & """", intErrCode, strErrMsg) = False Then
             Me.Cursor = System.Windows.Forms.Cursors.Default
-            Me.Dispose()
+            Me.Hide()
             MsgBox("バッチ実行処理でエラーが発生しました。" & vbCrLf & vbCrLf & _
                    " Code=" & intErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Critical, "保険者エントリー機能")
             Exit Sub
@@ -431,7 +431,7 @@ NEAP01_N9010_VERSION_Get_Exit:
 
 NEAP01_Before_Run_Setup_Err:
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Dispose()
+        Me.Hide()
         MsgBox("NEA01(NEAP01_Before_Run_Setup)でエラーが発生しました。" & vbCrLf & vbCrLf & _
                " Code=" & CStr(Err.Number) & vbCrLf & " Reason=" & Err.Description, MsgBoxStyle.Critical, "保険者エントリー機能")
 
@@ -486,7 +486,7 @@ NEAP01_Create_BAT_File_Err:
         FileClose(iInFileNo)
         NEAP01_Create_BAT_File = False
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        Me.Dispose()
+        Me.Hide()
         MsgBox("NEA01(NEAP01_Create_BAT_File)でエラーが発生しました。" & vbCrLf & vbCrLf & _
                " Code=" & CStr(Err.Number) & vbCrLf & " Reason=" & Err.Description, MsgBoxStyle.Critical, "保険者エントリー機能")
 

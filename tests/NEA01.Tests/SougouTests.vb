@@ -6,7 +6,7 @@ Public Class SougouTests
         New String() {"1310100029", "131011", "0000000002", Nothing, "5:令和06年05月", "@arrNumber:1", "@arrSaisin:1"}}
     Shared ReadOnly Row52 As String()() = {
         New String() {"5:令和06年04月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100"},
-        New String() {"5:令和06年05月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "5:令和07年03月", "", "200"}}
+        New String() {"5:令和06年05月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "5:令和07年03月", "訪問型独自", "200"}}
     Shared ReadOnly Row53 As String()() = {
         New String() {"5:令和06年04月01日", "5:令和06年04月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100"},
         New String() {"5:令和06年05月01日", "5:令和06年05月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "", "", "200"}}
@@ -43,7 +43,7 @@ Public Class SougouTests
         Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "3333"))
         Assert.Empty(Ui.Messages)
         Assert.Equal("1111,3333", Nea.Sql("N_EntryDB", "SELECT group_concat(N9006_SVCEKOCD) FROM (SELECT N9006_SVCEKOCD FROM N9006_SGSARVIDOTBL WHERE N9006_TRANSKBN='0' ORDER BY N9006_RECSEQ)"))
-        Assert.Equal("20240501|A2|202405|202503|200", Nea.Sql("N_EntryDB", "SELECT N9006_IDOYMD||'|'||N9006_SVCESRCD||'|'||N9006_TEKIYOUSTRYM||'|'||N9006_TEKIYOUENDYM||'|'||N9006_TANNISU FROM N9006_SGSARVIDOTBL WHERE N9006_RECSEQ='0002'"))
+        Assert.Equal("20240501|A2|202405|202503|200|訪問型独自", Nea.Sql("N_EntryDB", "SELECT N9006_IDOYMD||'|'||N9006_SVCESRCD||'|'||N9006_TEKIYOUSTRYM||'|'||N9006_TEKIYOUENDYM||'|'||N9006_TANNISU||'|'||N9006_SVCENM FROM N9006_SGSARVIDOTBL WHERE N9006_RECSEQ='0002'"))
     End Sub
 
     <Fact>
