@@ -181,4 +181,27 @@ Public Class LogOnTests
         Assert.Equal(0, CInt(Nea.Comn("g_objADOCn").State))
         Assert.Equal({AskEnd, AskEnd}, Ui.Messages.Select(Function(m) m.Text))
     End Sub
+
+    <Fact>
+    Public Sub HelpAboutShowsNameAndVersionAndClosesOnOk()
+        Dim shown As String = Nothing
+        Dim box As Form = Nothing
+        Dim afterOk As String = Nothing
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Insurer,
+                             Sub(main)
+                                 Ui.OnShown("NEAGHP", Sub(f)
+                                                          box = f
+                                                          shown = Ui.Ctl(f, "NEAGHP_lblName").Text & "|" & Ui.Ctl(f, "NEAGHP_lblVersion").Text
+                                                          Ui.Click(f, "NEAGHP_cmdOK")
+                                                      End Sub)
+                                 Ui.Click(main, "mnuHelpAbout")
+                                 afterOk = box.Visible & " " & main.Visible
+                                 Nea.CloseMain(main)
+                             End Sub)
+               End Sub)
+        Assert.Equal("保険者エントリー機能（NEA01）|バージョン " & Nea.Asm.GetName().Version.ToString(), shown)
+        Assert.Equal("False True", afterOk)
+        Assert.Equal({AskEnd}, Ui.Messages.Select(Function(m) m.Text))
+    End Sub
 End Class

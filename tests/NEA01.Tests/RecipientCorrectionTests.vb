@@ -38,4 +38,36 @@ Public Class RecipientCorrectionTests
         Assert.Equal("0000131011|2|0000000001|20240901|500|", Nea.Sql("N_EntryDB",
             "SELECT N9004_HOKENSYANO||'|'||N9004_TEISEIKBN||'|'||N9004_HIHKNNO||'|'||N9004_IDOYMD||'|'||N9004_TOKTATOGENGAK||'|'||N9004_HIHKNKANA FROM N9004_TEISEITBL"))
     End Sub
+
+    ' Without the ledger search (制度情報区分 stays 1) NEAG04 checks the typed number and saves through its own INSERT.
+    <Fact>
+    Public Sub TypedNoticeChecksTheNumberAndSavesTheTypedFields()
+        Dim seen As New List(Of String)
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Insurer, Sub(main)
+                       Dim tv = DirectCast(Ui.Ctl(main, "tvTreeView"), TreeView)
+                       tv.SelectedNode = tv.Nodes.Find("R1C5C1", True)(0)
+                       Ui.OnShown("NEAG04", Sub(f)
+                           For Each p In {"NEAG04_cboIDoYMDGG=5:令和", "NEAG04_cboIDoYMDYY=06", "NEAG04_cboIDoYMDMM=09", "NEAG04_cboIDoYMDDD=01",
+                                          "NEAG04_txtKiSaiHKNNo=131011", "NEAG04_txtHiHKNKaNa=ﾃｽﾄ ｼﾞﾛｳ"}
+                               Ui.Ctl(f, p.Split("="c)(0)).Text = p.Split("="c)(1)
+                           Next
+                           For Each number In {"", "00000X0001", "0000000002"}
+                               Ui.Ctl(f, "NEAG04_txtHiHKNNo").Text = number
+                               Dim n = Ui.Messages.Count
+                               Ui.Click(f, "NEAG04_cmdExec")
+                               seen.Add(If(Ui.Messages.Count > n, Ui.Messages.Last().Text.Split({vbCrLf}, StringSplitOptions.None).Last(), "(saved)") &
+                                        " rows=" & Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9004_TEISEITBL"))
+                           Next
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal({"被保険者番号が設定されていません。設定してください。 rows=0",
+                      "被保険者番号の入力値が不正です。もう一度入力してください。 rows=0",
+                      "(saved) rows=1"}, seen)
+        Assert.Equal("0000131011|2|0000000002|20240901|131011|ﾃｽﾄ ｼﾞﾛｳ|" & Date.Today.ToString("yyyyMMdd"), Nea.Sql("N_EntryDB",
+            "SELECT N9004_HOKENSYANO||'|'||N9004_TEISEIKBN||'|'||N9004_HIHKNNO||'|'||N9004_IDOYMD||'|'||N9004_KISAIHKNNO||'|'||N9004_HIHKNKANA||'|'||N9004_TEISEIYMD FROM N9004_TEISEITBL"))
+    End Sub
 End Class

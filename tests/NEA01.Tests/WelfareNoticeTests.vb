@@ -79,4 +79,35 @@ Public Class WelfareNoticeTests
         Assert.Equal("20240701|3|1", Nea.Sql("N_EntryDB",
             "SELECT N9012_TEISEIYMD||'|'||N9012_TEISEIKBN||'|'||COUNT(*) FROM N9012_HIHGSTSTBL"))
     End Sub
+
+    <Fact>
+    Public Sub CorrectionNoticeOpensEmptyAndRefusesMissingRequiredFields()
+        Dim opened As String = Nothing
+        Dim stays As Boolean
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Welfare, Sub(main)
+                       Dim lv = List(main, "R1CBC1")
+                       Ui.OnShown("NEAG57", Sub(f)
+                           opened = DirectCast(Ui.Ctl(f, "NEAG57_optSyuuSei"), RadioButton).Checked & "|" &
+                                    DirectCast(Ui.Ctl(f, "NEAG57_optSaKuJyo"), RadioButton).Checked & "|" &
+                                    String.Join("|", {"NEAG57_cboTeiSeiYMDGG", "NEAG57_txtHiHKNNo", "NEAG57_cboIDoYMDGG"}.Select(Function(n) Ui.Ctl(f, n).Text))
+                           Ui.Click(f, "NEAG57_cmdExec")
+                           Fill(f, "NEAG57_cboTeiSeiYMDGG=5:令和", "NEAG57_cboTeiSeiYMDYY=06", "NEAG57_cboTeiSeiYMDMM=07",
+                                "NEAG57_cboTeiSeiYMDDD=01", "NEAG57_txtKiSaiHKNNo=131011", "NEAG57_cboIDoYMDGG=5:令和",
+                                "NEAG57_cboIDoYMDYY=06", "NEAG57_cboIDoYMDMM=06", "NEAG57_cboIDoYMDDD=01")
+                           Ui.Click(f, "NEAG57_cmdExec")
+                           stays = f.Visible
+                           Ui.Click(f, "NEAG57_cmdEnd")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       Assert.Equal(0, lv.Items.Count)
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal("True|False|||", opened)
+        Assert.True(stays)
+        Assert.Equal({"訂正年月日が設定されていません。設定してください。", "被保険者番号が設定されていません。設定してください。"},
+                     Ui.Messages.Take(2).Select(Function(m) m.Text.Split({vbCrLf}, StringSplitOptions.None).Last()))
+        Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9012_HIHGSTSTBL"))
+    End Sub
 End Class
