@@ -16,11 +16,9 @@ Public Class MainScreenJobTests
         "('0000131011','2024-05-02 09:00:00.000','0099','202404','131011','0000000001','ﾔﾏﾀﾞ ﾀﾛｳ','1','19400101','1','要介護１','202404','202503','16765','1',NULL,NULL,NULL,NULL,NULL,'0','NEA01');"
 
     ' The transmission software's folder (N_Denso.ini UseInCsvFolder / UseOutCsvFolder, default <exe>\Csv\入力 / 出力);
-    ' its install makes it.
+    ' its install (here scripts/setup.sh) makes it.
     Shared Function CsvFolder(name As String) As String
-        Dim d = CStr(Nea.Comn(name)).Replace("\", "/")
-        Directory.CreateDirectory(d)
-        Return d
+        Return CStr(Nea.Comn(name)).Replace("\", "/")
     End Function
 
     ' Mono's file dialog form (it has no Name): types fileName when given, then presses Save / Open.
