@@ -192,20 +192,9 @@ Public Class KyufuSlipTests
                                                                   End Sub)
     End Function
 
-    ' Grid slips: each case sets row 2's cells (column, value...) and gives the message 実行 shows; nothing is saved.
-    Shared Sub AssertChecks(node As String, form As String, rows As String()(), table As String, cases As Object()())
-        Dim seen As List(Of String) = Nothing
-        Ui.Run(Sub() Slip.OnMain(Sub(main)
-                                     Ui.OnShown(form, Sub(f) seen = Slip.Checks(f, rows(0), rows(1), cases.Select(Function(c) c.Take(c.Length - 1).ToArray()).ToArray()))
-                                     Slip.NewEntry(main, node)
-                                 End Sub))
-        Assert.Equal(cases.Select(Function(c) Slip.Err & CStr(c.Last())), seen)
-        Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM " & table))
-    End Sub
-
     <Fact>
     Public Sub Neag03_RowChecksStopTheSave()
-        AssertChecks("R1C2C1", "NEAG03", Row03, "N9002_SAISINTBL", {
+        Slip.AssertChecks("R1C2C1", "NEAG03", Row03, "N9002_SAISINTBL", {
             New Object() {0, "", "事業所番号が設定されていません。設定してください。"},
             New Object() {2, "12a456", "証記載保険者番号に数字以外の値が入力されています。もう一度入力してください。"},
             New Object() {3, "12345", "被保険者番号の桁数に誤りがあります。もう一度入力してください。"},
@@ -218,7 +207,7 @@ Public Class KyufuSlipTests
 
     <Fact>
     Public Sub Neag02_RowChecksStopTheSave()
-        AssertChecks("R1C3C1", "NEAG02", Row02, "N9003_KAGOTBL", {
+        Slip.AssertChecks("R1C3C1", "NEAG02", Row02, "N9003_KAGOTBL", {
             New Object() {0, "12O1234567", "事業所番号に規定英数字以外の値が入力されています。もう一度入力してください。"},
             New Object() {2, "", "証記載保険者番号が設定されていません。設定してください。"},
             New Object() {3, "12345", "被保険者番号の桁数に誤りがあります。もう一度入力してください。"},
@@ -228,7 +217,7 @@ Public Class KyufuSlipTests
 
     <Fact>
     Public Sub Neag11_RowChecksStopTheSave()
-        AssertChecks("R1C4C1", "NEAG11", Row11, "N9005_CMSARVTBL", {
+        Slip.AssertChecks("R1C4C1", "NEAG11", Row11, "N9005_CMSARVTBL", {
             New Object() {0, "5060501", "入力した異動年月日が日付形式ではありません。もう一度入力してください。"},
             New Object() {2, "12O4", "サービス項目は規定英数字以外の値が入力されています。もう一度入力してください。"},
             New Object() {3, "1:新規", 6, "100", "終了年月日が設定できません。設定しないでください。"},

@@ -131,4 +131,15 @@ Public NotInheritable Class Slip
     End Function
 
     Public Const Err As String = "入力された項目にエラーがあります。" & vbCrLf & vbCrLf
+
+    ' Grid slips: each case sets row 2's cells (column, value...) and gives the message 実行 shows; nothing is saved.
+    Public Shared Sub AssertChecks(node As String, form As String, rows As String()(), table As String, cases As Object()())
+        Dim seen As List(Of String) = Nothing
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Ui.OnShown(form, Sub(f) seen = Slip.Checks(f, rows(0), rows(1), cases.Select(Function(c) c.Take(c.Length - 1).ToArray()).ToArray()))
+                                     Slip.NewEntry(main, node)
+                                 End Sub))
+        Assert.Equal(cases.Select(Function(c) Slip.Err & CStr(c.Last())), seen)
+        Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM " & table))
+    End Sub
 End Class

@@ -54,20 +54,9 @@ Public Class SougouTests
         Assert.Equal("20240501|20240502|A2|200", Nea.Sql("N_EntryDB", "SELECT N9008_IDOYMD||'|'||N9008_TEISEIYMD||'|'||N9008_SVCESRCD||'|'||N9008_TANNISU FROM N9008_SGSARVTSTBL WHERE N9008_RECSEQ='0002'"))
     End Sub
 
-    ' Each case: (column, value...) on row 2 and the message 実行 gives; nothing is saved.
-    Shared Sub AssertChecks(node As String, form As String, rows As String()(), table As String, cases As Object()())
-        Dim seen As List(Of String) = Nothing
-        Ui.Run(Sub() Slip.OnMain(Sub(main)
-                                     Ui.OnShown(form, Sub(f) seen = Slip.Checks(f, rows(0), rows(1), cases.Select(Function(c) c.Take(c.Length - 1).ToArray()).ToArray()))
-                                     Slip.NewEntry(main, node)
-                                 End Sub))
-        Assert.Equal(cases.Select(Function(c) Slip.Err & CStr(c.Last())), seen)
-        Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM " & table))
-    End Sub
-
     <Fact>
     Public Sub Neag51_RowChecksStopTheSave()
-        AssertChecks("R1C6C1", "NEAG51", Row51, "N9007_SGKAGOTBL", {
+        Slip.AssertChecks("R1C6C1", "NEAG51", Row51, "N9007_SGKAGOTBL", {
             New Object() {0, "", "事業所番号が設定されていません。設定してください。"},
             New Object() {0, "12O1234567", "事業所番号に規定英数字以外の値が入力されています。もう一度入力してください。"},
             New Object() {1, "12a456", "証記載保険者番号に数字以外の値が入力されています。もう一度入力してください。"},
@@ -80,7 +69,7 @@ Public Class SougouTests
 
     <Fact>
     Public Sub Neag52_RowChecksStopTheSave()
-        AssertChecks("R1C7C1", "NEAG52", Row52, "N9006_SGSARVIDOTBL", {
+        Slip.AssertChecks("R1C7C1", "NEAG52", Row52, "N9006_SGSARVIDOTBL", {
             New Object() {0, "", "異動年月日が設定されていません。設定してください。"},
             New Object() {0, "5060401", "入力した異動年月日が日付形式ではありません。もう一度入力してください。"},
             New Object() {1, "9:不明", "異動区分に誤りがあります。もう一度入力してください。"},
@@ -95,7 +84,7 @@ Public Class SougouTests
 
     <Fact>
     Public Sub Neag53_RowChecksStopTheSave()
-        AssertChecks("R1C8C1", "NEAG53", Row53, "N9008_SGSARVTSTBL", {
+        Slip.AssertChecks("R1C8C1", "NEAG53", Row53, "N9008_SGSARVTSTBL", {
             New Object() {1, "", "訂正年月日が設定されていません。設定してください。"},
             New Object() {1, "5:令和06年02月30日", "入力した訂正年月日が日付形式ではありません。もう一度入力してください。"},
             New Object() {2, "", "訂正区分が設定されていません。設定してください。"},
