@@ -55,10 +55,6 @@ Public NotInheritable Class Slip
     ''' <summary>Logs on as the insurer; onMain runs while NEAG00 is shown, which is then closed (its
     ''' closing question is left out of Ui.Messages).</summary>
     Public Shared Sub OnMain(onMain As Action(Of Form))
-        ' NEAG00's closing releases these module recordsets (once a run in the program; once a test here).
-        For Each g In {"g_retNEAG03", "g_retNEAG03_S", "g_objADORs"}
-            If Nea.Comn(g) Is Nothing Then Nea.SetComn(g, New ADODB.Recordset)
-        Next
         Nea.LogOn(Nea.Insurer, Sub(main)
                                    onMain(main)
                                    Dim n = Ui.Messages.Count
