@@ -7,6 +7,13 @@ Public Class WelfareNoticeTests
         Next
     End Sub
 
+    ' A 被保護者異動 entry as typed into NEAG56.
+    Private Shared ReadOnly ChangeEntry As String() = {"NEAG56_txtHiHKNNo=H000000011", "NEAG56_txtKiSaiHKNNo=131011", "NEAG56_txtKouhiFutanNo=12131029",
+        "NEAG56_cboIDoYMDGG=5:令和", "NEAG56_cboIDoYMDYY=06", "NEAG56_cboIDoYMDMM=06", "NEAG56_cboIDoYMDDD=01",
+        "NEAG56_cboIdouKBN=3:終了", "NEAG56_cboIDoJiYu=04:資格喪失", "NEAG56_txtHiHKNKaNa=ﾃｽﾄ ﾊﾅｺ",
+        "NEAG56_cboBirthdayGG=3:昭和", "NEAG56_cboBirthdayYY=22", "NEAG56_cboBirthdayMM=02",
+        "NEAG56_cboBirthdayDD=03", "NEAG56_cboSex=2:女"}
+
     Private Shared Function List(main As Form, node As String) As ListView
         Dim tv = DirectCast(Ui.Ctl(main, "tvTreeView"), TreeView)
         tv.SelectedNode = tv.Nodes.Find(node, True)(0)
@@ -23,11 +30,7 @@ Public Class WelfareNoticeTests
                            Ui.Click(f, "NEAG56_cmdExec")
                            Fill(f, "NEAG56_txtHiHKNNo=H00000001X")
                            Ui.Click(f, "NEAG56_cmdExec")
-                           Fill(f, "NEAG56_txtHiHKNNo=H000000011", "NEAG56_txtKiSaiHKNNo=131011", "NEAG56_txtKouhiFutanNo=12131029",
-                                "NEAG56_cboIDoYMDGG=5:令和", "NEAG56_cboIDoYMDYY=06", "NEAG56_cboIDoYMDMM=06", "NEAG56_cboIDoYMDDD=01",
-                                "NEAG56_cboIdouKBN=3:終了", "NEAG56_cboIDoJiYu=04:資格喪失", "NEAG56_txtHiHKNKaNa=ﾃｽﾄ ﾊﾅｺ",
-                                "NEAG56_cboBirthdayGG=3:昭和", "NEAG56_cboBirthdayYY=22", "NEAG56_cboBirthdayMM=02",
-                                "NEAG56_cboBirthdayDD=03", "NEAG56_cboSex=2:女")
+                           Fill(f, ChangeEntry)
                            Ui.Click(f, "NEAG56_cmdExec")
                        End Sub)
                        Ui.Click(main, "_tbToolbar_Button1")
@@ -47,6 +50,28 @@ Public Class WelfareNoticeTests
         Assert.Equal("ﾃｽﾄ ﾊﾅｺ", kana)
         Assert.Equal("0000131029|ﾃｽﾄ ｲﾁﾛｳ|20240601|3|131011|1", Nea.Sql("N_EntryDB",
             "SELECT N9011_FUKUSJMSNO||'|'||N9011_HIHKNKANA||'|'||N9011_IDOYMD||'|'||N9011_IDOKBNCD||'|'||N9011_KISAIHKNNO||'|'||COUNT(*) FROM N9011_HIHGSIDOTBL"))
+    End Sub
+
+    <Fact>
+    Public Sub ChangeNoticePrintsTheEnteredValues()
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Welfare, Sub(main)
+                       Dim lv = List(main, "R1CAC1")
+                       Ui.OnShown("NEAG56", Sub(f)
+                           Fill(f, ChangeEntry)
+                           Ui.Click(f, "NEAG56_cmdExec")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       lv.Items(0).Selected = True
+                       Ui.Click(main, "_tbToolbar_Button3")
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Single(Ui.Messages)
+        Dim lines = IO.File.ReadAllLines(IO.Directory.GetFiles(Environment.GetEnvironmentVariable("NEA01_PRINTDIR"), "XML_5311_*.txt").OrderBy(Function(f) f).Last())
+        Assert.Equal("layout=XML_5311.xml", lines(0))
+        Assert.Equal({",""H2"",""0000131029"",""12131029"",""H000000011"",20240601,""131011"",", ",""H3"",""3"",""終了"",""04"",""資格喪失"",",
+                      ",""T1"",""ﾃｽﾄ ﾊﾅｺ"",19470203,""2"",""女"","}, lines.Skip(5).Take(3))
     End Sub
 
     <Fact>
