@@ -213,6 +213,8 @@ tbToolbar_ButtonClick_Err:
                 Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile53_Create(lngErrCode, strErrMsg, strClass, strCreDate), NEA_MSG_SSCSVPRINTFILE8_CERATE_ERR, strXML_53, strCSV_53, NEA_MSG_SS_PRINT8_ERR)
             Case "R1C9"
                 Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile54_Create(lngErrCode, strErrMsg, strClass, strCreDate), NEA_MSG_SSCSVPRINTFILE9_CERATE_ERR, strXML_54, strCSV_54, NEA_MSG_SS_PRINT9_ERR)
+            Case "R1CB"
+                Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile57_Create(lngErrCode, strErrMsg, strClass, strCreDate), NEA_MSG_TSICSVPRINTFILE_CERATE_ERR, strXML_57, strCSV_57, NEA_MSG_SS_PRINTTS_ERR)
             Case "R1CC"
                 Select Case strRecKbn
                     Case "1" : Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile60_Create(lngErrCode, strErrMsg, strClass, strRecKbn, strCreDate), NEA_MSG_GENIDO1_CSVPRINTFILE_CERATE_ERR, strXML_5K11, strCSV_5K11, NEA_MSG_SS_PRINTGENIDO1_ERR)
@@ -225,7 +227,6 @@ tbToolbar_ButtonClick_Err:
                     Case "2" : Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile64_Create(lngErrCode, strErrMsg, strClass, strRecKbn, strCreDate), NEA_MSG_GENTEI2_CSVPRINTFILE_CERATE_ERR, strXML_5K22, strCSV_5K22, NEA_MSG_SS_PRINTGENTEI2_ERR)
                     Case "3" : Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile64_Create(lngErrCode, strErrMsg, strClass, strRecKbn, strCreDate), NEA_MSG_GENTEI3_CSVPRINTFILE_CERATE_ERR, strXML_5K23, strCSV_5K23, NEA_MSG_SS_PRINTGENTEI3_ERR)
                 End Select
-            '被保護者異動・訂正連絡票（R1CA・R1CB）は印刷用CSVファイル作成処理なし
         End Select
     End Sub
 

@@ -1,4 +1,7 @@
 ' Issue 7: the welfare office's two per-person notices (NEAG56 異動, NEAG57 訂正), entered from NEAG00.
+' Issue 13: their 帳票印刷.
+Imports System.IO
+
 Public Class WelfareNoticeTests
     Private Shared Sub Fill(f As Form, ParamArray pairs As String())
         For Each p In pairs
@@ -109,5 +112,42 @@ Public Class WelfareNoticeTests
         Assert.Equal({"訂正年月日が設定されていません。設定してください。", "被保険者番号が設定されていません。設定してください。"},
                      Ui.Messages.Take(2).Select(Function(m) m.Text.Split({vbCrLf}, StringSplitOptions.None).Last()))
         Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9012_HIHGSTSTBL"))
+    End Sub
+
+    <Fact>
+    Public Sub SentCorrectionNoticeIsPrintedAndAMissingLayoutGivesTheEngineMessage()
+        Dim printDir = Environment.GetEnvironmentVariable("NEA01_PRINTDIR")
+        Dim layout = Path.Combine(Nea.Dir, "System", "ConvListForm", "ListForm", "XML_5322.xml")
+        Dim jobs = Function() If(Directory.Exists(printDir), Directory.GetFiles(printDir, "XML_5322_*.txt").OrderBy(Function(f) f).ToArray(), {})
+        Dim before = jobs().Length
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Welfare, Sub(main)
+                       List(main, "R1CBC1")
+                       Ui.OnShown("NEAG57", Sub(f)
+                           Fill(f, "NEAG57_cboTeiSeiYMDGG=5:令和", "NEAG57_cboTeiSeiYMDYY=06", "NEAG57_cboTeiSeiYMDMM=07",
+                                "NEAG57_cboTeiSeiYMDDD=01", "NEAG57_txtHiHKNNo=H000000022", "NEAG57_txtKiSaiHKNNo=131011", "NEAG57_cboIDoYMDGG=5:令和",
+                                "NEAG57_cboIDoYMDYY=06", "NEAG57_cboIDoYMDMM=06", "NEAG57_cboIDoYMDDD=01", "NEAG57_txtHiHKNKaNa=ﾃｽﾄ ｼﾞﾛｳ",
+                                "NEAG57_cboBirthdayGG=3:昭和", "NEAG57_cboBirthdayYY=22", "NEAG57_cboBirthdayMM=02", "NEAG57_cboBirthdayDD=03",
+                                "NEAG57_cboSex=1:男")
+                           Ui.Click(f, "NEAG57_cmdExec")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       MainScreenJobTests.CsvSakusei(main, "R1CBC1")
+                       MainScreenJobTests.Press(main, "R1CBC2C1", 0, "_tbToolbar_Button3")
+                       File.Move(layout, layout & ".off")
+                       Try
+                           MainScreenJobTests.Press(main, "R1CBC2C1", 0, "_tbToolbar_Button3")
+                       Finally
+                           File.Move(layout & ".off", layout)
+                       End Try
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal(before + 1, jobs().Length)
+        Assert.Equal({",""H1""," & Today.ToString("yyyy/MM/dd"),
+                      ",""H2"",""0000131029"",""131011"",""H000000022"",2024/06/01,",
+                      ",""H3"","""","""",2024/07/01,""2"",""修正"",",
+                      ",""T1"",""ﾃｽﾄ ｼﾞﾛｳ"",1947/02/03,""1"",""男"","}, File.ReadAllLines(jobs().Last()).Skip(4).Take(4))
+        Assert.StartsWith("印刷エンジンでエラーが発生しました。", Ui.Messages.Last(Function(m) m.Text.Contains("XML_5322.xml")).Text)
     End Sub
 End Class
