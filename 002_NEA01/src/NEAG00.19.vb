@@ -215,6 +215,8 @@ tbToolbar_ButtonClick_Err:
                 Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile54_Create(lngErrCode, strErrMsg, strClass, strCreDate), NEA_MSG_SSCSVPRINTFILE9_CERATE_ERR, strXML_54, strCSV_54, NEA_MSG_SS_PRINT9_ERR)
             Case "R1CA"
                 Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile56_Create(lngErrCode, strErrMsg, strClass, strCreDate), NEA_MSG_IDOCSVPRINTFILE_CERATE_ERR, strXML_56, strCSV_56, NEA_MSG_SS_PRINTIDO_ERR)
+            Case "R1CB"
+                Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile57_Create(lngErrCode, strErrMsg, strClass, strCreDate), NEA_MSG_TSICSVPRINTFILE_CERATE_ERR, strXML_57, strCSV_57, NEA_MSG_SS_PRINTTS_ERR)
             Case "R1CC"
                 Select Case strRecKbn
                     Case "1" : Call NEAG00_Print_Exec(NEAG00_SSPrintCsvFile60_Create(lngErrCode, strErrMsg, strClass, strRecKbn, strCreDate), NEA_MSG_GENIDO1_CSVPRINTFILE_CERATE_ERR, strXML_5K11, strCSV_5K11, NEA_MSG_SS_PRINTGENIDO1_ERR)
