@@ -5,14 +5,29 @@ Public Class SougouTests
         New String() {"1310100011", "131011", "0000000001", Nothing, "5:令和06年04月", "@arrNumber:0", "@arrSaisin:0"},
         New String() {"1310100029", "131011", "0000000002", Nothing, "5:令和06年05月", "@arrNumber:1", "@arrSaisin:1"}}
     Shared ReadOnly Row52 As String()() = {
-        New String() {"5:令和06年04月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100"},
-        New String() {"5:令和06年05月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "5:令和07年03月", "訪問型独自", "200"}}
+        New String() {"5:令和06年04月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100", "@arrSougojgstty:0"},
+        New String() {"5:令和06年05月01日", "@arrIdokbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "5:令和07年03月", "訪問型独自", "200", "@arrSougojgstty:1"}}
     Shared ReadOnly Row53 As String()() = {
-        New String() {"5:令和06年04月01日", "5:令和06年04月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100"},
-        New String() {"5:令和06年05月01日", "5:令和06年05月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "", "", "200"}}
+        New String() {"5:令和06年04月01日", "5:令和06年04月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100", "@arrSougojgstty:0"},
+        New String() {"5:令和06年05月01日", "5:令和06年05月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "", "", "200", "@arrSougojgstty:1"}}
 
-    ' New slip of two rows, then データ修正 on it changes row 2's column col.
-    Shared Sub NewThenEdit(node As String, form As String, rows As String()(), col As Integer, value As String)
+    ' The CSV作成 files of Row52 / Row53 after NewThenEdit changed row 2's サービス項目コード to 3333.
+    Shared ReadOnly Csv52 As String() = {
+        "1,1,0,2,""5H1"",00,""131011"",""0000000000"",00,""1"",202405,0",
+        "2,2,""5H11"",20240401,1,01,131011,""A1"",""1111"",202404,,"""",100,01,,,,,,,,,,,,,,,,,",
+        "2,3,""5H11"",20240501,1,01,131011,""A2"",""3333"",202405,202503,""訪問型独自"",200,02,,,,,,,,,,,,,,,,,",
+        "3,4"}
+    Shared ReadOnly Csv53 As String() = {
+        "1,1,0,2,""5H2"",00,""131011"",""0000000000"",00,""1"",202405,0",
+        "2,2,""5H21"",20240401,,20240402,2,131011,""A1"",""1111"",202404,,"""",100,01,,,,,,,,,,,,,,,,,",
+        "2,3,""5H21"",20240501,,20240502,2,131011,""A2"",""3333"",202405,,"""",200,02,,,,,,,,,,,,,,,,,",
+        "3,4"}
+
+    ' New slip of two rows, then データ修正 on it shows row 2 as entered and changes its column col;
+    ' with csv, CSV作成 then writes the entry into that file as lines.
+    Shared Sub NewThenEdit(node As String, form As String, rows As String()(), col As Integer, value As String,
+                           Optional csv As String = Nothing, Optional lines As String() = Nothing)
+        Dim entered As String() = Nothing, shown As String() = Nothing
         Slip.OnMain(Sub(main)
                         Ui.OnShown(form, Sub(f)
                                              Slip.FillTwo(f, rows(0), rows(1))
@@ -21,13 +36,22 @@ Public Class SougouTests
                         Slip.NewEntry(main, node)
                         Assert.Equal(1, Slip.ListCount(main))
                         Ui.OnShown(form, Sub(f)
-                                             Assert.Equal(Slip.Item(f, rows(1)(col)), Slip.Sheet(f).Cells(1, col).Text)
+                                             entered = rows(1).Select(Function(v) If(v Is Nothing, Nothing, Slip.Item(f, v))).ToArray()
+                                             shown = rows(1).Select(Function(v, c) If(v Is Nothing, Nothing, Slip.Sheet(f).Cells(1, c).Text)).ToArray()
                                              Slip.Sheet(f).Cells(1, col).Text = value
                                              Slip.Exec(f)
                                          End Sub)
                         Slip.Edit(main, 0)
                         Assert.Equal(1, Slip.ListCount(main))
+                        If csv Is Nothing Then Return
+                        csv = IO.Path.Combine(MainScreenJobTests.CsvFolder("g_strInCsvFolder"), csv)
+                        IO.File.Delete(csv)
+                        MainScreenJobTests.CsvSakusei(main, node)
                     End Sub)
+        Assert.Equal(entered, shown)
+        If csv Is Nothing Then Return
+        Assert.Equal({"CSV作成処理が正常終了しました。"}, Ui.Messages.Select(Function(m) m.Text))
+        Assert.Equal(lines, IO.File.ReadAllLines(csv))
     End Sub
 
     <Fact>
@@ -40,17 +64,15 @@ Public Class SougouTests
 
     <Fact>
     Public Sub Neag52_SavesNewNoticeAndEditReplacesIt()
-        Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "3333"))
-        Assert.Empty(Ui.Messages)
-        Assert.Equal("1111,3333", Nea.Sql("N_EntryDB", "SELECT group_concat(N9006_SVCEKOCD) FROM (SELECT N9006_SVCEKOCD FROM N9006_SGSARVIDOTBL WHERE N9006_TRANSKBN='0' ORDER BY N9006_RECSEQ)"))
+        Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "3333", "SJSCIDO.csv", Csv52))
+        Assert.Equal("01,02", Keys("N9006_SGSARVIDOTBL", "N9006_SANTEITANICD", "1"))
         Assert.Equal("20240501|A2|202405|202503|200|訪問型独自", Nea.Sql("N_EntryDB", "SELECT N9006_IDOYMD||'|'||N9006_SVCESRCD||'|'||N9006_TEKIYOUSTRYM||'|'||N9006_TEKIYOUENDYM||'|'||N9006_TANNISU||'|'||N9006_SVCENM FROM N9006_SGSARVIDOTBL WHERE N9006_RECSEQ='0002'"))
     End Sub
 
     <Fact>
     Public Sub Neag53_SavesNewNoticeAndEditReplacesIt()
-        Ui.Run(Sub() NewThenEdit("R1C8C1", "NEAG53", Row53, 5, "3333"))
-        Assert.Empty(Ui.Messages)
-        Assert.Equal("1111,3333", Nea.Sql("N_EntryDB", "SELECT group_concat(N9008_SVCEKOCD) FROM (SELECT N9008_SVCEKOCD FROM N9008_SGSARVTSTBL WHERE N9008_TRANSKBN='0' ORDER BY N9008_RECSEQ)"))
+        Ui.Run(Sub() NewThenEdit("R1C8C1", "NEAG53", Row53, 5, "3333", "SJSCTEI.csv", Csv53))
+        Assert.Equal("01,02", Keys("N9008_SGSARVTSTBL", "N9008_SANTEITANICD", "1"))
         Assert.Equal("20240501|20240502|A2|200", Nea.Sql("N_EntryDB", "SELECT N9008_IDOYMD||'|'||N9008_TEISEIYMD||'|'||N9008_SVCESRCD||'|'||N9008_TANNISU FROM N9008_SGSARVTSTBL WHERE N9008_RECSEQ='0002'"))
     End Sub
 
