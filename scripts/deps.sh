@@ -2,7 +2,7 @@
 # scripts/deps.sh: installs the Debian packages the build, the stand-ins and the tests need, when missing.
 set -euo pipefail
 SUDO=""; [ "$(id -u)" -eq 0 ] || SUDO=sudo
-PACKAGES="unixodbc unixodbc-dev libsqliteodbc sqlite3 gcc make mono-complete xvfb xauth fonts-ipafont locales"
+PACKAGES="unixodbc unixodbc-dev libsqliteodbc sqlite3 gcc make mono-complete xvfb xauth xdotool fonts-ipafont locales"
 missing=""
 for p in $PACKAGES; do
     dpkg -s "$p" > /dev/null 2>&1 || missing="$missing $p"

@@ -374,6 +374,12 @@ Namespace FarPoint.Win.Spread
             Return MyBase.IsInputKey(keyData)
         End Function
 
+        ' Characters typed on the grid are the active cell's, not the buttons' mnemonics
+        ' (Alt+letter comes as a system character and still reaches them).
+        Protected Overrides Function IsInputChar(charCode As Char) As Boolean
+            Return Not Char.IsControl(charCode) OrElse MyBase.IsInputChar(charCode)
+        End Function
+
         ' Runs the key maps; WinForms calls it for keys typed in the grid and in its editors.
         Protected Overrides Function ProcessCmdKey(ByRef msg As Message, keyData As Keys) As Boolean
             Dim sh = ActiveSheet

@@ -11,7 +11,7 @@ Public Class SougouTests
         New String() {"5:令和06年04月01日", "5:令和06年04月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100"},
         New String() {"5:令和06年05月01日", "5:令和06年05月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "", "", "200"}}
 
-    ' New slip of two rows, then データ修正 on it changes row 2's column col.
+    ' New slip of two rows, then データ修正 on it: value typed into row 2's column col, saved with Alt+G (実行(&G)).
     Shared Sub NewThenEdit(node As String, form As String, rows As String()(), col As Integer, value As String)
         Slip.OnMain(Sub(main)
                         Ui.OnShown(form, Sub(f)
@@ -22,8 +22,9 @@ Public Class SougouTests
                         Assert.Equal(1, Slip.ListCount(main))
                         Ui.OnShown(form, Sub(f)
                                              Assert.Equal(Slip.Item(f, rows(1)(col)), Slip.Sheet(f).Cells(1, col).Text)
-                                             Slip.Sheet(f).Cells(1, col).Text = value
-                                             Slip.Exec(f)
+                                             Slip.Sheet(f).SetActiveCell(1, col)
+                                             Ui.Ctl(f, form & "_vaSp").Focus()
+                                             Ui.Keys(f, String.Join(" ", value.Select(Function(c) c.ToString())) & " alt+g")
                                          End Sub)
                         Slip.Edit(main, 0)
                         Assert.Equal(1, Slip.ListCount(main))
@@ -38,11 +39,12 @@ Public Class SougouTests
         Assert.Equal("202405|31|02", Nea.Sql("N_EntryDB", "SELECT N9007_SVCETEIKYOYM||'|'||N9007_KAGOYOSIKINO||'|'||N9007_KAGORIYUCD FROM N9007_SGKAGOTBL WHERE N9007_RECSEQ='0002'"))
     End Sub
 
+    ' Issue 12: the K of K001 typed on the selected cell goes into it, not to 行削除(&K).
     <Fact>
     Public Sub Neag52_SavesNewNoticeAndEditReplacesIt()
-        Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "3333"))
+        Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "K001"))
         Assert.Empty(Ui.Messages)
-        Assert.Equal("1111,3333", Nea.Sql("N_EntryDB", "SELECT group_concat(N9006_SVCEKOCD) FROM (SELECT N9006_SVCEKOCD FROM N9006_SGSARVIDOTBL WHERE N9006_TRANSKBN='0' ORDER BY N9006_RECSEQ)"))
+        Assert.Equal("1111,K001", Nea.Sql("N_EntryDB", "SELECT group_concat(N9006_SVCEKOCD) FROM (SELECT N9006_SVCEKOCD FROM N9006_SGSARVIDOTBL WHERE N9006_TRANSKBN='0' ORDER BY N9006_RECSEQ)"))
         Assert.Equal("20240501|A2|202405|202503|200|訪問型独自", Nea.Sql("N_EntryDB", "SELECT N9006_IDOYMD||'|'||N9006_SVCESRCD||'|'||N9006_TEKIYOUSTRYM||'|'||N9006_TEKIYOUENDYM||'|'||N9006_TANNISU||'|'||N9006_SVCENM FROM N9006_SGSARVIDOTBL WHERE N9006_RECSEQ='0002'"))
     End Sub
 

@@ -15,6 +15,7 @@
 ' - A Run fails with the messages and open forms named when it takes longer than its timeout
 '   (a form left open with no handler, a message box that is not a MessageBoxForm...); the forms are then
 '   hidden and message boxes answered until the action returns, so that later tests can run.
+' - Ui.Keys(f, "K 0 alt+g") types real keys (xdotool) on a shown form; they are handled after the handler returns.
 ' - Ui.Value(obj, "name") / Ui.SetValue(obj, "name", v) read and write a field or property, public or
 '   not (designer controls are Friend WithEvents); Ui.Ctl(form, "name") finds a control by Name.
 ' - Code that ends the process (VB End) runs in a child process: Ui.Child("Class.Method", env) starts
@@ -98,6 +99,12 @@ Public NotInheritable Class Ui
         Else
             DirectCast(c, IButtonControl).PerformClick()
         End If
+    End Sub
+
+    ''' <summary>Types keys (xdotool key names: "K 0 alt+g") on form f as a user does: real X key events, handled
+    ''' by f's own modal loop once the caller returns to it (Application.DoEvents would skip the mnemonics).</summary>
+    Public Shared Sub Keys(f As Form, keys As String)
+        Process.Start(New ProcessStartInfo("xdotool", "windowfocus --sync " & f.Handle.ToInt64() & " key --delay 30 " & keys) With {.UseShellExecute = False}).Dispose()
     End Sub
 
     Public Shared Function Ctl(f As Control, name As String) As Control
