@@ -11,11 +11,11 @@ Public Class SougouTests
         New String() {"5:令和06年04月01日", "5:令和06年04月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:0", "1111", "5:令和06年04月", "", "", "100", "@arrSougojgstty:0"},
         New String() {"5:令和06年05月01日", "5:令和06年05月02日", "@arrTeiseikbn:0", "131011", "@arrSvcesr:1", "2222", "5:令和06年05月", "", "", "200", "@arrSougojgstty:1"}}
 
-    ' The CSV作成 files of Row52 / Row53 after NewThenEdit changed row 2's サービス項目コード to 3333.
+    ' The CSV作成 files of Row52 / Row53 after NewThenEdit changed row 2's サービス項目コード to K001 (3333 in NEAG53).
     Shared ReadOnly Csv52 As String() = {
         "1,1,0,2,""5H1"",00,""131011"",""0000000000"",00,""1"",202405,0",
         "2,2,""5H11"",20240401,1,01,131011,""A1"",""1111"",202404,,"""",100,01,,,,,,,,,,,,,,,,,",
-        "2,3,""5H11"",20240501,1,01,131011,""A2"",""3333"",202405,202503,""訪問型独自"",200,02,,,,,,,,,,,,,,,,,",
+        "2,3,""5H11"",20240501,1,01,131011,""A2"",""K001"",202405,202503,""訪問型独自"",200,02,,,,,,,,,,,,,,,,,",
         "3,4"}
     Shared ReadOnly Csv53 As String() = {
         "1,1,0,2,""5H2"",00,""131011"",""0000000000"",00,""1"",202405,0",
@@ -23,8 +23,8 @@ Public Class SougouTests
         "2,3,""5H21"",20240501,,20240502,2,131011,""A2"",""3333"",202405,,"""",200,02,,,,,,,,,,,,,,,,,",
         "3,4"}
 
-    ' New slip of two rows, then データ修正 on it shows row 2 as entered and changes its column col;
-    ' with csv, CSV作成 then writes the entry into that file as lines.
+    ' New slip of two rows, then データ修正 on it shows row 2 as entered, and value typed into row 2's column col
+    ' is saved with Alt+G (実行(&G)); with csv, CSV作成 then writes the entry into that file as lines.
     Shared Sub NewThenEdit(node As String, form As String, rows As String()(), col As Integer, value As String,
                            Optional csv As String = Nothing, Optional lines As String() = Nothing)
         Dim entered As String() = Nothing, shown As String() = Nothing
@@ -38,8 +38,9 @@ Public Class SougouTests
                         Ui.OnShown(form, Sub(f)
                                              entered = rows(1).Select(Function(v) If(v Is Nothing, Nothing, Slip.Item(f, v))).ToArray()
                                              shown = rows(1).Select(Function(v, c) If(v Is Nothing, Nothing, Slip.Sheet(f).Cells(1, c).Text)).ToArray()
-                                             Slip.Sheet(f).Cells(1, col).Text = value
-                                             Slip.Exec(f)
+                                             Slip.Sheet(f).SetActiveCell(1, col)
+                                             Ui.Ctl(f, form & "_vaSp").Focus()
+                                             Ui.Keys(f, String.Join(" ", value.Select(Function(c) c.ToString())) & " alt+g")
                                          End Sub)
                         Slip.Edit(main, 0)
                         Assert.Equal(1, Slip.ListCount(main))
@@ -62,9 +63,10 @@ Public Class SougouTests
         Assert.Equal("202405|31|02", Nea.Sql("N_EntryDB", "SELECT N9007_SVCETEIKYOYM||'|'||N9007_KAGOYOSIKINO||'|'||N9007_KAGORIYUCD FROM N9007_SGKAGOTBL WHERE N9007_RECSEQ='0002'"))
     End Sub
 
+    ' Issue 12: the K of K001 typed on the selected cell goes into it, not to 行削除(&K).
     <Fact>
     Public Sub Neag52_SavesNewNoticeAndEditReplacesIt()
-        Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "3333", "SJSCIDO.csv", Csv52))
+        Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "K001", "SJSCIDO.csv", Csv52))
         Assert.Equal("01,02", Keys("N9006_SGSARVIDOTBL", "N9006_SANTEITANICD", "1"))
         Assert.Equal("20240501|A2|202405|202503|200|訪問型独自", Nea.Sql("N_EntryDB", "SELECT N9006_IDOYMD||'|'||N9006_SVCESRCD||'|'||N9006_TEKIYOUSTRYM||'|'||N9006_TEKIYOUENDYM||'|'||N9006_TANNISU||'|'||N9006_SVCENM FROM N9006_SGSARVIDOTBL WHERE N9006_RECSEQ='0002'"))
     End Sub
