@@ -5,6 +5,14 @@ Public NotInheritable Class Slip
         Return DirectCast(Ui.Value(f, f.Name & "_vaSp"), FarPoint.Win.Spread.FpSpread).Sheets(0)
     End Function
 
+    ''' <summary>The middle of a shown cell, in the grid's coordinates (the grid stand-in's own cell bounds).</summary>
+    Public Shared Function CellPoint(f As Form, row As Integer, col As Integer) As Drawing.Point
+        Dim grid = Ui.Value(f, f.Name & "_vaSp")
+        Dim r = DirectCast(grid.GetType().GetMethod("CellBounds", Reflection.BindingFlags.NonPublic Or Reflection.BindingFlags.Instance).
+                           Invoke(grid, {row, col}), Drawing.Rectangle)
+        Return New Drawing.Point(r.X + r.Width \ 2, r.Y + r.Height \ 2)
+    End Function
+
     Public Shared Function Item(f As Form, value As String) As String
         If Not value.StartsWith("@") Then Return value
         Dim p = value.Substring(1).Split(":"c)

@@ -24,7 +24,7 @@ Public Class SougouTests
         "3,4"}
 
     ' New slip of two rows, then データ修正 on it shows row 2 as entered, and value typed into row 2's column col
-    ' is saved with Alt+G (実行(&G)); with csv, CSV作成 then writes the entry into that file as lines.
+    ' (clicked first) is saved with Alt+G (実行(&G)); with csv, CSV作成 then writes the entry into that file as lines.
     Shared Sub NewThenEdit(node As String, form As String, rows As String()(), col As Integer, value As String,
                            Optional csv As String = Nothing, Optional lines As String() = Nothing)
         Dim entered As String() = Nothing, shown As String() = Nothing
@@ -38,9 +38,7 @@ Public Class SougouTests
                         Ui.OnShown(form, Sub(f)
                                              entered = rows(1).Select(Function(v) If(v Is Nothing, Nothing, Slip.Item(f, v))).ToArray()
                                              shown = rows(1).Select(Function(v, c) If(v Is Nothing, Nothing, Slip.Sheet(f).Cells(1, c).Text)).ToArray()
-                                             Slip.Sheet(f).SetActiveCell(1, col)
-                                             Ui.Ctl(f, form & "_vaSp").Focus()
-                                             Ui.Keys(f, String.Join(" ", value.Select(Function(c) c.ToString())) & " alt+g")
+                                             Ui.Keys(Ui.Ctl(f, form & "_vaSp"), Slip.CellPoint(f, 1, col), String.Join(" ", value.Select(Function(c) c.ToString())) & " alt+g")
                                          End Sub)
                         Slip.Edit(main, 0)
                         Assert.Equal(1, Slip.ListCount(main))

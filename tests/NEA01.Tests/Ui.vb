@@ -15,7 +15,8 @@
 ' - A Run fails with the messages and open forms named when it takes longer than its timeout
 '   (a form left open with no handler, a message box that is not a MessageBoxForm...); the forms are then
 '   hidden and message boxes answered until the action returns, so that later tests can run.
-' - Ui.Keys(f, "K 0 alt+g") types real keys (xdotool) on a shown form; they are handled after the handler returns.
+' - Ui.Keys(c, p, "K 0 alt+g") clicks control c at p and types real keys (xdotool) on a shown form; they are
+'   handled after the handler returns.
 ' - Ui.Value(obj, "name") / Ui.SetValue(obj, "name", v) read and write a field or property, public or
 '   not (designer controls are Friend WithEvents); Ui.Ctl(form, "name") finds a control by Name.
 ' - Code that ends the process (VB End) runs in a child process: Ui.Child("Class.Method", env) starts
@@ -46,6 +47,7 @@ Public NotInheritable Class Ui
     Private Shared UiThread As Thread
     Private Shared Rescue As Boolean
     Private Shared Dead As String
+    Private Shared Current As ManualResetEventSlim
     Private Shared WithEvents Poll As System.Windows.Forms.Timer
 
     ''' <summary>Runs action on the UI thread and waits; rethrows what it throws.</summary>
@@ -54,8 +56,9 @@ Public NotInheritable Class Ui
         Start()
         Dim failure As Exception = Nothing
         Dim done As New ManualResetEventSlim(False)
+        Current = done
         Work.Add(Sub()
-                     Messages.Clear() : Answers.Clear() : Handlers.Clear() : Seen.Clear()
+                     Messages.Clear() : Answers.Clear() : Handlers.Clear() : Seen.Clear() : Rescue = False
                      Try
                          action()
                      Catch ex As Exception
@@ -70,7 +73,6 @@ Public NotInheritable Class Ui
             ' Rescue: the poll hides every form and answers every message box until the action returns.
             Rescue = True
             Dim freed = done.Wait(30000)
-            Rescue = False
             If Not freed Then Dead = stuck
             Throw New TimeoutException(stuck & If(freed, "", " (the UI thread stays stuck: later tests fail at once)"))
         End If
@@ -101,10 +103,13 @@ Public NotInheritable Class Ui
         End If
     End Sub
 
-    ''' <summary>Types keys (xdotool key names: "K 0 alt+g") on form f as a user does: real X key events, handled
-    ''' by f's own modal loop once the caller returns to it (Application.DoEvents would skip the mnemonics).</summary>
-    Public Shared Sub Keys(f As Form, keys As String)
-        Process.Start(New ProcessStartInfo("xdotool", "windowfocus --sync " & f.Handle.ToInt64() & " key --delay 30 " & keys) With {.UseShellExecute = False}).Dispose()
+    ''' <summary>Clicks control c at point p (c's coordinates) with the pointer, then types keys (xdotool key names:
+    ''' "K 0 alt+g"), as a user does: real X events, handled in their order by the form's own modal loop once the
+    ''' caller returns to it (Application.DoEvents would skip the mnemonics). The click gives c the focus.</summary>
+    Public Shared Sub Keys(c As Control, p As Drawing.Point, keys As String)
+        Dim s = c.PointToScreen(p)
+        Process.Start(New ProcessStartInfo("xdotool", "windowfocus --sync " & c.FindForm().Handle.ToInt64() & " mousemove --sync " &
+                                           s.X & " " & s.Y & " click 1 key --delay 30 " & keys) With {.UseShellExecute = False}).Dispose()
     End Sub
 
     Public Shared Function Ctl(f As Control, name As String) As Control
@@ -212,6 +217,13 @@ Public NotInheritable Class Ui
                                       a()
                                   Next
                               End Sub)
+        ' xunit's unload of the test domain at the end waits for the UI thread: one stuck for good would keep the
+        ' process alive, so it ends here, its failures already reported.
+        AddHandler AppDomain.CurrentDomain.DomainUnload, Sub()
+                                                             If Dead Is Nothing OrElse Current.Wait(10000) Then Return
+                                                             Console.WriteLine("NEA01.Tests: the process ends, the UI thread stuck since: " & Dead)
+                                                             Environment.Exit(1)
+                                                         End Sub
         UiThread.IsBackground = True
         UiThread.SetApartmentState(ApartmentState.STA)
         UiThread.Start()
@@ -240,13 +252,14 @@ Public NotInheritable Class Ui
     ' Runs in the modal loops of ShowDialog and MsgBox.
     Private Shared Sub Poll_Tick(sender As Object, e As EventArgs) Handles Poll.Tick
         For Each f In Application.OpenForms.Cast(Of Form)().ToArray()
-            If Seen.Contains(f) OrElse Not f.Visible OrElse f.IsDisposed Then Continue For
+            If Not f.Visible OrElse f.IsDisposed Then Continue For
             Dim isMessage = f.GetType().FullName = "System.Windows.Forms.MessageBox+MessageBoxForm"
             If Rescue Then
                 Answers.Clear()
-                ' Hiding a modal form ends its ShowDialog (under Mono, Dispose would not).
+                ' Hiding a modal form ends its ShowDialog (under Mono, Dispose would not); forms whose handler ran too.
                 If Not isMessage Then f.Hide() : Continue For
             End If
+            If Seen.Contains(f) Then Continue For
             If isMessage Then
                 Seen.Add(f)
                 Dim m As New Msg With {.Caption = f.Text, .Text = CStr(Value(f, "msgbox_text"))}
