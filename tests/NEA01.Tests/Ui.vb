@@ -105,10 +105,12 @@ Public NotInheritable Class Ui
 
     ''' <summary>Clicks control c at point p (c's coordinates) with the pointer, then types keys (xdotool key names:
     ''' "K 0 alt+g"), as a user does: real X events, handled in their order by the form's own modal loop once the
-    ''' caller returns to it (Application.DoEvents would skip the mnemonics). The click gives c the focus.</summary>
+    ''' caller returns to it (Application.DoEvents would skip the mnemonics). The click gives c the focus. An Alt
+    ''' press and release comes first: Mono keeps Alt down when the release of an earlier Alt+letter reached a form
+    ''' that the letter had closed, and then takes each key typed as Alt+key (a mnemonic).</summary>
     Public Shared Sub Keys(c As Control, p As Drawing.Point, keys As String)
         Dim s = c.PointToScreen(p)
-        Process.Start(New ProcessStartInfo("xdotool", "windowfocus --sync " & c.FindForm().Handle.ToInt64() & " mousemove --sync " &
+        Process.Start(New ProcessStartInfo("xdotool", "windowfocus --sync " & c.FindForm().Handle.ToInt64() & " key alt mousemove --sync " &
                                            s.X & " " & s.Y & " click 1 key --delay 30 " & keys) With {.UseShellExecute = False}).Dispose()
     End Sub
 
