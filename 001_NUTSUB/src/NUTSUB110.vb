@@ -546,11 +546,13 @@ Module NUTSUB110
     End Sub
 
     ''' <summary>
-    ''' lngEndStatus is not read here. End is reached only if logging raises an error.
+    ''' lngEndStatus becomes the process exit code. End is reached only if logging raises an error.
     ''' </summary>
     Private Sub AP_end(ByVal strMsg As String, ByVal lngEndStatus As Integer)
 
         On Error GoTo AP_end_Err
+
+        Environment.ExitCode = lngEndStatus
 
         'エラー用ログ出力
         WriteErrLog(strMsg)

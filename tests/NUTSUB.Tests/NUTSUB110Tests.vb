@@ -42,7 +42,7 @@ Public Class NUTSUB110Tests
         Dim before As String = Schema(dir)
         Dim noDsn As String = Path.Combine(dir, "no-dsn")
         Directory.CreateDirectory(noDsn)
-        Run(dir, noDsn)
+        Run(dir, noDsn, 1)
 
         Assert.Equal(before, Schema(dir))
         Assert.Equal(DsnError, File.ReadAllText(LogPath(dir)).TrimEnd())
@@ -53,7 +53,7 @@ Public Class NUTSUB110Tests
         Dim dir As String = NewSetup()
         Sqlite(dir, "DROP TABLE N9008_SGSARVTSTBL")
         Dim before As String = Schema(dir)
-        Run(dir, dir)
+        Run(dir, dir, 1)
 
         Assert.Equal(before, Schema(dir))
         Assert.StartsWith("異常終了：", File.ReadAllText(LogPath(dir)))
@@ -86,10 +86,11 @@ Public Class NUTSUB110Tests
         Return Path.Combine(dir, "NUTSUB110\Err.log")
     End Function
 
-    Private Shared Sub Run(ByVal dir As String, ByVal odbcDir As String)
+    ' exitCode: what the tool must end with (1 after a failed upgrade).
+    Private Shared Sub Run(ByVal dir As String, ByVal odbcDir As String, Optional ByVal exitCode As Integer = 0)
         Dim env As New Dictionary(Of String, String) From {
             {"ODBCSYSINI", odbcDir}, {"ODBCINI", Path.Combine(odbcDir, "odbc.ini")}}
-        Exec("flock", {Path.Combine(Root, "out", ".tools.lock"), Path.Combine(dir, "NUTSUB110", "NUTSUB110")}, dir, env, True)
+        Exec("flock", {Path.Combine(Root, "out", ".tools.lock"), Path.Combine(dir, "NUTSUB110", "NUTSUB110")}, dir, env, True, exitCode)
     End Sub
 
     ' Each column as "name type", in table order, whose name is LIKE the pattern.
@@ -105,7 +106,7 @@ Public Class NUTSUB110Tests
         Return Exec("sqlite3", {Path.Combine(dir, "N_EntryDB.mdb"), sql}, dir, Nothing, True)
     End Function
 
-    Private Shared Function Exec(ByVal file As String, ByVal args As String(), ByVal cwd As String, ByVal env As Dictionary(Of String, String), ByVal check As Boolean) As String
+    Private Shared Function Exec(ByVal file As String, ByVal args As String(), ByVal cwd As String, ByVal env As Dictionary(Of String, String), ByVal check As Boolean, Optional ByVal exitCode As Integer = 0) As String
         Dim psi As New ProcessStartInfo(file) With {.WorkingDirectory = cwd, .RedirectStandardOutput = True, .RedirectStandardError = True}
         For Each a As String In args
             psi.ArgumentList.Add(a)
@@ -119,7 +120,7 @@ Public Class NUTSUB110Tests
             Dim err = p.StandardError.ReadToEndAsync()
             Dim out As String = p.StandardOutput.ReadToEnd()
             Assert.True(p.WaitForExit(120000), file & " did not end")
-            If check Then Assert.True(p.ExitCode = 0, file & " exit " & p.ExitCode & ": " & err.Result)
+            If check Then Assert.True(p.ExitCode = exitCode, file & " exit " & p.ExitCode & ": " & err.Result)
             Return out.Replace(vbCrLf, vbLf) & err.Result
         End Using
     End Function
