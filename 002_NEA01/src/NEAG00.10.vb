@@ -53,7 +53,7 @@ Partial Friend Class NEAG00
 		Dim lngFF As Integer
 		Dim lngRecCnt As Integer
 
-		Dim dtTenkiYMD As Date
+		Dim dtTenkiYMD As String
 		Dim i As Integer
 		
 		' The For loop reassigns this counter, so this reset only matters if an error occurs
@@ -114,7 +114,7 @@ Partial Friend Class NEAG00
 		
 		
 		'日付をシステム縦目システムにあわせて変換
-		dtTenkiYMD = FormatDate(Today, "yyyy/MM/dd ")
+		dtTenkiYMD = FormatDate(Today, "yyyy/MM/dd")
 
         ' This loop and the MoveNext at the end must stay in step. For example, 3 records give 3 ×
         ' 23 = 69 lines, plus the trailing blank line = 70.
@@ -376,7 +376,10 @@ NEAG00_SSPrintCsvFile04_Create_Err:
 		lngErrCode = Err.Number
 		strErrMsg = Err.Description
 		
-		' On this path the record set and file number opened above are not closed here.
+		' On this path the record set and file number opened above are closed here.
+		On Error Resume Next
+		If lngFF <> 0 Then FileClose(lngFF)
+		If Not objADORSSAKU Is Nothing Then objADORSSAKU.Close()
 		NEAG00_SSPrintCsvFile04_Create = False
 	End Function
 End Class
