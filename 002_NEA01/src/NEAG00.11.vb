@@ -116,6 +116,7 @@ Partial Friend Class NEAG00
 		Loop
 
 		FileClose(intFileNo) ' CSVファイルクローズ
+		intFileNo = 0
 
 		objDyn.Close() '//ｱｸｾｽｸｴﾘ用ﾚｺｰﾄﾞｾｯﾄｸﾛｰｽﾞ
 
@@ -127,6 +128,9 @@ exit_function_handler:
 
 		lngErrCode = Err.Number
 		strErrMsg = Err.Description
+
+		If intFileNo <> 0 Then FileClose(intFileNo)
+		If objDyn IsNot Nothing AndAlso objDyn.State <> ObjectStateEnum.adStateClosed Then objDyn.Close()
 
 		NEAG00_SSPrintCsvFile11_Create = False
 
