@@ -232,6 +232,9 @@ NEAG00_SSPrintCsvFile52_Create_ERR:
 
         ' The file is closed here so a failure partway through does not leave the handle open.
         FileClose(intFileNo)
+        If (rsPrintData52.State And ObjectStateEnum.adStateOpen) <> 0 Then
+            rsPrintData52.Close()
+        End If
 
         NEAG00_SSPrintCsvFile52_Create = False
 
