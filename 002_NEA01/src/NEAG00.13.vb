@@ -146,6 +146,9 @@ L0:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
         FileClose(intFileNo)
+        If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+            rs.Close()
+        End If
         NEAG00_SSPrintCsvFile53_Create = False
     End Function
 
