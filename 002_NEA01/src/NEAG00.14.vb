@@ -147,6 +147,10 @@ NEAG00_SSPrintCsvFile54_Create_Err:
 
         FileClose(lngFp)
 
+        If Not adoRs Is Nothing Then
+            If adoRs.State = ADODB.ObjectStateEnum.adStateOpen Then adoRs.Close()
+        End If
+
         NEAG00_SSPrintCsvFile54_Create = False
 
     End Function
