@@ -352,9 +352,9 @@ Partial Friend Class NEAG00
 ' The error path closes the file as well, so the file number is not left open after a failure
 ' partway through.
 NEAG00_SSPrintCsvFile64_Create_Err:
-        objADOBinding.Close()
         lngErrCode = Err.Number
         strErrMsg = Err.Description
+        If objADOBinding IsNot Nothing AndAlso objADOBinding.State <> ADODB.ObjectStateEnum.adStateClosed Then objADOBinding.Close()
 
         FileClose(intFileNum)
         '異常終了
