@@ -182,6 +182,7 @@ Partial Friend Class NEAG00
         Dim strSqlWk As String
         Dim datNow As Date
         Dim strNow As String
+        Dim blnCommitted As Boolean = False
 
 
         ' From here on, any runtime error jumps to the handler, which rolls back the transaction
@@ -461,6 +462,7 @@ Partial Friend Class NEAG00
 
         '成功した場合コミット
         g_objADOCn.CommitTrans()
+        blnCommitted = True
 
         '取込ファイルを削除
         If System.IO.File.Exists(g_strCsvReadFileName) Then
@@ -478,14 +480,19 @@ Partial Friend Class NEAG00
 
         Exit Function
 
-' The caller gets the VB error number and description. Rows inserted before the error are
-' discarded by the rollback.
+' The caller gets the VB error number and description. Rows inserted before an error that
+' comes ahead of the commit are discarded by the rollback; after the commit the import stands.
 NEAG00_ReadInCsv_Err:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
         NEAG00_ReadInCsv = False
         '失敗した場合ロールバック
-        g_objADOCn.RollbackTrans()
+        If Not blnCommitted Then
+            g_objADOCn.RollbackTrans()
+        Else
+            ' The rows are committed, so the import succeeded; only removing the file failed.
+            NEAG00_ReadInCsv = True
+        End If
 
 
         '砂時計を元に戻す
