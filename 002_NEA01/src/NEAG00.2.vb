@@ -7,21 +7,26 @@ Partial Friend Class NEAG00
     ''' <summary>
     ''' Runs on every activation, not only when a sub-screen closes. The g_strChange value decides
     ''' which list and tree branch to refresh. Every case follows the same order: reload the C1
-    ''' list, empty the C2 node, rebuild it from the "C2C" key, select C1, then clear g_strChange.
+    ''' list, empty the C2 node, rebuild it from the "C2C" key, then select C1.
     ''' </summary>
     Private Sub NEAG00_Activated(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles Me.Activated
         Dim intCnt As Integer
+        Dim strChange As String
 
         ' An empty value means nothing is pending, so focus changes alone do no work.
         If g_strChange = "" Then Exit Sub
 
+        ' Cleared before the refresh: a failure shows a message box, and closing it activates the
+        ' form again, which must not run the same failing refresh once more.
+        strChange = g_strChange
+        g_strChange = ""
+
         ' Only the last six characters pick the branch, so a value ending in "NEAG04" matches
-        ' whatever comes before it. A value shorter than six characters is compared whole. A value
-        ' that matches no case is never cleared, so it is checked again on every later activation.
-        Select Case VB.Right(g_strChange, 6)
+        ' whatever comes before it. A value shorter than six characters is compared whole.
+        Select Case VB.Right(strChange, 6)
             Case "NEAG04" '93.08.05 NEAG04 ｼｽﾃﾑ問合ｾ
-                ' If the list reload fails, the method exits silently and the tree is left
-                ' untouched. No message is shown on this path.
+                ' If the list reload fails, the method exits after NEAG00_List_View's own message
+                ' and the tree is left untouched.
                 If Not NEAG00_List_View("R1C5C1", "") Then
                     Exit Sub
                 End If
@@ -35,8 +40,7 @@ Partial Friend Class NEAG00
                     tvTreeView.Nodes.Find("R1C5C2", True)(0).FirstNode.Remove()
                 Next
                 ' The C2 node's children were cleared just above, so the rebuild starts from an
-                ' empty parent. If this step fails, the C2 node stays empty until a later
-                ' activation succeeds.
+                ' empty parent. If this step fails, the C2 node stays empty.
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1C5C2C") Then
                     ' Reports the failure with the code and reason held in the form fields. It
                     ' then exits before the selection changes.
@@ -49,9 +53,6 @@ Partial Friend Class NEAG00
                 ' Runs only after the rebuild succeeds. Find(...)(0) throws if the C1 key is
                 ' missing from the tree.
                 tvTreeView.SelectedNode = tvTreeView.Nodes.Find("R1C5C1", True)(0)  'ノードにフォーカスを設定
-                ' Cleared only after the list, the tree and the selection have all been refreshed.
-                ' Every failure path above exits with g_strChange still set, so the next
-                ' activation retries the same refresh.
                 g_strChange = ""
 
             Case "NEAG01" '94.01.17 NEAG01 特例貸付お知らせ
@@ -249,7 +250,7 @@ Partial Friend Class NEAG00
                 Next
 
                 ' The same rule applies here as in the other branches: on failure, the C2 node
-                ' stays empty and g_strChange stays set.
+                ' stays empty.
                 If Not NEAG00_TreeView_Send(lngErrCode, strErrMsg, "R1CDC2C") Then
                     MsgBox("ツリービューへの項目追加に失敗しました。" & vbCrLf & vbCrLf & _
                             " Code=" & lngErrCode & vbCrLf & _
