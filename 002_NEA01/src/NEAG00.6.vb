@@ -52,8 +52,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "入力日時", 240)
                 End With
 
+                If g_retNEAG01 IsNot Nothing AndAlso g_retNEAG01.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG01.Close()
                 g_retNEAG01 = New ADODB.Recordset
-                If g_retNEAG01.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG01.Close()
 
                 g_SQL = "SELECT N9001_SYORIYM,"
                 g_SQL = g_SQL & "N9001_SAKUSEIKBN,"
@@ -215,8 +215,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG01_S IsNot Nothing AndAlso g_retNEAG01_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG01_S.Close()
                 g_retNEAG01_S = New ADODB.Recordset
-                If g_retNEAG01_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG01_S.Close()
 
                 g_SQL = "SELECT N9001_SINSAYM,"
                 g_SQL = g_SQL & "N9001_TRANSDATE "
@@ -312,8 +312,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG02 IsNot Nothing AndAlso g_retNEAG02.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG02.Close()
                 g_retNEAG02 = New ADODB.Recordset
-                If g_retNEAG02.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG02.Close()
 
                 g_SQL = "SELECT N9003_CREDATE "
                 g_SQL = g_SQL & "FROM N9003_KAGOTBL WHERE N9003_TRANSKBN='0' "
@@ -471,8 +471,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG03 IsNot Nothing AndAlso g_retNEAG03.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG03.Close()
                 g_retNEAG03 = New ADODB.Recordset
-                If g_retNEAG03.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG03.Close()
 
                 g_SQL = "SELECT N9002_CREDATE "
                 g_SQL = g_SQL & "FROM N9002_SAISINTBL WHERE N9002_TRANSKBN='0' "
@@ -623,8 +623,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG11 IsNot Nothing AndAlso g_retNEAG11.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG11.Close()
                 g_retNEAG11 = New ADODB.Recordset
-                If g_retNEAG11.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG11.Close()
 
                 g_SQL = "SELECT N9005_CREDATE "
                 g_SQL = g_SQL & "FROM N9005_CMSARVTBL WHERE N9005_TRANSKBN='0' "
@@ -774,8 +774,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "入力日時", 240)
                 End With
 
+                If g_retNEAG04 IsNot Nothing AndAlso g_retNEAG04.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG04.Close()
                 g_retNEAG04 = New ADODB.Recordset
-                If g_retNEAG04.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG04.Close()
 
                 g_SQL = "SELECT N9004_TEISEIYMD,"
                 g_SQL = g_SQL & "N9004_TEISEIKBN,"
@@ -900,8 +900,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG04_S IsNot Nothing AndAlso g_retNEAG04_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG04_S.Close()
                 g_retNEAG04_S = New ADODB.Recordset
-                If g_retNEAG04_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG04_S.Close()
 
                 g_SQL = "SELECT N9004_SINSAYM,"
                 g_SQL = g_SQL & "N9004_TRANSDATE "
@@ -981,8 +981,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG52 IsNot Nothing AndAlso g_retNEAG52.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG52.Close()
                 g_retNEAG52 = New ADODB.Recordset
-                If g_retNEAG52.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG52.Close()
 
                 g_SQL = "SELECT N9006_CREDATE "
                 g_SQL = g_SQL & "FROM N9006_SGSARVIDOTBL WHERE N9006_TRANSKBN='0' "
@@ -1053,8 +1053,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG52_S IsNot Nothing AndAlso g_retNEAG52_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG52_S.Close()
                 g_retNEAG52_S = New ADODB.Recordset
-                If g_retNEAG52_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG52_S.Close()
 
                 g_SQL = "SELECT N9006_TRANSDATE, "
                 g_SQL = g_SQL & "N9006_SINSAYM,"
@@ -1132,8 +1132,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG51 IsNot Nothing AndAlso g_retNEAG51.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG51.Close()
                 g_retNEAG51 = New ADODB.Recordset
-                If g_retNEAG51.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG51.Close()
 
                 g_SQL = "SELECT N9007_CREDATE "
                 g_SQL = g_SQL & "FROM N9007_SGKAGOTBL WHERE N9007_TRANSKBN='0' "
@@ -1279,8 +1279,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG53 IsNot Nothing AndAlso g_retNEAG53.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG53.Close()
                 g_retNEAG53 = New ADODB.Recordset
-                If g_retNEAG53.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG53.Close()
 
                 g_SQL = "SELECT N9008_CREDATE "
                 g_SQL = g_SQL & "FROM N9008_SGSARVTSTBL WHERE N9008_TRANSKBN='0' "
@@ -1348,8 +1348,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG53_S IsNot Nothing AndAlso g_retNEAG53_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG53_S.Close()
                 g_retNEAG53_S = New ADODB.Recordset
-                If g_retNEAG53_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG53_S.Close()
 
                 g_SQL = "SELECT N9008_TRANSDATE, "
                 g_SQL = g_SQL & "N9008_SINSAYM,"
@@ -1431,8 +1431,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "入力日時", 240)
                 End With
 
+                If g_retNEAG54 IsNot Nothing AndAlso g_retNEAG54.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG54.Close()
                 g_retNEAG54 = New ADODB.Recordset
-                If g_retNEAG54.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG54.Close()
 
                 g_SQL = "SELECT N9009_H1_SISETUHKNNO, "
                 g_SQL = g_SQL & "N9009_H1_STRYM, "
@@ -1560,8 +1560,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "処理対象年月", 200)
                 End With
 
+                If g_retNEAG54_S IsNot Nothing AndAlso g_retNEAG54_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG54_S.Close()
                 g_retNEAG54_S = New ADODB.Recordset
-                If g_retNEAG54_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG54_S.Close()
 
                 g_SQL = "SELECT N9009_TRANSDATE, "
                 g_SQL = g_SQL & "N9009_SINSAYM "
@@ -1656,8 +1656,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "入力日時", 240)
                 End With
 
+                If g_retNEAG56 IsNot Nothing AndAlso g_retNEAG56.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG56.Close()
                 g_retNEAG56 = New ADODB.Recordset
-                If g_retNEAG56.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG56.Close()
 
                 g_SQL = "SELECT A.N9011_IDOYMD, "
                 g_SQL = g_SQL & "A.N9011_IDOKBNCD,"
@@ -1758,8 +1758,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG56_S IsNot Nothing AndAlso g_retNEAG56_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG56_S.Close()
                 g_retNEAG56_S = New ADODB.Recordset
-                If g_retNEAG56_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG56_S.Close()
 
                 g_SQL = "SELECT N9011_TRANSDATE,"
                 g_SQL = g_SQL & "N9011_SINSAYM "
@@ -1831,8 +1831,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "入力日時", 240)
                 End With
 
+                If g_retNEAG57 IsNot Nothing AndAlso g_retNEAG57.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG57.Close()
                 g_retNEAG57 = New ADODB.Recordset
-                If g_retNEAG57.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG57.Close()
 
                 g_SQL = "SELECT A.N9012_TEISEIYMD,"
                 g_SQL = g_SQL & "A.N9012_TEISEIKBN,"
@@ -1930,8 +1930,8 @@ Partial Friend Class NEAG00
                     .Columns.Add("", "", 0)
                 End With
 
+                If g_retNEAG57_S IsNot Nothing AndAlso g_retNEAG57_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG57_S.Close()
                 g_retNEAG57_S = New ADODB.Recordset
-                If g_retNEAG57_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG57_S.Close()
 
                 g_SQL = "SELECT N9012_TRANSDATE,"
                 g_SQL = g_SQL & "N9012_SINSAYM "
@@ -2432,9 +2432,9 @@ Partial Friend Class NEAG00
 
                                 '被保険者氏名 
                                 If .SubItems.Count > 4 Then
-                                    .SubItems(4).Text = g_retNEAG01_S.Fields("N9001_HIHKNNAME").Value
+                                    .SubItems(4).Text = IIf(IsDBNull(g_retNEAG01_S.Fields("N9001_HIHKNNAME").Value) = True, "", g_retNEAG01_S.Fields("N9001_HIHKNNAME").Value)
                                 Else
-                                    .SubItems.Insert(4, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, g_retNEAG01_S.Fields("N9001_HIHKNNAME").Value))
+                                    .SubItems.Insert(4, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, IIf(IsDBNull(g_retNEAG01_S.Fields("N9001_HIHKNNAME").Value) = True, "", g_retNEAG01_S.Fields("N9001_HIHKNNAME").Value)))
                                 End If
 
                                 '入力日時 
@@ -2558,8 +2558,8 @@ Partial Friend Class NEAG00
                         .Columns.Add("", "", 0)
                     End With
 
+                    If g_retNEAG52_S IsNot Nothing AndAlso g_retNEAG52_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG52_S.Close()
                     g_retNEAG52_S = New ADODB.Recordset
-                    If g_retNEAG52_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG52_S.Close()
 
                     g_SQL = "SELECT N9006_CREDATE "
                     g_SQL = g_SQL & "FROM N9006_SGSARVIDOTBL WHERE N9006_TRANSKBN='1' "
@@ -2603,8 +2603,8 @@ Partial Friend Class NEAG00
                         .Columns.Add("", "", 0)
                     End With
 
+                    If g_retNEAG53_S IsNot Nothing AndAlso g_retNEAG53_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG53_S.Close()
                     g_retNEAG53_S = New ADODB.Recordset
-                    If g_retNEAG53_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG53_S.Close()
 
                     g_SQL = "SELECT N9008_CREDATE "
                     g_SQL = g_SQL & "FROM N9008_SGSARVTSTBL WHERE N9008_TRANSKBN='1' "
@@ -2739,8 +2739,8 @@ Partial Friend Class NEAG00
 
                     lstListView.Items.Clear()
 
+                    If g_retNEAG04 IsNot Nothing AndAlso g_retNEAG04.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG04.Close()
                     g_retNEAG04 = New ADODB.Recordset
-                    If g_retNEAG04.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG04.Close()
 
                     g_SQL = "SELECT N9004_TEISEIYMD,"
                     g_SQL = g_SQL & "N9004_TEISEIKBN,"
@@ -2801,9 +2801,9 @@ Partial Friend Class NEAG00
                                 End If
                                 '被保険者氏名
                                 If .SubItems.Count > 4 Then
-                                    .SubItems(4).Text = g_retNEAG04.Fields("N9004_HIHKNKANA").Value
+                                    .SubItems(4).Text = IIf(IsDBNull(g_retNEAG04.Fields("N9004_HIHKNKANA").Value) = True, "", g_retNEAG04.Fields("N9004_HIHKNKANA").Value)
                                 Else
-                                    .SubItems.Insert(4, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, g_retNEAG04.Fields("N9004_HIHKNKANA").Value))
+                                    .SubItems.Insert(4, New System.Windows.Forms.ListViewItem.ListViewSubItem(Nothing, IIf(IsDBNull(g_retNEAG04.Fields("N9004_HIHKNKANA").Value) = True, "", g_retNEAG04.Fields("N9004_HIHKNKANA").Value)))
                                 End If
                                 '入力日時
                                 If .SubItems.Count > 5 Then
@@ -2829,8 +2829,8 @@ Partial Friend Class NEAG00
                         .Columns.Add("", "入力日時", 240)
                     End With
 
+                    If g_retNEAG54_S IsNot Nothing AndAlso g_retNEAG54_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG54_S.Close()
                     g_retNEAG54_S = New ADODB.Recordset
-                    If g_retNEAG54_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG54_S.Close()
 
                     g_SQL = "SELECT N9009_H1_SISETUHKNNO, "
                     g_SQL = g_SQL & "N9009_H1_STRYM, "
@@ -2916,8 +2916,8 @@ Partial Friend Class NEAG00
                         .Columns.Add("", "入力日時", 240)
                     End With
 
+                    If g_retNEAG56_S IsNot Nothing AndAlso g_retNEAG56_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG56_S.Close()
                     g_retNEAG56_S = New ADODB.Recordset
-                    If g_retNEAG56_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG56_S.Close()
 
                     g_SQL = "SELECT A.N9011_IDOYMD, "
                     g_SQL = g_SQL & "A.N9011_IDOKBNCD,"
@@ -2998,8 +2998,8 @@ Partial Friend Class NEAG00
                         .Columns.Add("", "入力日時", 240)
                     End With
 
+                    If g_retNEAG57_S IsNot Nothing AndAlso g_retNEAG57_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG57_S.Close()
                     g_retNEAG57_S = New ADODB.Recordset
-                    If g_retNEAG57_S.State = ADODB.ObjectStateEnum.adStateOpen Then g_retNEAG57_S.Close()
 
                     g_SQL = "SELECT A.N9012_TEISEIYMD,"
                     g_SQL = g_SQL & "A.N9012_TEISEIKBN,"
