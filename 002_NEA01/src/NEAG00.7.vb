@@ -32,10 +32,10 @@ Partial Friend Class NEAG00
 		Select Case strNodeKey
 			Case "R1C1C2C"
 				
-				g_retNEAG01_S = New ADODB.Recordset
-				If g_retNEAG01_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG01_S Is Nothing AndAlso g_retNEAG01_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG01_S.Close()
 				End If
+				g_retNEAG01_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9001_TRANSDATE  "
 				strSelFld = strSelFld & "FROM N9001_KYUFUTBL  "
@@ -77,10 +77,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1C2C2C"
 				
-				g_retNEAG03_S = New ADODB.Recordset
-				If g_retNEAG03_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG03_S Is Nothing AndAlso g_retNEAG03_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG03_S.Close()
 				End If
+				g_retNEAG03_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9002_TRANSDATE,  "
 				strSelFld = strSelFld & " N9002_CREDATE  "
@@ -108,10 +108,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1C3C2C"
 				
-				g_retNEAG02_S = New ADODB.Recordset
-				If g_retNEAG02_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG02_S Is Nothing AndAlso g_retNEAG02_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG02_S.Close()
 				End If
+				g_retNEAG02_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9003_TRANSDATE,  "
 				strSelFld = strSelFld & " N9003_CREDATE  "
@@ -139,10 +139,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1C5C2C"
 				
-				g_retNEAG04_S = New ADODB.Recordset
-				If g_retNEAG04_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG04_S Is Nothing AndAlso g_retNEAG04_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG04_S.Close()
 				End If
+				g_retNEAG04_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9004_TRANSDATE  "
 				strSelFld = strSelFld & "FROM N9004_TEISEITBL  "
@@ -168,10 +168,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1C4C2C"
 				
-				g_retNEAG11_S = New ADODB.Recordset
-				If g_retNEAG11_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG11_S Is Nothing AndAlso g_retNEAG11_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG11_S.Close()
 				End If
+				g_retNEAG11_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9005_TRANSDATE,  "
 				strSelFld = strSelFld & " N9005_CREDATE  "
@@ -200,10 +200,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1C7C2C"
 				
-				g_retNEAG52_S = New ADODB.Recordset
-				If g_retNEAG52_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG52_S Is Nothing AndAlso g_retNEAG52_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG52_S.Close()
 				End If
+				g_retNEAG52_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9006_TRANSDATE,  "
 				strSelFld = strSelFld & " N9006_CREDATE  "
@@ -231,10 +231,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1C6C2C"
 				
-				g_retNEAG51_S = New ADODB.Recordset
-				If g_retNEAG51_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG51_S Is Nothing AndAlso g_retNEAG51_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG51_S.Close()
 				End If
+				g_retNEAG51_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9007_TRANSDATE,  "
 				strSelFld = strSelFld & " N9007_CREDATE  "
@@ -259,10 +259,10 @@ Partial Friend Class NEAG00
 				End If
 				
 			Case "R1C8C2C"
-				g_retNEAG53_S = New ADODB.Recordset
-				If g_retNEAG53_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG53_S Is Nothing AndAlso g_retNEAG53_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG53_S.Close()
 				End If
+				g_retNEAG53_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9008_TRANSDATE,  "
 				strSelFld = strSelFld & " N9008_CREDATE  "
@@ -290,10 +290,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1C9C2C"
 				
-				g_retNEAG54_S = New ADODB.Recordset
-				If g_retNEAG54_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG54_S Is Nothing AndAlso g_retNEAG54_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG54_S.Close()
 				End If
+				g_retNEAG54_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9009_TRANSDATE  "
 				strSelFld = strSelFld & "FROM N9009_CMFUTANTBL  "
@@ -318,10 +318,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1CAC2C"
 				
-				g_retNEAG56_S = New ADODB.Recordset
-				If g_retNEAG56_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG56_S Is Nothing AndAlso g_retNEAG56_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG56_S.Close()
 				End If
+				g_retNEAG56_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9011_TRANSDATE  "
 				strSelFld = strSelFld & "FROM N9011_HIHGSIDOTBL  "
@@ -347,10 +347,10 @@ Partial Friend Class NEAG00
 				
 			Case "R1CBC2C"
 				
-				g_retNEAG57_S = New ADODB.Recordset
-				If g_retNEAG57_S.State = ADODB.ObjectStateEnum.adStateOpen Then
+				If Not g_retNEAG57_S Is Nothing AndAlso g_retNEAG57_S.State = ADODB.ObjectStateEnum.adStateOpen Then
 					g_retNEAG57_S.Close()
 				End If
+				g_retNEAG57_S = New ADODB.Recordset
 				
 				strSelFld = "SELECT N9012_TRANSDATE  "
 				strSelFld = strSelFld & "FROM N9012_HIHGSTSTBL  "
