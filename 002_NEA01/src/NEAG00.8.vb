@@ -30,7 +30,7 @@ Partial Friend Class NEAG00
         Dim strHead2 As String
         Dim strValue As String
         Dim 行数 As Integer
-        Dim strDate2 As Date
+        Dim strDate2 As String
         Dim intMETHOD As Short
         Dim strfile As String
         Dim intFileNO As Integer
@@ -66,7 +66,7 @@ Partial Friend Class NEAG00
 
         strDate = CStr(Today)
 
-        strDate2 = CDate(FormatDate(strDate, "yyyy/MM/dd "))
+        strDate2 = FormatDate(strDate, "yyyy/MM/dd")
 
         行数 = rsSAISIN.RecordCount()
 
@@ -121,6 +121,8 @@ NEAG00_SSPrintCsvFile_Create_exit:
 NEAG00_SSPrintCsvFile_Create_err:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
+        If intFileNO <> 0 Then FileClose(intFileNO)
+        If rsSAISIN.State <> ObjectStateEnum.adStateClosed Then rsSAISIN.Close()
         NEAG00_SSPrintCsvFile_Create = False
     End Function
 
@@ -137,7 +139,7 @@ NEAG00_SSPrintCsvFile_Create_err:
         Dim strHead2 As String
         Dim strValue As String
         Dim 行数 As Integer
-        Dim strDate2 As Date
+        Dim strDate2 As String
         Dim intMETHOD As Short
         Dim strfile As String
         Dim intFileNO As Integer
@@ -165,7 +167,7 @@ NEAG00_SSPrintCsvFile_Create_err:
 
         strDate = CStr(Today)
 
-        strDate2 = CDate(FormatDate(strDate, "yyyy/MM/dd "))
+        strDate2 = FormatDate(strDate, "yyyy/MM/dd")
 
         行数 = rsKAGO.RecordCount()
 
@@ -212,6 +214,7 @@ NEAG00_SSPrintCsvFile_Create_err:
         strErrMsg = Err.Description
         ' Closes the output file so a failed run does not leave it open.
         FileClose(intFileNO)
+        If rsKAGO.State <> ObjectStateEnum.adStateClosed Then rsKAGO.Close()
         NEAG00_SSPrintCsvFile03_Create = False
 
     End Function
@@ -229,7 +232,7 @@ NEAG00_SSPrintCsvFile_Create_err:
         Dim strHead2 As String
         Dim strValue As String
         Dim 行数 As Integer
-        Dim strDate2 As Date
+        Dim strDate2 As String
         Dim strfile As String
         Dim intFileNO As Integer
 
@@ -255,7 +258,7 @@ NEAG00_SSPrintCsvFile_Create_err:
 
         strDate = CStr(Today)
 
-        strDate2 = CDate(FormatDate(strDate, "yyyy/MM/dd "))
+        strDate2 = FormatDate(strDate, "yyyy/MM/dd")
 
         行数 = rsKAGO.RecordCount
 
@@ -302,6 +305,7 @@ NEAG00_SSPrintCsvFile_Create_err:
         strErrMsg = Err.Description
         FileClose(intFileNO)
 
+        If rsKAGO.State <> ObjectStateEnum.adStateClosed Then rsKAGO.Close()
         NEAG00_SSPrintCsvFile51_Create = False
 
     End Function
