@@ -243,7 +243,7 @@ NEAG00_Record_Del_Gen_err:
         Dim strRecKbnD1 As String
         Dim strSyorym As String
         Dim strKijyuday As String
-        Dim strToyoday As Date
+        Dim strToyoday As String
         Dim intRecCnt As Short
         Dim intKensu As Integer
         Dim intSiKyugaku As Integer
@@ -290,9 +290,9 @@ NEAG00_Record_Del_Gen_err:
         intFileNo = FreeFile()
         FileOpen(intFileNo, strFullPath, OpenMode.Output)
 
-        ' strToyoday is a Date, so when it is appended to H1 it is rendered in the current
-        ' culture's date format, not with the pattern given here.
-        strToyoday = FormatDate(Today, "yyyy/MM/dd ")
+        ' strToyoday holds the text formatted with the pattern given here, so H1 gets the same
+        ' layout in every culture.
+        strToyoday = FormatDate(Today, "yyyy/MM/dd")
 
         ' MoveLast, MoveFirst and RecordCount rely on the keyset cursor opened above; a
         ' forward-only cursor would not support them.
@@ -354,7 +354,7 @@ NEAG00_Record_Del_Gen_err:
                 strRecKbnH2 = strRecKbnH2 & """" & IIf(IsDBNull(rs.Fields("N9001_HIHKNNAME").Value) = True, "", rs.Fields("N9001_HIHKNNAME").Value) & """" & ","
                 strRecKbnH2 = strRecKbnH2 & FormatDate(rs.Fields("N9001_BIRTHDAY").Value, "0000/00/00") & ","
                 ' Any value other than "1", including null, is written as female.
-                strRecKbnH2 = strRecKbnH2 & """" & IIf(rs.Fields("N9001_SEX").Value = "1", "男", "女") & """" & ","
+                strRecKbnH2 = strRecKbnH2 & """" & IIf(IsDBNull(rs.Fields("N9001_SEX").Value) = False AndAlso rs.Fields("N9001_SEX").Value = "1", "男", "女") & """" & ","
                 strRecKbnH2 = strRecKbnH2 & """" & rs.Fields("N9001_YOKAIGOKBNNM").Value & """"
 
                 PrintLine(intFileNo, strRecKbnH2)
@@ -433,6 +433,12 @@ NEAG00_SSPrintCsvFile01_Create_Err:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
         NEAG00_SSPrintCsvFile01_Create = False
+        If intFileNo <> 0 Then
+            FileClose(intFileNo)
+        End If
+        If Not rs Is Nothing AndAlso rs.State = ADODB.ObjectStateEnum.adStateOpen Then
+            rs.Close()
+        End If
 
     End Function
 
