@@ -274,7 +274,7 @@ Partial Friend Class NEAG00
 ' On any error, lngErrCode and strErrMsg receive the VB error number and text and the function
 ' returns False. On success both are left untouched.
 NEAG00_SSPrintCsvFile60_Create_Err:
-        Ｗレコードセット.Close()
+        If (Ｗレコードセット.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then Ｗレコードセット.Close()
         lngErrCode = VB.Err.Number
         strErrMsg = VB.Err.Description
 
