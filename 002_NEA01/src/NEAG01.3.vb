@@ -31,8 +31,8 @@ Partial Friend Class NEAG01
 
 		'ＤＢのオープン
 		If NEA_MdbConnection_HCAD("HCADaichou", intRet, strMsg) = False Then
-			' A failed open returns "" without showing a message; the caller cannot tell this from
-			' an office with no entry.
+			' A failed open shows the code and message from the open, then returns "".
+			MsgBox("事業所名情報取得でエラーが発生しました。" & vbCrLf & " Code=" & intRet & vbCrLf & " Reason=" & strMsg, MsgBoxStyle.Critical, Me.Text)
 			NEAG01_GetJname = ""
 			Exit Function
 		End If
@@ -63,6 +63,7 @@ Partial Friend Class NEAG01
 
 		'該当者がいない場合
 		If rs.RecordCount = 0 Then
+            NEAG01_CloseJnameDb(rs)
             NEAG01_GetJname = ""
             Exit Function
         End If
@@ -75,10 +76,9 @@ Partial Friend Class NEAG01
         End If
 
         '接続のクローズ
-        NEA_Comn.g_objADOCn_HCAD = Nothing
+        NEAG01_CloseJnameDb(rs)
 
-        ' Only this path drops the shared connection reference; the early returns and the error
-        ' path leave it set.
+        ' The no-row return and the error path also close the recordset and the connection.
         NEAG01_GetJname = JName
         Exit Function
 
@@ -89,11 +89,18 @@ NEAG01_GetJname_Err:
         strMsg = strMsg & " Code=" & Err.Number & vbCrLf
         strMsg = strMsg & " Reason=" & Err.Description
         MsgBox(strMsg, MsgBoxStyle.Critical, Me.Text)
+        NEAG01_CloseJnameDb(rs)
         ' Returns whatever JName held when the error was raised: "" if before the read, or the
         ' trimmed name if after it.
         NEAG01_GetJname = JName
 
     End Function
+
+    Private Sub NEAG01_CloseJnameDb(ByVal rs As Recordset)
+        If Not rs Is Nothing AndAlso rs.State = ObjectStateEnum.adStateOpen Then rs.Close()
+        If Not NEA_Comn.g_objADOCn_HCAD Is Nothing AndAlso NEA_Comn.g_objADOCn_HCAD.State = ObjectStateEnum.adStateOpen Then NEA_Comn.g_objADOCn_HCAD.Close()
+        NEA_Comn.g_objADOCn_HCAD = Nothing
+    End Sub
 
     ''' <summary>
     ''' Enter moves focus along a fixed chain: SYOGG, SYOYY, SYOMM, HokenNo, HihokenNo, Sex,
