@@ -8,8 +8,8 @@ Partial Class NEAG01
 	''' <remarks></remarks>
     Private Sub NEAG01_cmdExec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles NEAG01_cmdExec.Click
 
-        ' Validates the form, replaces the set being edited, then writes one row per sheet row
-        ' plus a totals row, all sharing one creation timestamp. Any validation or SQL failure
+        ' Validates the form, writes one row per sheet row plus a totals row, all sharing one
+        ' creation timestamp, then replaces the set being edited. Any validation or SQL failure
         ' restores the cursor and exits with the form still open.
         Dim blnRet As Boolean
         Dim intCol As Integer
@@ -272,27 +272,13 @@ Partial Class NEAG01
         ' system timestamps on every row of this run. It is also the key the cleanup delete uses
         ' to find these rows.
         strSYSREGDATE = CDate(NEA01.NEAG00.FormatDate(CStr(Now), "yyyy/MM/dd HH:mm:ss"))
+        ' The set being edited is deleted only after the new rows are written, so when it was saved
+        ' within this same second the new rows take the next second as their key.
+        If m_strTblCreateDate <> "" AndAlso m_strTranskbn <> "1" AndAlso CDate(m_strTblCreateDate) = strSYSREGDATE Then strSYSREGDATE = DateAdd(DateInterval.Second, 1, strSYSREGDATE)
         strSAKUSEIYMD = NEA01.NEAG00.FormatDate(CStr(Today), "yyyyMMdd")
         strSENMONINNO = Replace(NEAG01_txtSenmoninNo.Text, "'", "''")
         strITAKUJIGYOSYONO = Replace(NEAG01_txtItakuJigyosyoNo.Text, "'", "''")
         strITAKUSENMONINNO = Replace(NEAG01_txtItakuSenmoninNo.Text, "'", "''")
-
-		' When an existing set was opened and its transfer type is not "1", its unsent rows
-		' (TRANSKBN '0') with the selected creation date are removed first. The new rows carry the
-		' new timestamp rather than the old date.
-		If m_strTblCreateDate <> "" And m_strTranskbn <> "1" Then
-			'更新日がある場合かつ廃止以外は、年月が同じで更新日が選択日付のデータを更新
-			strCheck = "delete from N9001_KYUFUTBL where "
-			strCheck = strCheck & "N9001_HOKENSYANO='" & m_strHonkenId & "'"
-			strCheck = strCheck & " and N9001_TRANSKBN= '0'"
-			strCheck = strCheck & " and N9001_CREDATE= #" & m_strTblCreateDate & "#"
-			If NEA_RequestQuery(strCheck, lngErrCode, strErrMsg) = False Then
-				MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-				Me.Cursor = System.Windows.Forms.Cursors.Default
-				Exit Sub
-
-			End If
-		End If
 
 		' Each sheet row becomes one detail row with sequence number i. Row numbers must stay
 		' below 99 so they do not collide with the totals row's '0099'.
@@ -347,6 +333,10 @@ Partial Class NEAG01
 			strSQL = strSQL & "null)"
 			If NEA_RequestQuery(strSQL, lngErrCode, strErrMsg) = False Then
 				MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
+				strCheck = "delete from N9001_KYUFUTBL where "
+				strCheck = strCheck & "N9001_HOKENSYANO='" & m_strHonkenId & "'"
+				strCheck = strCheck & " and N9001_CREDATE= #" & strSYSREGDATE & "#"
+				NEA_RequestQuery(strCheck, lngErrCode, strErrMsg)
 				Me.Cursor = System.Windows.Forms.Cursors.Default
 				Exit Sub
 			End If
@@ -431,6 +421,27 @@ Partial Class NEAG01
 			MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
 			Me.Cursor = System.Windows.Forms.Cursors.Default
 			Exit Sub
+		End If
+
+		' When an existing set was opened and its transfer type is not "1", its unsent rows
+		' (TRANSKBN '0') with the selected creation date are removed after the new rows are written.
+		' The new rows carry the new timestamp rather than the old date.
+		If m_strTblCreateDate <> "" And m_strTranskbn <> "1" Then
+			'更新日がある場合かつ廃止以外は、年月が同じで更新日が選択日付のデータを更新
+			strCheck = "delete from N9001_KYUFUTBL where "
+			strCheck = strCheck & "N9001_HOKENSYANO='" & m_strHonkenId & "'"
+			strCheck = strCheck & " and N9001_TRANSKBN= '0'"
+			strCheck = strCheck & " and N9001_CREDATE= #" & m_strTblCreateDate & "#"
+			If NEA_RequestQuery(strCheck, lngErrCode, strErrMsg) = False Then
+				MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
+				strCheck = "delete from N9001_KYUFUTBL where "
+				strCheck = strCheck & "N9001_HOKENSYANO='" & m_strHonkenId & "'"
+				strCheck = strCheck & " and N9001_CREDATE= #" & strSYSREGDATE & "#"
+				NEA_RequestQuery(strCheck, lngErrCode, strErrMsg)
+				Me.Cursor = System.Windows.Forms.Cursors.Default
+				Exit Sub
+
+			End If
 		End If
 
         ' Appends this form's name to the shared change marker on each successful run.
