@@ -629,6 +629,7 @@ GetGMousiERR:
             If ropNEA01Cmn.RecordCount = 0 Then
                 ropNEA01Cmn.Close()
             Else
+                ropNEA01Cmn.Close()
                 iRet = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
                 If iRet = vbNo Then    ' [いいえ]
                     Me.Cursor = Windows.Forms.Cursors.Default
