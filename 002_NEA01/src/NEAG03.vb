@@ -523,6 +523,7 @@ ErrorHandler:
 				rsSaisntblRead.Close()
 			Else
 				btn = CShort(MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text))
+				rsSaisntblRead.Close()
 				If btn = MsgBoxResult.No Then
 					Exit Sub
 				End If
