@@ -352,7 +352,7 @@ Partial Friend Class NEAG04
 					Return False
 				End If 
 			Else
-				If Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDYY").Text <> Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDMM").Text <> Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDDD").Text <> "" Then
+				If Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDYY").Text <> "" Or Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDMM").Text <> "" Or Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDDD").Text <> "" Then
 					strCkPot = "Tab11.Controls('NEAG04_cboSKAKLosYMDGG') Tab11.Controls('NEAG04_cboSKAKLosYMDYY') Tab11.Controls('NEAG04_cboSKAKLosYMDMM') Tab11.Controls('NEAG04_cboSKAKLosYMDDD')"
 					strErrMsg = "資格喪失年月日が日付形式ではありません。もう一度入力してください。"
 					Return False
@@ -589,7 +589,7 @@ Partial Friend Class NEAG04
 				End If
 			Next 
 			If bSVWareki = False Then 
-				strCkPot = "Tab11.Controls('NEAG04_cboSNSeiYMDGG')Tab11.Controls('NEAG04_cboSNSeiYMDYY')Tab11.Controls('NEAG04_cboSNSeiYMDMM')Tab11.Controls('NEAG04_cboSNSeiYMDDD')"
+				strCkPot = "Tab11.Controls('NEAG04_cboSNSeiYMDGG') Tab11.Controls('NEAG04_cboSNSeiYMDYY') Tab11.Controls('NEAG04_cboSNSeiYMDMM') Tab11.Controls('NEAG04_cboSNSeiYMDDD')"
 				strErrMsg = "申請年月日が日付形式ではありません。もう一度入力してください。"
 				Return False
 			End If 
@@ -1999,7 +1999,7 @@ Partial Friend Class NEAG04
 		PostCode4bit = Tab14.Controls_Renamed("NEAG04_txtPostCode4Bit").Text.Trim
 		
 		' The two halves are tested as one 7-character code. For example "100" and "0001" give
-		' "1000001". IsNumeric runs on the joined text, not per character.
+		' "1000001". Every character of the joined text must be a digit.
 		WkHitCord = PostCode3bit & PostCode4bit
 		
 		' Accepted combinations are: both halves empty; "*" in the first half with the second half
@@ -2007,7 +2007,7 @@ Partial Friend Class NEAG04
 		' half alone, for example "100" with an empty second half, fails the length test.
 		If Not String.IsNullOrEmpty(PostCode3bit) Then 
 			If PostCode3bit <> "*" Then 
-				If Not IsNumeric(WkHitCord) Then
+				If Not Array.TrueForAll(WkHitCord.ToCharArray(), AddressOf Char.IsDigit) Then
 					strCkPot = "Tab14.Controls('NEAG04_txtPostCode3Bit') Tab14.Controls('NEAG04_txtPostCode4Bit')"
 					strErrMsg = "住所地郵便番号に数字以外の値が入力されています。もう一度入力してください。"
 					Return False
