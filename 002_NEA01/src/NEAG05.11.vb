@@ -145,8 +145,8 @@ Partial Friend Class NEAG05
             ' exception.
             lngErrCode = Err.Number
             strErrMsg = Err.Description
-            FileClose(fileNum)
-            readSKTable1.Close()
+            If fileNum <> 0 Then FileClose(fileNum)
+            If readSKTable1.State = ADODB.ObjectStateEnum.adStateOpen Then readSKTable1.Close()
             NEAG05_GENIDOCsvFile_Create = False
         End Try
 
