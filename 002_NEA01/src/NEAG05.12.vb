@@ -215,7 +215,7 @@ Partial Class NEAG05
             strErrMsg = Err.Description
             'ファイルクローズ
             FileClose(f)
-            adoRs.Close()
+            If (adoRs.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then adoRs.Close()
             Return False
         End Try
 
