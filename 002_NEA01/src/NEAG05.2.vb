@@ -454,12 +454,19 @@ NEAG05_N9002_SAISINTBL_Update_Err:
         Exit Function
 
 NEAG05_SSCsvFile_Create_Err:
-        ' The file may still be open at this point. Whoever calls this receives False, and the
-        ' N9002 update rolls back.
+        ' The file may still be open at this point, so it and the recordset are closed here.
+        ' Whoever calls this receives False, and the N9002 update rolls back.
         lngErrCode = Err.Number
         strErrMsg = Err.Description
 
         NEAG05_SSCsvFile_Create = False
+        On Error Resume Next
+        If lngFileNo <> 0 Then
+            FileClose(lngFileNo)
+        End If
+        If rs.State <> ADODB.ObjectStateEnum.adStateClosed Then
+            rs.Close()
+        End If
 
     End Function
 End Class
