@@ -218,6 +218,13 @@ NEAG05_KGCsvFile_Create_Err:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
         NEAG05_KGCsvFile_Create = False
+
+        On Error Resume Next
+        'ファイルクローズ
+        If intHndl <> 0 Then
+            FileClose(intHndl)
+        End If
+        rsCsv.Close()
         Exit Function
 
     End Function
