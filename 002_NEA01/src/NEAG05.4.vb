@@ -180,6 +180,10 @@ NEAG05_KFCsvFile_Create_Err:
         strErrMsg = Err.Description
         NEAG05_KFCsvFile_Create = False
 
+        On Error Resume Next
+        If lngFileNum <> 0 Then FileClose(lngFileNum)
+        If rstN9001.State <> ADODB.ObjectStateEnum.adStateClosed Then rstN9001.Close()
+
     End Function
 
     ''' <summary>
