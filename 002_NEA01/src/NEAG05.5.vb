@@ -251,10 +251,14 @@ ErrorHandler:
 
         '　エラー発生時の処理
 ErrorHandler:
-        ' Only the error is recorded here. The caller shows the message and rolls back the update.
+        ' The error is recorded and the file and recordset are closed here. The caller shows the
+        ' message and rolls back the update.
         lngErrCode = Err.Number
         strErrMsg = Err.Description
         NEAG05_STCsvFile_Create = False
+        On Error Resume Next
+        If lngFileNo <> 0 Then FileClose(lngFileNo)
+        If (rsMeisai.State And ADODB.ObjectStateEnum.adStateOpen) <> 0 Then rsMeisai.Close()
 
     End Function
 
