@@ -106,7 +106,7 @@ Partial Friend Class NEAG05
             strData2 = strData2 & """" & IIf(IsDBNull(rs9009.Fields("N9007_JIGYOSYONO").Value), "", rs9009.Fields("N9007_JIGYOSYONO").Value) & ""","
 
             ' Only the rightmost 6 characters are written. A Null value gives an empty field.
-            strData2 = strData2 & IIf(IsDBNull(rs9009.Fields("N9007_KISAIHKNNO").Value), "", Strings.Right(rs9009.Fields("N9007_KISAIHKNNO").Value, 6)) & ","       '記載保険者番号
+            strData2 = strData2 & If(IsDBNull(rs9009.Fields("N9007_KISAIHKNNO").Value), "", Strings.Right(rs9009.Fields("N9007_KISAIHKNNO").Value, 6)) & ","       '記載保険者番号
             strData2 = strData2 & """" & IIf(IsDBNull(rs9009.Fields("N9007_HIHKNNO").Value), "", rs9009.Fields("N9007_HIHKNNO").Value) & ""","
 
             strData2 = strData2 & IIf(IsDBNull(rs9009.Fields("N9007_SVCETEIKYOYM").Value), "", rs9009.Fields("N9007_SVCETEIKYOYM").Value) & ","       'サービス提供年月
@@ -133,6 +133,8 @@ Partial Friend Class NEAG05
 NEAG05_SKCsvFile_Create_ERR:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
+        If lngFileNo <> 0 Then FileClose(lngFileNo)
+        If rs9009.State = ADODB.ObjectStateEnum.adStateOpen Then rs9009.Close()
         NEAG05_SKCsvFile_Create = False
         Exit Function
 
@@ -247,6 +249,8 @@ NEAG05_SKCsvFile_Create_ERR:
 NEAG05_CRCsvFile_Create_ERR:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
+        If lngFileNo <> 0 Then FileClose(lngFileNo)
+        If rs9009.State = ADODB.ObjectStateEnum.adStateOpen Then rs9009.Close()
         NEAG05_CRCsvFile_Create = False
         Exit Function
 
