@@ -264,6 +264,10 @@ Partial Friend Class NEAG05
             lngErrCode = Err.Number
             strErrMsg = Err.Description
 
+            ' Release the output file and the recordset so a later run can reuse them.
+            If lngFileno <> 0 Then FileClose(lngFileno)
+            If Not Rs Is Nothing AndAlso Rs.State = ObjectStateEnum.adStateOpen Then Rs.Close()
+
             NEAG05_IDOCsvFile_Create = False
         End Try
 
