@@ -371,8 +371,8 @@ Partial Friend Class NEAG05
 
             PrintLine(intFileNo, strCsvMLine)
 
-            ' The file is closed before the recordset, and only on this path; True is set only
-            ' after both closes have run.
+            ' On this path the file is closed before the recordset; True is set only after both
+            ' closes have run.
             FileClose(intFileNo)
 
             rsTmp2.Close()
@@ -388,6 +388,18 @@ NEAG05_TEISEICsvFile_Create_EXIT:
             ' number and message to the caller.
             lngErrCode = Err.Number
             strErrMsg = Err.Description
+            If intFileNo <> 0 Then
+                Try
+                    FileClose(intFileNo)
+                Catch
+                End Try
+            End If
+            If rsTmp2 IsNot Nothing Then
+                Try
+                    If (rsTmp2.State And ObjectStateEnum.adStateOpen) <> 0 Then rsTmp2.Close()
+                Catch
+                End Try
+            End If
             NEAG05_TEISEICsvFile_Create = False
         End Try
 	End Function
