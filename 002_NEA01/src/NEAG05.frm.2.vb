@@ -230,6 +230,14 @@ NEAG05_SACsvFile_Create_ERR:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
         NEAG05_SACsvFile_Create = False
+        ' Releases the file and recordset and removes the incomplete file; errors here are ignored
+        ' so the codes above are kept.
+        On Error Resume Next
+        If lngFileNo <> 0 Then
+            FileClose(lngFileNo)
+            Kill(strBinShisetuKbn)
+        End If
+        rs_N9006.Close()
 
     End Function
 
