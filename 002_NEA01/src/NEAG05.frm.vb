@@ -419,6 +419,12 @@ NEAG05_TSCsvFile_Create_Err:
 		lngErrCode = Err.Number
 		strErrMsg = Err.Description
 		NEAG05_TSCsvFile_Create = False
+		If intFileNo <> 0 Then
+			FileClose(intFileNo)
+		End If
+		If RecADO.State <> ObjectStateEnum.adStateClosed Then
+			Call RecADO.Close()
+		End If
 	End Function
 
 End Class
