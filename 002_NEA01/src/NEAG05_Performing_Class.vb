@@ -214,6 +214,11 @@ NEAG05_FTCsvFile_Create_Err:
         lngErrCode = Err.Number
         strErrMsg = Err.Description
 
+        ' Cleanup is best effort: the file or the recordset may already be closed or not yet opened.
+        On Error Resume Next
+        If intFileNo <> 0 Then FileClose(intFileNo)
+        If rsTbl.State = ObjectStateEnum.adStateOpen Then rsTbl.Close()
+
         Return False
     End Function
     '************************************************************************************************
@@ -269,6 +274,8 @@ NEAG05_FTCsvFile_Create_Err:
             Return True
 
         Catch ex As Exception
+            lngErrCode = Err.Number
+            strErrMsg = ex.Message
             MsgBox("N9011_HIHGSIDOTBLテーブルの更新でエラーが発生しました。" & vbNewLine & vbNewLine & " Code=" & lngErrCode & vbNewLine & " Reason=" & strErrMsg, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, Me.Text)
             'エラーまたはキャンセル時はロールバック
             g_objADOCn.RollbackTrans()
