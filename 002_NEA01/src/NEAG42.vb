@@ -48,6 +48,8 @@ Public Class NEAG42
                 Me.Invoke(New InvokeProgressStepDelegate(AddressOf ProgressStep), stepPercent, message)
             Catch ex As ObjectDisposedException
                 'Exception(Update中にFormが閉じられた)
+            Catch ex As InvalidOperationException
+                ' A dialog closed before the call has no handle left; that call is dropped too.
             End Try
             Return
         End If
@@ -160,7 +162,9 @@ Public Class NEAG42
         End If
 
         'スレッドの処理が終了するまで待機する
-        th.Join()
+        Do While Not th.Join(50)
+            Application.DoEvents()
+        Loop
         ' By this point the worker has returned, so after a cancel the handler has already
         ' finished.
         Return dr
