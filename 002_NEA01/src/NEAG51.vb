@@ -464,6 +464,7 @@ ErrorHandler:
                 retNEAG51info.Close()
             Else
                 intRet = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
+                retNEAG51info.Close()
                 ' 7 is MsgBoxResult.No. Declining returns before anything is checked or written.
                 If intRet = 7 Then
                     Me.Cursor = Cursors.Default
@@ -948,6 +949,8 @@ ErrorHandler:
         End If
 
         'データベースのクローズ---------------------------------------------------------
+        rsTmp.Close()
+        g_objADOCn_HCAJ.Close()
         g_objADOCn_HCAJ = Nothing
 
         ' g_objADOCn_HCAJ is released just above, so every call opens the connection again.
