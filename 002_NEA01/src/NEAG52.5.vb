@@ -92,6 +92,7 @@ Partial Friend Class NEAG52
 			Else
 
 
+				Rs.Close()
 				rsret = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", vbQuestion + vbYesNo, Text)
 				If rsret = vbNo Then
 					' This exit comes before the wait cursor is set, so there is nothing to
@@ -1417,6 +1418,7 @@ ErrorHandle:
 		errmsg = "NEAG52(NEAG52_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf _
 				 & " Code=" & Err.Number & vbCrLf _
 				 & " Reason=" & Err.Description
+		Me.Cursor = Cursors.Default
 		MsgBox(errmsg, MsgBoxStyle.Critical, Text)
 
 	End Sub
