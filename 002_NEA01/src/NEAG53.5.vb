@@ -86,6 +86,7 @@ Partial Friend Class NEAG53
             If rs.EOF = True Then
                 rs.Close()
             Else
+                rs.Close()
                 shlRtn = MsgBox("既に入力データが存在します。" & vbCrLf &
                 "このデータで置き換えますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Me.Text)
 
@@ -953,6 +954,7 @@ FORMAT_ERR:
         strRtnMsg = "NEAG53(NEAG53_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf _
                 & vbCrLf & " Code=" & Err.Number _
                 & vbCrLf & " Reason=" & Err.Description
+        Cursor = System.Windows.Forms.Cursors.Default
         MsgBox(strRtnMsg, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
