@@ -262,9 +262,9 @@ ErrorHandler:
 				End With
 		End Select
 		
-		' True when the cell left is 2, 4, 10, 12, 13, 16, 17 or 18. The key buffer is emptied so
+		' True when the cell left is 2, 4, 10, 12, 13 or 16 to 23. The key buffer is emptied so
 		' the next coded cell does not match on keys typed elsewhere.
-		If Not (eventArgs.Column <> 2 AndAlso eventArgs.Column <> 4 AndAlso eventArgs.Column <> 10 AndAlso eventArgs.Column <> 12 AndAlso eventArgs.Column <> 13 AndAlso eventArgs.Column <> 16 AndAlso eventArgs.Column <> 17) OrElse eventArgs.Column = 18 Then
+		If Not (eventArgs.Column <> 2 AndAlso eventArgs.Column <> 4 AndAlso eventArgs.Column <> 10 AndAlso eventArgs.Column <> 12 AndAlso eventArgs.Column <> 13 AndAlso eventArgs.Column <> 16 AndAlso eventArgs.Column <> 17) OrElse (eventArgs.Column >= 18 AndAlso eventArgs.Column <= 23) Then
 			strCode = ""
 		End If
 		
