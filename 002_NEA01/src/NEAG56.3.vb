@@ -41,6 +41,7 @@ Partial Public Class NEAG56
 
             '背景色をクリア
             If Not NEAG56_AllCtrlSet(Me, ProcessType.BackColorReset) Then
+                Me.Cursor = Cursors.Default  'マウスカーソルを元に戻す
                 Exit Sub
             End If
             'チェック処理呼び出し
@@ -565,6 +566,7 @@ Partial Public Class NEAG56
             ' describe ex.
             strErrInfo = "NEAG56(NEAG56_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf _
                     & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+            Me.Cursor = Cursors.Default  'マウスカーソルを元に戻す
             MessageBox.Show(strErrInfo, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
