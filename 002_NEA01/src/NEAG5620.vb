@@ -1007,13 +1007,13 @@ Partial Public Class NEAG56
             ' too. When both boxes are empty no check runs, so the postal code may be left out for
             ' any change type.
             If Not String.IsNullOrEmpty(Tab22.NEAG56_txtPostCode3Bit.Text.Trim()) Then
-                ' IsNumeric is a different test from the [0-9] pattern used for the other numbers.
+                ' The joined code is tested with the same [0-9] pattern used for the other numbers.
                 ' The byte-count test after it also requires every character of the joined code to
                 ' be one byte in Encoding.Default, as well as the length of 7.
                 If Not Tab22.NEAG56_txtPostCode3Bit.Text.Trim() = g_strInit Then
                     '住所地郵便番号
                     '文字列＆長さチェック（文字列が数字0～9であることを確認）
-                    If Not IsNumeric(strCode) Then
+                    If Not Regex.IsMatch(strCode, "^[0-9]+$") Then
                         '形式に誤りがある場合、エラーメッセージを表示し、コントロールにポジションを設定する
                         strCkPot = "Tab22_NEAG56_txtPostCode3Bit Tab22_NEAG56_txtPostCode4Bit"
                         strErrMsg = "住所地郵便番号に数字以外の値が入力されています。もう一度入力してください。"
