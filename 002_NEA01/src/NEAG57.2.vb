@@ -70,13 +70,14 @@ Partial Public Class NEAG57
             ' Each code list is read from the entry table by its numeric id. The resulting array
             ' is kept in a field so that stored codes can be matched back to full entries.
             arrIDoJiYu = NEA_GetEntryDBInfo(CStr(25))
+            Dim arrIDoJiYuAll() As String = arrIDoJiYu
             Dim NEAG57IDOJIYU_list As ArrayList = New ArrayList(arrIDoJiYu)
             ' The change-reason entry whose code starts with "04" is dropped, so it can never be
             ' chosen on this screen. If no entry matches, Find gives Nothing and Remove leaves the
             ' list unchanged.
             NEAG57IDOJIYU_list.Remove(Array.Find(arrIDoJiYu, Function(x) x.StartsWith("04")))
             ' arrIDoJiYu is turned back into a string array. The saved-notice lookup below
-            ' searches this filtered array, not the full code table.
+            ' searches the full code table, not this filtered array.
             arrIDoJiYu = NEAG57IDOJIYU_list.ToArray(GetType(String))
 
             Tab31.NEAG57_cboIDoJiYu.Items.AddRange(arrIDoJiYu)
@@ -157,7 +158,7 @@ Partial Public Class NEAG57
                         ' Matching is by prefix and the first hit wins, so entry order matters. A
                         ' stored code that begins no listed entry makes Find return Nothing, and
                         ' ToString then throws into the Catch, which ends the program.
-                        Tab31.NEAG57_cboIDoJiYu.Text = Array.Find(arrIDoJiYu, Function(x) x.StartsWith(Trim(m_retNEAG57info.Fields("N9012_IDOJIYU").Value))).ToString()
+                        Tab31.NEAG57_cboIDoJiYu.Text = Array.Find(arrIDoJiYuAll, Function(x) x.StartsWith(Trim(m_retNEAG57info.Fields("N9012_IDOJIYU").Value))).ToString()
                     End If
                 Else
                     Tab31.NEAG57_cboIDoJiYu.Text = ""
