@@ -37,6 +37,7 @@ Partial Public Class NEAG57
         ' Clearing every background first means only the control flagged by this check ends up
         ' highlighted, not ones left marked by an earlier failed save.
         If ret = False Then
+            Me.Cursor = Cursors.Default
             Exit Sub
         End If
 
@@ -824,6 +825,7 @@ Partial Public Class NEAG57
                 & vbCrLf & " Code=" & CStr(Err.Number) _
                 & vbCrLf & " Reason=" & Err.Description
 
+        Me.Cursor = Cursors.Default
         MessageBox.Show(strMsg, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
     End Sub
