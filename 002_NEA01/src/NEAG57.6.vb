@@ -645,8 +645,8 @@ Partial Public Class NEAG57
                 If Tab32.NEAG57_txtPostCode3Bit.Text.Trim <> g_strInit Then
 
                     '郵便番号が数値以外の場合
-                    If IsNumeric(strZip) = False Then
-                        ' IsNumeric runs on the two trimmed halves joined together, so a space
+                    If Not System.Text.RegularExpressions.Regex.Match(strZip, "^[0-9]+$").Success Then
+                        ' The digit test runs on the two trimmed halves joined together, so a space
                         ' inside either box is lost before testing.
                         strCkPot = "Tab32_NEAG57_txtPostCode3Bit Tab32_NEAG57_txtPostCode4Bit"
                         strErrMsg = "住所地郵便番号に数字以外の値が入力されています。もう一度入力してください。"
