@@ -68,7 +68,14 @@ Public Class NEAG60
 		m_retNEAG60info = NEA_Comn.NEA_GetMdbRcd(sSql)
 		
 		' COUNT(*) always returns one row, so Fields(0) is present even when nothing matches.
-		If CInt(m_retNEAG60info.Fields(0).Value) > 0 Then
+		Dim iCount As Integer = CInt(m_retNEAG60info.Fields(0).Value)
+		
+		'抽出結果確認ADOの解放
+		If m_retNEAG60info.State = 1 Then
+			m_retNEAG60info.Close()
+		End If
+		
+		If iCount > 0 Then
 			MsgBox("選択された情報は既に入力データが存在するため" & vbNewLine & "新規に作成できません。" & vbNewLine & vbNewLine & "入力データを修正してください。", MsgBoxStyle.Exclamation, Me.Text)
 			' This menu closes after the refusal, so the user cannot pick again here.
 			Me.Dispose()
