@@ -461,6 +461,7 @@ ErrorHandler:
                 retRoireki.Close()
             Else
                 iResult = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
+                retRoireki.Close()
                 If iResult = MsgBoxResult.No Then
                     'キャンセルの場合
                     Me.Cursor = System.Windows.Forms.Cursors.Default
