@@ -441,6 +441,7 @@ NEAG62_cmdEnd_Click_Error:
                 rsCheck.Close()
             Else
                 iMsgRes = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
+                rsCheck.Close()
 
                 If iMsgRes = MsgBoxResult.No Then
                     Me.Cursor = System.Windows.Forms.Cursors.Default
