@@ -55,8 +55,11 @@ Partial Public Class NEAG64
 		m_retNEAG64info = New ADODB.Recordset
 		m_retNEAG64info = NEA_GetMdbRcd(strSelectSql)
 		
+		Dim intCount As Integer = CInt(m_retNEAG64info.Fields(0).Value)
+		m_retNEAG64info.Close()
+		
 		'入力データが存在する場合
-		If CInt(m_retNEAG64info.Fields(0).Value) > 0 Then
+		If intCount > 0 Then
 			MsgBox("選択された情報は既に入力データが存在するため" & vbCrLf & "新規に作成できません。" & vbCrLf & vbCrLf & "入力データを修正してください。", MsgBoxStyle.Exclamation, Me.Text)
 			Call Dispose()
 			Exit Sub
