@@ -504,6 +504,7 @@ ErrorHandler:
 		Dim dicSpCheck As New Dictionary(Of Integer, String)
         Dim InvalidColStr As String = ""
         Dim splitIndex As Integer
+        Dim blnTrans As Boolean
 
         strErrMsg = ""
 
@@ -524,6 +525,7 @@ ErrorHandler:
                 rsTemp.Close()
             Else
                 'データあり
+                rsTemp.Close()
                 iReturn = MsgBox("既に入力データが存在します。" & vbNewLine & "このデータで置き換えますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Me.Text)
                 If iReturn = MsgBoxResult.No Then
                     Cursor = Cursors.[Default]
@@ -732,19 +734,18 @@ ErrorHandler:
 
         ' Edit path, reached when the screen was opened with a creation date and transfer flag
         ' '0'. It deletes only the set with that creation date, then reinserts every grid row
-        ' under the original creation date.
+        ' under the original creation date, in one transaction: a failing statement goes to
+        ' ErrorHandler, which rolls it back and leaves the stored set as it was.
         If (m_strTranskbn = "0" AndAlso Not String.Equals(m_strTblCreateDate, "")) Then
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             sql2 = "DELETE FROM N9015_GENTEITBL WHERE "
             sql2 &= "N9015_HOKENSYANO='" & NEAG65_SqlText(m_strHonkenId) & "'"
             sql2 &= " AND N9015_RECKBN= '1'"
             sql2 &= " AND N9015_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
 
             '既存原案作成委託料訂正連絡票（基本）情報DELETE
-            If NEA_Comn.NEA_RequestQuery(sql2, dbErrNumber, strErrMsg) = False Then
-                MsgBox("SQL文の実行エラーが発生しました。" & vbNewLine & vbNewLine & " Code=" & dbErrNumber & vbNewLine & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                Cursor = Cursors.[Default]
-                Exit Sub
-            End If
+            g_objADOCn.Execute(sql2)
 
             'INSERT原案作成委託料訂正連絡票（基本）情報
             For rowIndex = 1 To NEAG65_vaSp.Sheets(0).RowCount
@@ -854,13 +855,11 @@ ErrorHandler:
                 sql = sql & "#" & dTouroku & "#,"
                 '31:ダミー
                 sql = sql & "'" & NEAG65_SqlText(m_retNEAG65info.Fields("N9015_DUMMY").Value) & "')"
-                If NEA_Comn.NEA_RequestQuery(sql, dbErrNumber, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbNewLine & vbNewLine & " Code=" & dbErrNumber & vbNewLine & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Cursor = Cursors.[Default]
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(sql)
 
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
         ' Set only after every statement succeeded; any failure returns earlier and leaves it
@@ -880,6 +879,10 @@ ErrorHandler:
 ErrorHandler:
         Cursor = Cursors.[Default]
         strErrMsg = "NEAG65(NEAG65_cmdExec_Click関数)でエラーが発生しました。" & vbNewLine & vbNewLine & " Code=" & Err.Number & vbNewLine & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         MsgBox(strErrMsg, MsgBoxStyle.Critical, Me.Text)
 
     End Sub
