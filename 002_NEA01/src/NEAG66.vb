@@ -65,6 +65,10 @@ Friend Class NEAG66
 
         On Error GoTo Form_UnLoad_err
 
+        If m_retNEAG66info.State = ADODB.ObjectStateEnum.adStateOpen Then
+            m_retNEAG66info.Close()
+        End If
+
         '終了情報設定
         Me.Dispose()
 
@@ -415,6 +419,10 @@ Form_Load_err:
 
         On Error GoTo Form_cmdEnd_err
 
+        If m_retNEAG66info.State = ADODB.ObjectStateEnum.adStateOpen Then
+            m_retNEAG66info.Close()
+        End If
+
         '終了情報設定
         Me.Dispose()
 
@@ -464,6 +472,7 @@ Form_cmdEnd_err:
             If rs.EOF Then
                 rs.Close()
             Else
+                rs.Close()
                 resultMsgBox = (MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.YesNo + MsgBoxStyle.Question, Me.Text))
                 If resultMsgBox = MsgBoxResult.No Then
                     Me.Cursor = Cursors.Default
