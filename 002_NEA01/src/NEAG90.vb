@@ -45,7 +45,7 @@ Public Class NEAG90
             wkErrMsg = ""
             ' An empty entry skips both checks, so an empty insurer number is still saved.
             If Not String.IsNullOrEmpty(NEAG90_txtKiSaiHKNNo.Text) Then
-                If Not IsNumeric(wkKiSaiHKNNo) Then '数字のみであること
+                If wkKiSaiHKNNo Like "*[!0-9]*" Then '数字のみであること
                     System.Windows.Forms.MessageBox.Show(
                         "入力された項目にエラーがあります。" & vbCrLf & vbCrLf &
                         "証記載保険者番号に数字以外の値が入力されています。" &
