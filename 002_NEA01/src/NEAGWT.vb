@@ -326,6 +326,9 @@ NEAP01_ReadIni_Exit:
         End Try
 
 NEAP01_N9010_VERSION_Get_Exit:
+        If Not NEA_Comn.g_objADOCn Is Nothing AndAlso NEA_Comn.g_objADOCn.State <> ADODB.ObjectStateEnum.adStateClosed Then
+            NEA_Comn.g_objADOCn.Close()
+        End If
         NEAP01_N9010_VERSION_Get = i
     End Function
 #End Region
