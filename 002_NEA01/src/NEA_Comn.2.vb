@@ -78,6 +78,9 @@ Partial Module NEA_Comn
             MsgBox(NEA_MSG_USERID_NONERR, MsgBoxStyle.Critical, NEA_MSG_ID)
             End
         End If
+        ' The users are read, so N_DensoDB is closed here; NEAGWT opens and closes its own
+        ' connection to N_ValderiaDB.
+        g_objADOCn.Close()
         NEAGWT.ShowDialog()
         ' The user table has already been read from N_DensoDB, so this order must stay. After this
         ' call g_objADOCn points at N_EntryDB for the rest of the run.
@@ -252,6 +255,7 @@ NEA_RequestQuery_Err:
         strQuery = "select N9010_CODEKBN,N9010_CODEDATA,N9010_CODEITEMNM from N9010_CODETBL where N9010_CODEKBN=" & strCode & " order by N9010_CODEDATA"
 
         ' Every call reopens N_EntryDB and replaces g_objADOCn.
+        If Not g_objADOCn Is Nothing AndAlso g_objADOCn.State = 1 Then g_objADOCn.Close()
         If NEA_MdbConnection("N_EntryDB;pwd=password", lngErrCode, strErrMsg) = False Then
             MsgBox("介護給付費再審査申立書MDBへの接続に失敗しました。" & vbCrLf & vbCrLf & _
                     " Code=" & lngErrCode & vbCrLf & _
@@ -269,6 +273,7 @@ NEA_RequestQuery_Err:
                 rs.MoveNext()
             Next lngCount
         End If
+        rs.Close()
         Return strArrayTemp
 
 NEA_GetEntryDBInfo_Err:
@@ -277,6 +282,9 @@ NEA_GetEntryDBInfo_Err:
                         " Reason=" & Err.Description
 
         MsgBox(strErrMsg, MsgBoxStyle.Critical, NEA_MSG_ID)
+
+        On Error Resume Next
+        If Not rs Is Nothing AndAlso rs.State <> 0 Then rs.Close()
 
         Exit Function
     End Function
