@@ -328,7 +328,7 @@ Partial Friend Class Tab14
         Dim KeyCode As Short = eventArgs.KeyCode
         Dim Shift As Short = eventArgs.KeyData \ &H10000
 
-        If Len(NEAG04_cboNiwariEndYMDGG.Text) > 1 Then
+        If Len(NEAG04_cboNiwariEndYMDGG.Text) > 0 Then
             NEAG04_cboNiwariEndYMDGG.SelectionStart = 0
             NEAG04_cboNiwariEndYMDGG.SelectionLength = Len(NEAG04_cboNiwariEndYMDGG.Text)
         End If
