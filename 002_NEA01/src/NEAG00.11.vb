@@ -29,7 +29,7 @@ Partial Friend Class NEAG00
 		Dim intcnt As Integer = 0
 		Dim strHeader1 As String
 		Dim strHeader2 As String
-		Dim ymd As Date
+		Dim ymd As String
 
 		On Error GoTo exit_function_handler
 
@@ -60,10 +60,10 @@ Partial Friend Class NEAG00
 		FileOpen(intFileNo, strOutFile, OpenMode.Output)
 
 		Dim dt As String = CStr(Today)
-		Dim fmt As String = "yyyy/MM/dd "
+		Dim fmt As String = "yyyy/MM/dd"
 
 		' Every H1 line carries today's date.
-		ymd = CDate(FormatDate(dt, fmt))
+		ymd = FormatDate(dt, fmt)
 
 		intSEQ_No = 0
 
