@@ -32,7 +32,7 @@ Partial Friend Class NEAG00
         Dim intFileNo As Integer
         Dim strFilepath As String
         Dim strDate As String
-        Dim dtCREDATE As Date
+        Dim dtCREDATE As String
         Dim strPrevKishuNO As String
         Dim strKishuNo As String
         Dim intGyoSu As Integer
@@ -73,7 +73,7 @@ Partial Friend Class NEAG00
         strDate = Today
         ' The header date is the run date, not strCreatDate, and the same value goes into every H1
         ' row.
-        dtCREDATE = FormatDate(strDate, "yyyy/MM/dd ")
+        dtCREDATE = FormatDate(strDate, "yyyy/MM/dd")
 
         ' intGyoSu is the position of the next row within the current insurer group. A value of 1
         ' means a new group has started.
