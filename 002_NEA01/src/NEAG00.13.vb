@@ -17,7 +17,7 @@ Partial Friend Class NEAG00
         Dim intCount As Integer
         Dim strKisaiHknNo As String
         Dim strKisaiHknNoOld As String
-        Dim dtToday As Date
+        Dim dtToday As String
         Dim i As Integer
 
         On Error GoTo L0
@@ -54,9 +54,8 @@ Partial Friend Class NEAG00
         intFileNo = FreeFile()
         FileOpen(intFileNo, strFilePath, OpenMode.Output)
 
-        ' The time part is dropped. CStr below then writes the date in the current culture's
-        ' format.
-        dtToday = CDate(FormatDate(CStr(Today), "yyyy/MM/dd "))
+        ' The time part is dropped, and CStr below writes the date in this fixed format.
+        dtToday = FormatDate(CStr(Today), "yyyy/MM/dd")
         ' intCount is the position of the next row within its group. Headers repeat when intCount
         ' Mod 5 = 1. For a 12-row group, headers come before rows 1, 6 and 11.
         intCount = 1
