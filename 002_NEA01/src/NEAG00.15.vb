@@ -39,7 +39,7 @@ Partial Friend Class NEAG00
         Dim strMeisaiKigyoNo As String
         Dim strMae As String
         Dim strHokenSyaNo As String
-        Dim dtmShrSdh As Date
+        Dim dtmShrSdh As String
         '** 2015.06.30 modify start EV0360A
         'ステータス管理アクセス修正
         Dim objADOBinding As ADODB.Recordset
@@ -103,9 +103,8 @@ Partial Friend Class NEAG00
 
         ' Output mode replaces any existing file of the same name.
         FileOpen(intFileNum, strOutFileName, OpenMode.Output)
-        ' dtmShrSdh is a Date, so the H1 lines get its text form from the conversion at
-        ' concatenation, not from the pattern given here.
-        dtmShrSdh = FormatDate(CStr(Today), "yyyy/MM/dd ")
+        ' dtmShrSdh holds the text in the pattern given here, so the H1 lines get that format.
+        dtmShrSdh = FormatDate(CStr(Today), "yyyy/MM/dd")
         '検索結果作業Tbl
         '被保険者記号 と 被保険者番号 のペアで該当レコードが決まります。
         '該当レコードの被保険者記号と被保険者番号をここで記録します。
