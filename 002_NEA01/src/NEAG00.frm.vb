@@ -16,7 +16,7 @@ Partial Friend Class NEAG00
         Dim WW_FileNum As Integer
         Dim strOutput, strWork_1, strWork_2, strStrDate As String
         Dim strNo As String
-        Dim datNow As Date
+        Dim datNow As String
         Dim iCnt_1 As Integer = 0
         Dim strSvcesrCd As String
         Dim strSvcesrCdOld As String
