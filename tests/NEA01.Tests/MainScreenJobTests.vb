@@ -194,4 +194,26 @@ Public Class MainScreenJobTests
         Assert.True(File.Exists(file1))
         Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9003_KAGOTBL"))
     End Sub
+
+    ' The import is committed and then the file cannot be removed (here made immutable, as a locked file):
+    ' the lines stay imported, so the job reports no failure and the list shows them.
+    <Fact>
+    Public Sub CsvTorikomi_FileThatCannotBeRemovedAfterTheCommitStillImports()
+        Dim file1 = Path.Combine(Nea.Dir, "KAGOKEEP.csv"), listed = -1
+        File.WriteAllText(file1, """1731"",""20240501"",""2"",""1310100011"",""131011"",""0000000001"",""202404"",""1102"",""""" & vbCrLf)
+        Process.Start("chattr", "+i """ & file1 & """").WaitForExit()
+        Try
+            Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                         OnFileDialog(file1)
+                                         Press(main, "R1C3C1", -1, "_tbToolbar_Button8")
+                                         listed = Slip.ListCount(main)
+                                     End Sub))
+        Finally
+            Process.Start("chattr", "-i """ & file1 & """").WaitForExit()
+            File.Delete(file1)
+        End Try
+        Assert.Empty(Ui.Messages)
+        Assert.Equal(1, listed)
+        Assert.Equal("1", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9003_KAGOTBL"))
+    End Sub
 End Class
