@@ -216,4 +216,25 @@ Public Class MainScreenJobTests
         Assert.Equal(1, listed)
         Assert.Equal("1", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9003_KAGOTBL"))
     End Sub
+
+    ' 帳票印刷 of a 受給者訂正連絡票 (R1C5) on a machine whose culture is not Japanese: the H1 line keeps today as yyyy/MM/dd.
+    <Fact>
+    Public Sub ChouhyouInsatsu_H1DateKeepsItsFormatInAnyCulture()
+        Dim printDir = Environment.GetEnvironmentVariable("NEA01_PRINTDIR")
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Nea.Sql("N_EntryDB", "INSERT INTO N9004_TEISEITBL (N9004_HOKENSYANO,N9004_CREDATE,N9004_RECSEQ,N9004_HIHKNNO,N9004_TEISEIYMD," &
+                                             "N9004_TEISEIKBN,N9004_SEX,N9004_KOHIFTJGNUM,N9004_POSTCODE,N9004_TRANSKBN,N9004_SYSUSERID) VALUES " &
+                                             "('0000131011','2024-05-01 10:00:00.000','0001','0000000001','20240501','2','1','1','1000001','0','NEA01');")
+                                     Dim culture = System.Threading.Thread.CurrentThread.CurrentCulture
+                                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                                     Try
+                                         Press(main, "R1C5C1", 0, "_tbToolbar_Button3")
+                                     Finally
+                                         System.Threading.Thread.CurrentThread.CurrentCulture = culture
+                                     End Try
+                                 End Sub))
+        Assert.Empty(Ui.Messages)
+        Dim job = Directory.GetFiles(printDir, "XML_5321_*.txt").OrderBy(Function(f) f).Last()
+        Assert.Equal(",""H1""," & Today.ToString("yyyy/MM/dd"), File.ReadAllLines(job)(4))
+    End Sub
 End Class
