@@ -61,8 +61,8 @@ Partial Friend Class NEAG05
             Exit Function
 
         Catch ex As Exception
-            ' If the failure came before the CSV step, Code and Reason still show 0 and an empty
-            ' string.
+            intErrNo = Err.Number
+            strErrReason = ex.Message
             MsgBox("N9012_HIHGSTSTBLテーブルの更新でエラーが発生しました。" & vbNewLine & vbNewLine & _
                    " Code=" & intErrNo & vbNewLine & " Reason=" & strErrReason, _
                    MsgBoxStyle.Critical, Me.Text)
