@@ -237,4 +237,25 @@ Public Class MainScreenJobTests
         Dim job = Directory.GetFiles(printDir, "XML_5321_*.txt").OrderBy(Function(f) f).Last()
         Assert.Equal(",""H1""," & Today.ToString("yyyy/MM/dd"), File.ReadAllLines(job)(4))
     End Sub
+
+    ' A 総合事業費過誤申立書 line without 証記載保険者番号 (NULL) is written with that field empty.
+    <Fact>
+    Public Sub CsvSakusei_NullKisaiHokenshaNoGivesAnEmptyField()
+        Dim csv = ""
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Nea.Sql("N_EntryDB", "INSERT INTO N9007_SGKAGOTBL (N9007_HOKENSYANO,N9007_CREDATE,N9007_RECSEQ,N9007_MOUSITATEYMD,N9007_MOUSITATEKBN," &
+                                         "N9007_JIGYOSYONO,N9007_KISAIHKNNO,N9007_HIHKNNO,N9007_SVCETEIKYOYM,N9007_KAGOYOSIKINO,N9007_KAGORIYUCD,N9007_TRANSKBN,N9007_SYSUSERID) VALUES " &
+                                         "('0000131011','2024-05-01 10:00:00.000','0001','20240501','2','1310100011','131011','0000000001','202404','11','02','0','NEA01')," &
+                                         "('0000131011','2024-05-01 10:00:00.000','0002','20240501','2','1310100029',NULL,'0000000002','202403','12','01','0','NEA01');")
+                                     csv = Path.Combine(CsvFolder("g_strInCsvFolder"), "SJKAGO.csv")
+                                     File.Delete(csv)
+                                     CsvSakusei(main, "R1C6C1")
+                                 End Sub))
+        Assert.Equal({"CSV作成処理が正常終了しました。"}, Ui.Messages.Select(Function(m) m.Text))
+        Assert.Equal({"1,1,0,2,""179"",00,""131011"",""0000000000"",00,""1"",202405,0",
+                      "2,2,""1791"",20240501,""2"",""1310100011"",131011,""0000000001"",202404,""1102""",
+                      "2,3,""1791"",20240501,""2"",""1310100029"",,""0000000002"",202403,""1201""",
+                      "3,4"}, File.ReadAllLines(csv))
+        Assert.Equal("2", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9007_SGKAGOTBL WHERE N9007_TRANSKBN='1'"))
+    End Sub
 End Class
