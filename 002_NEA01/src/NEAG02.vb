@@ -1052,6 +1052,7 @@ LeaveCellERR:
         reason = ""
         If Not NEA_Comn.NEA_MdbConnection_HCAD("HCADaichou", strErrCode, reason) Then
 
+            MsgBox("事業所名情報取得でエラーが発生しました。" & vbCrLf & " Code=" & strErrCode & vbCrLf & " Reason=" & reason, MsgBoxStyle.Critical, Me.Text)
             NEAG02_GetJname = ""
             Exit Function
 
@@ -1072,6 +1073,7 @@ LeaveCellERR:
         ropHCAD = NEA_Comn.g_objADOCn_HCAD.Execute(strSQL)
 
         If ropHCAD.RecordCount = 0 Then
+            NEA_Comn.g_objADOCn_HCAD.Close()
             NEAG02_GetJname = ""
             Exit Function
         End If
@@ -1082,6 +1084,7 @@ LeaveCellERR:
             strJname = Trim(ropHCAD.Fields("事業所名").Value)
         End If
         '事業所台帳DBのCLOSE
+        NEA_Comn.g_objADOCn_HCAD.Close()
         NEA_Comn.g_objADOCn_HCAD = Nothing
 
         NEAG02_GetJname = strJname
