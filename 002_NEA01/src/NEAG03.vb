@@ -965,16 +965,19 @@ ErrorHandler:
 
         'データベース「HCAD」に接続
         If Not (NEA_MdbConnection_HCAD("HCADaichou", iRet, strErrMessage)) Then
+            MsgBox("事業所名情報取得でエラーが発生しました。" & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Critical, Me.Text)
             Return ""
         End If
 
         '事業所名を取得
         If Not (NEAP01_D5211GetValue(strJNo, iRet, strErrMessage)) Then
             MsgBox("事業所名情報取得でエラーが発生しました。" & vbCrLf & "処理を終了します。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Critical, Me.Text)
+            g_objADOCn_HCAD.Close()
             Exit Function
         Else
             'データベース「HCAD」へのアクセスをクローズ
             NEAG03_GetJname = Trim(g_D5211Tbl(0))
+            g_objADOCn_HCAD.Close()
             g_objADOCn_HCAD = Nothing
         End If
 
