@@ -70,4 +70,26 @@ Public Class RecipientCorrectionTests
         Assert.Equal("0000131011|2|0000000002|20240901|131011|ﾃｽﾄ ｼﾞﾛｳ|" & Date.Today.ToString("yyyyMMdd"), Nea.Sql("N_EntryDB",
             "SELECT N9004_HOKENSYANO||'|'||N9004_TEISEIKBN||'|'||N9004_HIHKNNO||'|'||N9004_IDOYMD||'|'||N9004_KISAIHKNNO||'|'||N9004_HIHKNKANA||'|'||N9004_TEISEIYMD FROM N9004_TEISEITBL"))
     End Sub
+
+    ' A typed notice whose 被保険者氏名ｶﾅ holds an apostrophe is saved as typed.
+    <Fact>
+    Public Sub TypedNoticeSavesAKanaNameWithAnApostrophe()
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Insurer, Sub(main)
+                       Dim tv = DirectCast(Ui.Ctl(main, "tvTreeView"), TreeView)
+                       tv.SelectedNode = tv.Nodes.Find("R1C5C1", True)(0)
+                       Ui.OnShown("NEAG04", Sub(f)
+                           For Each p In {"NEAG04_cboIDoYMDGG=5:令和", "NEAG04_cboIDoYMDYY=06", "NEAG04_cboIDoYMDMM=09", "NEAG04_cboIDoYMDDD=01",
+                                          "NEAG04_txtKiSaiHKNNo=131011", "NEAG04_txtHiHKNNo=0000000002", "NEAG04_txtHiHKNKaNa=ｵ'ﾆｰﾙ ｼﾞﾛｳ"}
+                               Ui.Ctl(f, p.Split("="c)(0)).Text = p.Split("="c)(1)
+                           Next
+                           Ui.Click(f, "NEAG04_cmdExec")
+                           If Not f.IsDisposed AndAlso f.Visible Then Ui.Click(f, "NEAG04_cmdEnd")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal("0000000002|ｵ'ﾆｰﾙ ｼﾞﾛｳ", Nea.Sql("N_EntryDB", "SELECT N9004_HIHKNNO||'|'||N9004_HIHKNKANA FROM N9004_TEISEITBL"))
+    End Sub
 End Class
