@@ -258,4 +258,26 @@ Public Class MainScreenJobTests
                       "3,4"}, File.ReadAllLines(csv))
         Assert.Equal("2", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9007_SGKAGOTBL WHERE N9007_TRANSKBN='1'"))
     End Sub
+
+    ' A 給付管理票 whose name and sex are null: its print writes 女 and an empty name, its sent batch lists the row.
+    <Fact>
+    Public Sub NullNameAndSex_PrintAndSentBatchList()
+        Dim printDir = Environment.GetEnvironmentVariable("NEA01_PRINTDIR")
+        Dim listed = -1, name = "?"
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Nea.Sql("N_EntryDB", Kyufu.Replace("'ﾔﾏﾀﾞ ﾀﾛｳ','1','19400101','1'", "NULL,'1','19400101',NULL"))
+                                     Press(main, "R1C1C1", 0, "_tbToolbar_Button3")
+                                     File.Delete(Path.Combine(CsvFolder("g_strInCsvFolder"), "KFKANRI.csv"))
+                                     CsvSakusei(main, "R1C1C1")
+                                     Slip.Node(main, "R1C1C2C1")
+                                     Dim lv = DirectCast(Ui.Ctl(main, "lstListView"), ListView)
+                                     listed = lv.Items.Count
+                                     If listed = 1 AndAlso lv.Items(0).SubItems.Count > 4 Then name = lv.Items(0).SubItems(4).Text
+                                 End Sub))
+        Assert.Equal({"CSV作成処理が正常終了しました。"}, Ui.Messages.Select(Function(m) m.Text))
+        Dim job = Directory.GetFiles(printDir, "XML_8222_*.txt").OrderBy(Function(f) f).Last()
+        Assert.Equal(",""H2"",""131011"",""0000000001"","""",1940/01/01,""女"",""要介護１""", File.ReadAllLines(job)(5))
+        Assert.Equal(1, listed)
+        Assert.Equal("", name)
+    End Sub
 End Class
