@@ -167,4 +167,66 @@ Public Class WelfareNoticeTests
                       ",""H3"","""","""",2024/07/01,""2"",""修正"",",
                       ",""T1"",""ﾃｽﾄ ｼﾞﾛｳ"",1947/02/03,""1"",""男"","}, File.ReadAllLines(jobs().Last()).Skip(4).Take(4))
     End Sub
+
+    ' A postal code typed with a decimal point joins to seven characters, but not to seven digits.
+    <Fact>
+    Public Sub NoticesRefuseAPostalCodeThatIsNotSevenDigits()
+        Ui.Run(Sub()
+                   Nea.LogOn(Nea.Welfare, Sub(main)
+                       List(main, "R1CAC1")
+                       Ui.OnShown("NEAG56", Sub(f)
+                           Fill(f, ChangeEntry)
+                           Fill(f, "NEAG56_txtPostCode3Bit=100", "NEAG56_txtPostCode4Bit=0.01")
+                           Ui.Click(f, "NEAG56_cmdExec")
+                           Ui.Click(f, "NEAG56_cmdEnd")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       List(main, "R1CBC1")
+                       Ui.OnShown("NEAG57", Sub(f)
+                           Fill(f, "NEAG57_cboTeiSeiYMDGG=5:令和", "NEAG57_cboTeiSeiYMDYY=06", "NEAG57_cboTeiSeiYMDMM=07",
+                                "NEAG57_cboTeiSeiYMDDD=01", "NEAG57_txtHiHKNNo=H000000022", "NEAG57_txtKiSaiHKNNo=131011", "NEAG57_cboIDoYMDGG=5:令和",
+                                "NEAG57_cboIDoYMDYY=06", "NEAG57_cboIDoYMDMM=06", "NEAG57_cboIDoYMDDD=01",
+                                "NEAG57_txtPostCode3Bit=100", "NEAG57_txtPostCode4Bit=0.01")
+                           Ui.Click(f, "NEAG57_cmdExec")
+                           Ui.Click(f, "NEAG57_cmdEnd")
+                       End Sub)
+                       Ui.Click(main, "_tbToolbar_Button1")
+                       Ui.Answer(DialogResult.Yes) : main.Close()
+                   End Sub)
+               End Sub)
+        Assert.Equal({"住所地郵便番号に数字以外の値が入力されています。もう一度入力してください。",
+                      "住所地郵便番号に数字以外の値が入力されています。もう一度入力してください。"},
+                     Ui.Messages.Take(2).Select(Function(m) m.Text.Split({vbCrLf}, StringSplitOptions.None).Last()))
+        Assert.Equal("0|0", Nea.Sql("N_EntryDB", "SELECT (SELECT COUNT(*) FROM N9011_HIHGSIDOTBL)||'|'||(SELECT COUNT(*) FROM N9012_HIHGSTSTBL)"))
+    End Sub
+
+    ' Child process: a saved correction notice whose 異動事由 is 04, the reason NEAG57 leaves off its list, is reopened.
+    Public Shared Sub ReopenCorrectionWithReason04()
+        Nea.LogOn(Nea.Welfare, Sub(main)
+            Dim lv = List(main, "R1CBC1")
+            Ui.OnShown("NEAG57", Sub(f)
+                Fill(f, "NEAG57_cboTeiSeiYMDGG=5:令和", "NEAG57_cboTeiSeiYMDYY=06", "NEAG57_cboTeiSeiYMDMM=07",
+                     "NEAG57_cboTeiSeiYMDDD=01", "NEAG57_txtHiHKNNo=H000000022", "NEAG57_txtKiSaiHKNNo=131011", "NEAG57_cboIDoYMDGG=5:令和",
+                     "NEAG57_cboIDoYMDYY=06", "NEAG57_cboIDoYMDMM=06", "NEAG57_cboIDoYMDDD=01")
+                Ui.Click(f, "NEAG57_cmdExec")
+            End Sub)
+            Ui.Click(main, "_tbToolbar_Button1")
+            Nea.Sql("N_EntryDB", "UPDATE N9012_HIHGSTSTBL SET N9012_IDOJIYU = '04'")
+            lv.Items(0).Selected = True
+            Ui.OnShown("NEAG57", Sub(f)
+                Ui.Say("REASON " & Ui.Ctl(f, "NEAG57_cboIDoJiYu").Text)
+                Ui.Click(f, "NEAG57_cmdEnd")
+            End Sub)
+            Ui.Click(main, "_tbToolbar_Button2")
+            Ui.Answer(DialogResult.Yes) : main.Close()
+        End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub CorrectionNoticeWithAReasonLeftOffTheListReopens()
+        Dim r = Ui.Child("WelfareNoticeTests.ReopenCorrectionWithReason04")
+        Assert.True(r.ExitCode = 0, r.Output)
+        Assert.Contains("REASON 04:資格喪失", r.Output)
+        Assert.Contains("RETURNED", r.Output)
+    End Sub
 End Class
