@@ -434,6 +434,7 @@ NEAG11_cmdEnd_Click_err:
                 rs.Close()
             Else
                 ValCheck = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
+                rs.Close()
                 If ValCheck = MsgBoxResult.No Then
                     Exit Sub
                 End If
@@ -677,6 +678,7 @@ NEAG11_cmdExec_Click_err:
             & vbCrLf _
             & " Code=" & Err.Number & vbCrLf _
             & " Reason=" & Err.Description
+        Me.Cursor = Windows.Forms.Cursors.Default
         MsgBox(svsMsg, MsgBoxStyle.Critical, Me.Text)
 
     End Sub
