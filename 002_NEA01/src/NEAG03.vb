@@ -782,6 +782,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler: 
         strErrMessage = "NEAG03(NEAG03_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+        Me.Cursor = System.Windows.Forms.Cursors.Default
         MsgBox(strErrMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
