@@ -440,6 +440,7 @@ LABEL_PROC_ERR:
         ' the caller's values, so callers must start them as "".
         If objRs.RecordCount = 0 Then
             strName = ""
+            g_objADOCn_HCAJ.Close()
             Exit Sub
         Else
             strName = Trim(objRs.Fields("氏名カナ").Value)
@@ -523,6 +524,7 @@ LABEL_PROC_ERR:
             strEnddate = Trim(IIf(IsDBNull(objRs.Fields("認定終了日").Value) = True, "", objRs.Fields("認定終了日").Value))
         End If
 
+        g_objADOCn_HCAJ.Close()
         g_objADOCn_HCAD = Nothing
 
         Exit Sub
