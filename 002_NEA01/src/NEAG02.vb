@@ -1139,6 +1139,7 @@ HCAD_ConnectERR:
         ropHCAJ = NEA_Comn.g_objADOCn_HCAJ.Execute(strSQL)
 
         If ropHCAJ.RecordCount = 0 Then
+            NEA_Comn.g_objADOCn_HCAJ.Close()
             NEAG02_GetHname = ""
             Exit Function
         End If
@@ -1149,6 +1150,7 @@ HCAD_ConnectERR:
             strName = Trim(ropHCAJ.Fields("氏名カナ").Value)
         End If
         '受給者台帳DBのCLOSE
+        NEA_Comn.g_objADOCn_HCAJ.Close()
         NEA_Comn.g_objADOCn_HCAJ = Nothing
 
         NEAG02_GetHname = strName
