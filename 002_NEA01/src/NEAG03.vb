@@ -1009,10 +1009,12 @@ ErrorHandler:
         '被保険者氏名を取得
         If Not (NEAP01_D5311GetValue(strHNo, iRet, strErrMessage)) Then
             MsgBox("被保険者氏名情報取得でエラーが発生しました。" & vbCrLf & "処理を終了します。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Critical, Me.Text)
+            g_objADOCn_HCAJ.Close()
             Exit Function
         Else
             'データベース「HCAJ」へのアクセスをクローズ
             NEAG03_GetHname = Trim(g_D5311Tbl(0))
+            g_objADOCn_HCAJ.Close()
             g_objADOCn_HCAJ = Nothing
         End If
 
