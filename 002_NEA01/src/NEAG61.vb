@@ -444,6 +444,7 @@ ErrorHandler:
         Dim row, col As Integer
         Dim InValue As Dictionary(Of Integer, String)
         InValue = New Dictionary(Of Integer, String)
+        Dim blnTrans As Boolean
 
         strErrMsg = ""
         On Error GoTo ErrorHandler
@@ -673,7 +674,11 @@ ErrorHandler:
         ' reinserts the grid under that same create date, so the set reopens the same way next
         ' time. If the transaction kind is "0" and no create date was given, the first branch runs
         ' instead. Any other combination writes nothing but still reaches the close below.
+        ' The delete and the inserts run in one transaction: a failing statement goes to
+        ' ErrorHandler, which rolls it back and leaves the stored set as it was.
         If m_strTranskbn = "0" AndAlso Not String.Equals(m_strTblCreateDate, "") Then
+            NEA_Comn.g_objADOCn.BeginTrans()
+            blnTrans = True
 
             '既存登録データは無論を削除。
             'N9014_GENIDOTBL (原案作成委託料異動連絡票（基本）情報 テーブル)
@@ -681,11 +686,7 @@ ErrorHandler:
             strSql = strSql & "N9014_HOKENSYANO=" & NEAG61_SqlQuote(m_strHonkenId)
             strSql = strSql & " AND N9014_RECKBN= '1'"
             strSql = strSql & " AND N9014_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
-            If NEA_Comn.NEA_RequestQuery(strSql, iRet, strErrMsg) = False Then
-                MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                Me.Cursor = System.Windows.Forms.Cursors.Default
-                Exit Sub
-            End If
+            NEA_Comn.g_objADOCn.Execute(strSql)
 
             For rowCnt = 1 To Me.NEAG61_vaSp.Sheets(0).RowCount
                 ' Rewinds to the first loaded record for every grid row. The insurer number,
@@ -819,14 +820,10 @@ ErrorHandler:
                 'ダミー項目9桁;
                 strSql = strSql & NEAG61_SqlQuote(m_retNEAG61info.Fields("N9014_DUMMY").Value) & ")"
 
-                ' Same as above: on failure the loop exits, and rows deleted or inserted so far
-                ' stay as they are.
-                If NEA_Comn.NEA_RequestQuery(strSql, iRet, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                NEA_Comn.g_objADOCn.Execute(strSql)
             Next
+            NEA_Comn.g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
         ' This line is reached only if no check or statement above failed.
@@ -843,6 +840,10 @@ ErrorHandler:
         Me.Cursor = System.Windows.Forms.Cursors.Default
         strErrMsg = "NEAG61(NEAG61_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
          & vbCrLf & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            NEA_Comn.g_objADOCn.RollbackTrans()
+        End If
 
         MsgBox(strErrMsg, MsgBoxStyle.Critical, Me.Text)
 
