@@ -423,6 +423,7 @@ NEAG62_cmdEnd_Click_Error:
         Dim delSql As String
         Dim dicSpContent As Dictionary(Of Integer, String) = New Dictionary(Of Integer, String)
         Dim arrSpCode() As String
+        Dim blnTrans As Boolean
 
         strKomkuStr = ""
         strErrMsg = ""
@@ -602,17 +603,16 @@ NEAG62_cmdEnd_Click_Error:
         End If
 
         ' Editing a saved entry deletes the rows with its creation date and inserts the grid rows
-        ' again under the same date.
+        ' again under the same date, in one transaction: a failing statement goes to the error
+        ' label, which rolls it back and leaves the stored entry as it was.
         If String.Equals(m_strTranskbn, "0") AndAlso Not String.Equals(m_strTblCreateDate, "") Then
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             delSql = "DELETE FROM N9014_GENIDOTBL WHERE "
             delSql = delSql & "N9014_HOKENSYANO='" & NEAG62_SqlText(m_strHonkenId) & "'"
             delSql = delSql & " AND N9014_RECKBN= '" & NEAG62_SqlText(m_strRecKbn) & "'"
             delSql = delSql & " AND N9014_CREDATE=#" &  NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
-            If Not NEA_RequestQuery(delSql, iRetcd, strErrMsg) Then
-                MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & CStr(iRetcd) & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                Me.Cursor = System.Windows.Forms.Cursors.Default
-                Exit Sub
-            End If
+            g_objADOCn.Execute(delSql)
             For iRecCnt = 1 To NEAG62_vaSp.Sheets(0).RowCount
                 ' Every row saved in an edit takes its header fields from the first record loaded
                 ' in Load: insurer number, creation date, record kind, reason, transfer kind, user
@@ -701,12 +701,10 @@ NEAG62_cmdEnd_Click_Error:
                 strSQL = strSQL & "#" & strKrkDate & "#,"
                 'ダミー
                 strSQL = strSQL & "'" & NEAG62_SqlText(m_retNEAG62info("N9014_DUMMY").Value) & "')"
-                If Not NEA_RequestQuery(strSQL, iRetcd, strErrMsg) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & CStr(iRetcd) & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL)
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
         ' This is set only after every statement has succeeded, because each failure path leaves
@@ -724,6 +722,10 @@ NEAG62_cmdExec_Click_Error:
         Me.Cursor = System.Windows.Forms.Cursors.Default
 
         strErrMsg = "NEAG62(NEAG62_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         MsgBox(strErrMsg, MsgBoxStyle.Critical, Me.Text)
 		
 	End Sub
