@@ -452,6 +452,7 @@ Form_cmdEnd_err:
 
         Dim errRow As String = ""
         Dim arrRowIndex() As String
+        Dim blnTrans As Boolean
 
         '画面が閉じるエラーを発生する場合、Dobleにします。
         Dim dblValue As Double
@@ -661,20 +662,18 @@ Form_cmdEnd_err:
         End If
 
         ' Edit mode deletes the set loaded at start-up by its creation stamp and writes it back
-        ' under the same N9015_CREDATE, so Load can find it again with the same key.
+        ' under the same N9015_CREDATE, so Load can find it again with the same key. Both run in one
+        ' transaction: a failing statement goes to Form_cmdExec_err, which rolls it back and
+        ' leaves the stored set as it was.
         If m_strTranskbn = "0" AndAlso Not String.Equals(m_strTblCreateDate, "") Then
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             'load時にデータが取得した場合、状態はmodifyです。
             strSQL_DELETE = "DELETE FROM N9015_GENTEITBL WHERE "
             strSQL_DELETE = strSQL_DELETE & "N9015_HOKENSYANO='" & NEAG66_QuoteText(m_strHonkenId) & "'"
             strSQL_DELETE = strSQL_DELETE & " AND N9015_RECKBN= '" & NEAG66_QuoteText(m_strRecKbn) & "'"
             strSQL_DELETE = strSQL_DELETE & " AND N9015_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
-            If Not NEA_RequestQuery(strSQL_DELETE, intMsgNo, strMessage) Then
-                MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-                    & " Code=" & intMsgNo & vbCrLf _
-                    & " Reason=" & strMessage, MsgBoxStyle.Exclamation, Me.Text)
-                Me.Cursor = Cursors.Default
-                Exit Sub
-            End If
+            g_objADOCn.Execute(strSQL_DELETE)
 
             ' Each pass rewinds to the first loaded record. So every re-inserted row takes
             ' CREDATE, IDOJIYUU, TRANSKBN, SYSUSERID, SYSREGDATE and DUMMY from that first record,
@@ -782,14 +781,10 @@ Form_cmdEnd_err:
                 'ダミー
                 strSQL_INSERT = strSQL_INSERT & "'" & NEAG66_QuoteText(m_retNEAG66info.Fields("N9015_DUMMY").Value) & "')"
 
-                If Not NEA_RequestQuery(strSQL_INSERT, intMsgNo, strMessage) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-                        & " Code=" & intMsgNo & vbCrLf _
-                        & " Reason=" & strMessage, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL_INSERT)
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
         ' Tells the menu that this screen saved data.
@@ -805,6 +800,10 @@ Form_cmdEnd_err:
 Form_cmdExec_err:
         Me.Cursor = Cursors.Default
         strMessage = "NEAG66(NEAG66_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         MsgBox(strMessage, MsgBoxStyle.OkOnly + MsgBoxStyle.Critical, Me.Text)
 
     End Sub
