@@ -629,6 +629,7 @@ GetGMousiERR:
             If ropNEA01Cmn.RecordCount = 0 Then
                 ropNEA01Cmn.Close()
             Else
+                ropNEA01Cmn.Close()
                 iRet = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
                 If iRet = vbNo Then    ' [いいえ]
                     Me.Cursor = Windows.Forms.Cursors.Default
@@ -1051,6 +1052,7 @@ LeaveCellERR:
         reason = ""
         If Not NEA_Comn.NEA_MdbConnection_HCAD("HCADaichou", strErrCode, reason) Then
 
+            MsgBox("事業所名情報取得でエラーが発生しました。" & vbCrLf & " Code=" & strErrCode & vbCrLf & " Reason=" & reason, MsgBoxStyle.Critical, Me.Text)
             NEAG02_GetJname = ""
             Exit Function
 
@@ -1071,6 +1073,7 @@ LeaveCellERR:
         ropHCAD = NEA_Comn.g_objADOCn_HCAD.Execute(strSQL)
 
         If ropHCAD.RecordCount = 0 Then
+            NEA_Comn.g_objADOCn_HCAD.Close()
             NEAG02_GetJname = ""
             Exit Function
         End If
@@ -1081,6 +1084,7 @@ LeaveCellERR:
             strJname = Trim(ropHCAD.Fields("事業所名").Value)
         End If
         '事業所台帳DBのCLOSE
+        NEA_Comn.g_objADOCn_HCAD.Close()
         NEA_Comn.g_objADOCn_HCAD = Nothing
 
         NEAG02_GetJname = strJname
@@ -1135,6 +1139,7 @@ HCAD_ConnectERR:
         ropHCAJ = NEA_Comn.g_objADOCn_HCAJ.Execute(strSQL)
 
         If ropHCAJ.RecordCount = 0 Then
+            NEA_Comn.g_objADOCn_HCAJ.Close()
             NEAG02_GetHname = ""
             Exit Function
         End If
@@ -1145,6 +1150,7 @@ HCAD_ConnectERR:
             strName = Trim(ropHCAJ.Fields("氏名カナ").Value)
         End If
         '受給者台帳DBのCLOSE
+        NEA_Comn.g_objADOCn_HCAJ.Close()
         NEA_Comn.g_objADOCn_HCAJ = Nothing
 
         NEAG02_GetHname = strName

@@ -523,6 +523,7 @@ ErrorHandler:
 				rsSaisntblRead.Close()
 			Else
 				btn = CShort(MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text))
+				rsSaisntblRead.Close()
 				If btn = MsgBoxResult.No Then
 					Exit Sub
 				End If
@@ -781,6 +782,7 @@ ErrorHandler:
         Exit Sub
 ErrorHandler: 
         strErrMessage = "NEAG03(NEAG03_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+        Me.Cursor = System.Windows.Forms.Cursors.Default
         MsgBox(strErrMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
@@ -964,16 +966,19 @@ ErrorHandler:
 
         'データベース「HCAD」に接続
         If Not (NEA_MdbConnection_HCAD("HCADaichou", iRet, strErrMessage)) Then
+            MsgBox("事業所名情報取得でエラーが発生しました。" & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Critical, Me.Text)
             Return ""
         End If
 
         '事業所名を取得
         If Not (NEAP01_D5211GetValue(strJNo, iRet, strErrMessage)) Then
             MsgBox("事業所名情報取得でエラーが発生しました。" & vbCrLf & "処理を終了します。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Critical, Me.Text)
+            g_objADOCn_HCAD.Close()
             Exit Function
         Else
             'データベース「HCAD」へのアクセスをクローズ
             NEAG03_GetJname = Trim(g_D5211Tbl(0))
+            g_objADOCn_HCAD.Close()
             g_objADOCn_HCAD = Nothing
         End If
 
@@ -1004,10 +1009,12 @@ ErrorHandler:
         '被保険者氏名を取得
         If Not (NEAP01_D5311GetValue(strHNo, iRet, strErrMessage)) Then
             MsgBox("被保険者氏名情報取得でエラーが発生しました。" & vbCrLf & "処理を終了します。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Critical, Me.Text)
+            g_objADOCn_HCAJ.Close()
             Exit Function
         Else
             'データベース「HCAJ」へのアクセスをクローズ
             NEAG03_GetHname = Trim(g_D5311Tbl(0))
+            g_objADOCn_HCAJ.Close()
             g_objADOCn_HCAJ = Nothing
         End If
 

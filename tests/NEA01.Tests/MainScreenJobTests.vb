@@ -194,4 +194,90 @@ Public Class MainScreenJobTests
         Assert.True(File.Exists(file1))
         Assert.Equal("0", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9003_KAGOTBL"))
     End Sub
+
+    ' The import is committed and then the file cannot be removed (here made immutable, as a locked file):
+    ' the lines stay imported, so the job reports no failure and the list shows them.
+    <Fact>
+    Public Sub CsvTorikomi_FileThatCannotBeRemovedAfterTheCommitStillImports()
+        Dim file1 = Path.Combine(Nea.Dir, "KAGOKEEP.csv"), listed = -1
+        File.WriteAllText(file1, """1731"",""20240501"",""2"",""1310100011"",""131011"",""0000000001"",""202404"",""1102"",""""" & vbCrLf)
+        Process.Start("chattr", "+i """ & file1 & """").WaitForExit()
+        Try
+            Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                         OnFileDialog(file1)
+                                         Press(main, "R1C3C1", -1, "_tbToolbar_Button8")
+                                         listed = Slip.ListCount(main)
+                                     End Sub))
+        Finally
+            Process.Start("chattr", "-i """ & file1 & """").WaitForExit()
+            File.Delete(file1)
+        End Try
+        Assert.Empty(Ui.Messages)
+        Assert.Equal(1, listed)
+        Assert.Equal("1", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9003_KAGOTBL"))
+    End Sub
+
+    ' 帳票印刷 of a 受給者訂正連絡票 (R1C5) on a machine whose culture is not Japanese: the H1 line keeps today as yyyy/MM/dd.
+    <Fact>
+    Public Sub ChouhyouInsatsu_H1DateKeepsItsFormatInAnyCulture()
+        Dim printDir = Environment.GetEnvironmentVariable("NEA01_PRINTDIR")
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Nea.Sql("N_EntryDB", "INSERT INTO N9004_TEISEITBL (N9004_HOKENSYANO,N9004_CREDATE,N9004_RECSEQ,N9004_HIHKNNO,N9004_TEISEIYMD," &
+                                             "N9004_TEISEIKBN,N9004_SEX,N9004_KOHIFTJGNUM,N9004_POSTCODE,N9004_TRANSKBN,N9004_SYSUSERID) VALUES " &
+                                             "('0000131011','2024-05-01 10:00:00.000','0001','0000000001','20240501','2','1','1','1000001','0','NEA01');")
+                                     Dim culture = System.Threading.Thread.CurrentThread.CurrentCulture
+                                     System.Threading.Thread.CurrentThread.CurrentCulture = New System.Globalization.CultureInfo("en-US")
+                                     Try
+                                         Press(main, "R1C5C1", 0, "_tbToolbar_Button3")
+                                     Finally
+                                         System.Threading.Thread.CurrentThread.CurrentCulture = culture
+                                     End Try
+                                 End Sub))
+        Assert.Empty(Ui.Messages)
+        Dim job = Directory.GetFiles(printDir, "XML_5321_*.txt").OrderBy(Function(f) f).Last()
+        Assert.Equal(",""H1""," & Today.ToString("yyyy/MM/dd"), File.ReadAllLines(job)(4))
+    End Sub
+
+    ' A 総合事業費過誤申立書 line without 証記載保険者番号 (NULL) is written with that field empty.
+    <Fact>
+    Public Sub CsvSakusei_NullKisaiHokenshaNoGivesAnEmptyField()
+        Dim csv = ""
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Nea.Sql("N_EntryDB", "INSERT INTO N9007_SGKAGOTBL (N9007_HOKENSYANO,N9007_CREDATE,N9007_RECSEQ,N9007_MOUSITATEYMD,N9007_MOUSITATEKBN," &
+                                         "N9007_JIGYOSYONO,N9007_KISAIHKNNO,N9007_HIHKNNO,N9007_SVCETEIKYOYM,N9007_KAGOYOSIKINO,N9007_KAGORIYUCD,N9007_TRANSKBN,N9007_SYSUSERID) VALUES " &
+                                         "('0000131011','2024-05-01 10:00:00.000','0001','20240501','2','1310100011','131011','0000000001','202404','11','02','0','NEA01')," &
+                                         "('0000131011','2024-05-01 10:00:00.000','0002','20240501','2','1310100029',NULL,'0000000002','202403','12','01','0','NEA01');")
+                                     csv = Path.Combine(CsvFolder("g_strInCsvFolder"), "SJKAGO.csv")
+                                     File.Delete(csv)
+                                     CsvSakusei(main, "R1C6C1")
+                                 End Sub))
+        Assert.Equal({"CSV作成処理が正常終了しました。"}, Ui.Messages.Select(Function(m) m.Text))
+        Assert.Equal({"1,1,0,2,""179"",00,""131011"",""0000000000"",00,""1"",202405,0",
+                      "2,2,""1791"",20240501,""2"",""1310100011"",131011,""0000000001"",202404,""1102""",
+                      "2,3,""1791"",20240501,""2"",""1310100029"",,""0000000002"",202403,""1201""",
+                      "3,4"}, File.ReadAllLines(csv))
+        Assert.Equal("2", Nea.Sql("N_EntryDB", "SELECT COUNT(*) FROM N9007_SGKAGOTBL WHERE N9007_TRANSKBN='1'"))
+    End Sub
+
+    ' A 給付管理票 whose name and sex are null: its print writes 女 and an empty name, its sent batch lists the row.
+    <Fact>
+    Public Sub NullNameAndSex_PrintAndSentBatchList()
+        Dim printDir = Environment.GetEnvironmentVariable("NEA01_PRINTDIR")
+        Dim listed = -1, name = "?"
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Nea.Sql("N_EntryDB", Kyufu.Replace("'ﾔﾏﾀﾞ ﾀﾛｳ','1','19400101','1'", "NULL,'1','19400101',NULL"))
+                                     Press(main, "R1C1C1", 0, "_tbToolbar_Button3")
+                                     File.Delete(Path.Combine(CsvFolder("g_strInCsvFolder"), "KFKANRI.csv"))
+                                     CsvSakusei(main, "R1C1C1")
+                                     Slip.Node(main, "R1C1C2C1")
+                                     Dim lv = DirectCast(Ui.Ctl(main, "lstListView"), ListView)
+                                     listed = lv.Items.Count
+                                     If listed = 1 AndAlso lv.Items(0).SubItems.Count > 4 Then name = lv.Items(0).SubItems(4).Text
+                                 End Sub))
+        Assert.Equal({"CSV作成処理が正常終了しました。"}, Ui.Messages.Select(Function(m) m.Text))
+        Dim job = Directory.GetFiles(printDir, "XML_8222_*.txt").OrderBy(Function(f) f).Last()
+        Assert.Equal(",""H2"",""131011"",""0000000001"","""",1940/01/01,""女"",""要介護１""", File.ReadAllLines(job)(5))
+        Assert.Equal(1, listed)
+        Assert.Equal("", name)
+    End Sub
 End Class
