@@ -34,7 +34,7 @@ Module NUTSUB110
 
     Public Sub Main()
 
-        Dim midasoln As String
+        Dim strErrMsg As String
 
         Dim DsnName As String           'DSN名
 
@@ -82,7 +82,7 @@ Module NUTSUB110
 
         Catch ex As Exception
 
-            midasoln = ex.Message
+            strErrMsg = ex.Message
 
             If IsNothing(m_objADOCn) = False Then
                 If m_objADOCn.State = ADODB.ObjectStateEnum.adStateOpen Then
@@ -93,7 +93,7 @@ Module NUTSUB110
             End If
 
             ' Every failure ends up here as a single line in Err.log.
-            AP_end("異常終了：" & midasoln, 1)
+            AP_end("異常終了：" & strErrMsg, 1)
 
         Finally
 
