@@ -74,7 +74,7 @@ namespace NUTSUB114
             string rtnStr = "";
             // 接続文字列取得
             string connStr = "DSN=N_EntryDB";
-            bool flgN9015 = false;
+            bool flgN9014 = false;
             // ServiceSBT配列を定義して初期化
             ServiceSBT[] arrSBT = new ServiceSBT[]
             {
@@ -117,12 +117,12 @@ namespace NUTSUB114
                         // touched, so running the program a second time changes nothing.
                         if (strTable.Equals("N9014_GENIDOTBL"))
                         {
-                            flgN9015 = true;
+                            flgN9014 = true;
                             break;
                         }
                     }
 
-                    if (!flgN9015)
+                    if (!flgN9014)
                     {
                         // トランザクション開始
                         tran = conn.BeginTransaction();
