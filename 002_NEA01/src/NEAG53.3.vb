@@ -15,19 +15,19 @@ Partial Friend Class NEAG53
 
         Dim i As Integer
         Dim strMSG As String
-        ' Each dropdown gets its own completion list, except sglKyoshoNi, which is one collection
-        ' shared by all eight cmb…Type dropdowns that list arrJissiKBN. Adding to it changes the
-        ' completions of all eight.
-        Dim sglHindo As New AutoCompleteStringCollection
-        Dim sglJyuSho As New AutoCompleteStringCollection
-        Dim sglJjygSho As New AutoCompleteStringCollection
-        Dim sglKrksh As New AutoCompleteStringCollection
-        Dim sglKyoshoIti As New AutoCompleteStringCollection
-        Dim sglKyoshoNi As New AutoCompleteStringCollection
-        Dim sglKyoshoSan As New AutoCompleteStringCollection
-        Dim sglKyoshoShi As New AutoCompleteStringCollection
-        Dim sglKyoshoGo As New AutoCompleteStringCollection
-        Dim sglIyouSyuudan As New AutoCompleteStringCollection
+        ' Each dropdown gets its own completion list, except autoCompleteJissiKBN, which is one
+        ' collection shared by all eight cmb…Type dropdowns that list arrJissiKBN. Adding to it
+        ' changes the completions of all eight.
+        Dim autoCompleteTeiseikbn As New AutoCompleteStringCollection
+        Dim autoCompleteSvcesr As New AutoCompleteStringCollection
+        Dim autoCompleteSougojgstty As New AutoCompleteStringCollection
+        Dim autoCompleteSanteikys As New AutoCompleteStringCollection
+        Dim autoCompleteSikyugd As New AutoCompleteStringCollection
+        Dim autoCompleteJissiKBN As New AutoCompleteStringCollection
+        Dim autoCompleteUndoknktSei As New AutoCompleteStringCollection
+        Dim autoCompleteEiyomngtSei As New AutoCompleteStringCollection
+        Dim autoCompleteKokuknktSei As New AutoCompleteStringCollection
+        Dim autoCompleteJigyohyokkSn As New AutoCompleteStringCollection
         Dim sglKokuho As New AutoCompleteStringCollection
         Dim sglJigyosya As New AutoCompleteStringCollection
 
@@ -94,134 +94,134 @@ Partial Friend Class NEAG53
 
         '値の設定
         ' 訂正区分情報 
-        sglHindo.AddRange(arrTeiseikbn)
+        autoCompleteTeiseikbn.AddRange(arrTeiseikbn)
         ' Items and the completion list come from the same array, so the completion offers only
         ' listed entries. Editable with Append lets the user type a code and have the rest of the
         ' first matching entry appended.
         cmbTeiseikbnType.Items = arrTeiseikbn
         cmbTeiseikbnType.Editable = True
-        cmbTeiseikbnType.AutoCompleteCustomSource = sglHindo
+        cmbTeiseikbnType.AutoCompleteCustomSource = autoCompleteTeiseikbn
         cmbTeiseikbnType.AutoCompleteMode = AutoCompleteMode.Append
         cmbTeiseikbnType.AutoCompleteSource = AutoCompleteSource.CustomSource
         ' サービス種類情報
-        sglJyuSho.AddRange(arrSvcesr)
+        autoCompleteSvcesr.AddRange(arrSvcesr)
         cmbSvcesrType.Items = arrSvcesr
         cmbSvcesrType.Editable = True
-        cmbSvcesrType.AutoCompleteCustomSource = sglJyuSho
+        cmbSvcesrType.AutoCompleteCustomSource = autoCompleteSvcesr
         cmbSvcesrType.AutoCompleteMode = AutoCompleteMode.Append
         cmbSvcesrType.AutoCompleteSource = AutoCompleteSource.CustomSource
         ' 総合事業実施区分情報
-        sglJjygSho.AddRange(arrSougojgstty)
+        autoCompleteSougojgstty.AddRange(arrSougojgstty)
         cmbSougojgsttyType.Items = arrSougojgstty
         cmbSougojgsttyType.Editable = True
-        cmbSougojgsttyType.AutoCompleteCustomSource = sglJjygSho
+        cmbSougojgsttyType.AutoCompleteCustomSource = autoCompleteSougojgstty
         cmbSougojgsttyType.AutoCompleteMode = AutoCompleteMode.Append
         cmbSougojgsttyType.AutoCompleteSource = AutoCompleteSource.CustomSource
         ' 算定方法区分情報
-        sglKrksh.AddRange(arrSanteikys)
+        autoCompleteSanteikys.AddRange(arrSanteikys)
         cmbSanteikysType.Items = arrSanteikys
         cmbSanteikysType.Editable = True
-        cmbSanteikysType.AutoCompleteCustomSource = sglKrksh
+        cmbSanteikysType.AutoCompleteCustomSource = autoCompleteSanteikys
         cmbSanteikysType.AutoCompleteMode = AutoCompleteMode.Append
         cmbSanteikysType.AutoCompleteSource = AutoCompleteSource.CustomSource
         ' 適用額算出上減上限区分算定コード
-        sglKyoshoIti.AddRange(arrSikyugd)
+        autoCompleteSikyugd.AddRange(arrSikyugd)
         cmbSikyugdType.Items = arrSikyugd
         cmbSikyugdType.Editable = True
-        cmbSikyugdType.AutoCompleteCustomSource = sglKyoshoIti
+        cmbSikyugdType.AutoCompleteCustomSource = autoCompleteSikyugd
         cmbSikyugdType.AutoCompleteMode = AutoCompleteMode.Append
         cmbSikyugdType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 共通化Code設定
-        sglKyoshoNi.AddRange(arrJissiKBN)
+        autoCompleteJissiKBN.AddRange(arrJissiKBN)
 
         '事業対象者情報
         cmbJigyotysType.Items = arrJissiKBN
-        ' These eight dropdowns share both arrJissiKBN and sglKyoshoNi, so they always offer
-        ' identical values.
+        ' These eight dropdowns share both arrJissiKBN and autoCompleteJissiKBN, so they always
+        ' offer identical values.
         cmbJigyotysType.Editable = True
-        cmbJigyotysType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbJigyotysType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbJigyotysType.AutoCompleteMode = AutoCompleteMode.Append
         cmbJigyotysType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 総合事業の対象者かどうかの判断情報（要支援1）	
         cmbYosienYitiType.Items = arrJissiKBN
         cmbYosienYitiType.Editable = True
-        cmbYosienYitiType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbYosienYitiType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbYosienYitiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbYosienYitiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 総合事業の対象者かどうかの判断情報（要支援2）
         cmbYosienNiType.Items = arrJissiKBN
         cmbYosienNiType.Editable = True
-        cmbYosienNiType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbYosienNiType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbYosienNiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbYosienNiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 総合事業の対象者かどうかの判断情報（要介護1）	
         cmbYokaigoYitiType.Items = arrJissiKBN
         cmbYokaigoYitiType.Editable = True
-        cmbYokaigoYitiType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbYokaigoYitiType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbYokaigoYitiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbYokaigoYitiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 総合事業の対象者かどうかの判断情報（要介護2）	
         cmbYokaigoNiType.Items = arrJissiKBN
         cmbYokaigoNiType.Editable = True
-        cmbYokaigoNiType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbYokaigoNiType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbYokaigoNiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbYokaigoNiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 総合事業の対象者かどうかの判断情報（要介護3）	
         cmbYokaigoSanType.Items = arrJissiKBN
         cmbYokaigoSanType.Editable = True
-        cmbYokaigoSanType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbYokaigoSanType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbYokaigoSanType.AutoCompleteMode = AutoCompleteMode.Append
         cmbYokaigoSanType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 総合事業の対象者かどうかの判断情報（要介護4）	
         cmbYokaigoShiType.Items = arrJissiKBN
         cmbYokaigoShiType.Editable = True
-        cmbYokaigoShiType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbYokaigoShiType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbYokaigoShiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbYokaigoShiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 総合事業の対象者かどうかの判断情報（要介護5）	
         cmbYokaigoGoType.Items = arrJissiKBN
         cmbYokaigoGoType.Editable = True
-        cmbYokaigoGoType.AutoCompleteCustomSource = sglKyoshoNi
+        cmbYokaigoGoType.AutoCompleteCustomSource = autoCompleteJissiKBN
         cmbYokaigoGoType.AutoCompleteMode = AutoCompleteMode.Append
         cmbYokaigoGoType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 運動機能向上加算の算定有無情報
-        sglKyoshoSan.AddRange(arrUndoknktSei)
+        autoCompleteUndoknktSei.AddRange(arrUndoknktSei)
         cmbUndoknktSeiType.Items = arrUndoknktSei
         cmbUndoknktSeiType.Editable = True
-        cmbUndoknktSeiType.AutoCompleteCustomSource = sglKyoshoSan
+        cmbUndoknktSeiType.AutoCompleteCustomSource = autoCompleteUndoknktSei
         cmbUndoknktSeiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbUndoknktSeiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 栄養マネジメント加算の算定有無情報
-        sglKyoshoShi.AddRange(arrEiyomngtSei)
+        autoCompleteEiyomngtSei.AddRange(arrEiyomngtSei)
         cmbEiyomngtSeiType.Items = arrEiyomngtSei
         cmbEiyomngtSeiType.Editable = True
-        cmbEiyomngtSeiType.AutoCompleteCustomSource = sglKyoshoShi
+        cmbEiyomngtSeiType.AutoCompleteCustomSource = autoCompleteEiyomngtSei
         cmbEiyomngtSeiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbEiyomngtSeiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 口腔機能向上加算の算定有無情報
-        sglKyoshoGo.AddRange(arrKokuknktSei)
+        autoCompleteKokuknktSei.AddRange(arrKokuknktSei)
         cmbKokuknktSeiType.Items = arrKokuknktSei
         cmbKokuknktSeiType.Editable = True
-        cmbKokuknktSeiType.AutoCompleteCustomSource = sglKyoshoGo
+        cmbKokuknktSeiType.AutoCompleteCustomSource = autoCompleteKokuknktSei
         cmbKokuknktSeiType.AutoCompleteMode = AutoCompleteMode.Append
         cmbKokuknktSeiType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
         ' 事業所評価加算の算定有無情報
-        sglIyouSyuudan.AddRange(arrJigyohyokkSn)
+        autoCompleteJigyohyokkSn.AddRange(arrJigyohyokkSn)
         cmbJigyohyokkSnType.Items = arrJigyohyokkSn
         cmbJigyohyokkSnType.Editable = True
-        cmbJigyohyokkSnType.AutoCompleteCustomSource = sglIyouSyuudan
+        cmbJigyohyokkSnType.AutoCompleteCustomSource = autoCompleteJigyohyokkSn
         cmbJigyohyokkSnType.AutoCompleteMode = AutoCompleteMode.Append
         cmbJigyohyokkSnType.AutoCompleteSource = AutoCompleteSource.CustomSource
 
