@@ -921,31 +921,29 @@ Form_cmdReset_err:
         Dim tmpDate As String = String.Empty
         Dim tmpLeaveData As String = String.Empty
         Dim inputdata As Double
-        Dim por As Integer = 0
-        Dim pocol As Integer = 0
-        Dim ponewrow As Integer = 0
-        Dim ponewcol As Integer = 0
+        Dim intCol As Integer = 0
+        Dim intNewCol As Integer = 0
+        Dim intRow As Integer = 0
+        Dim intNewRow As Integer = 0
 
         On Error GoTo Form_LeaveCell_err
 
-        por = eventArgs.Column
-        pocol = eventArgs.NewColumn
-        ponewrow = eventArgs.Row
-        ' ponewrow holds the row being left and ponewcol the row being entered. por and pocol are
-        ' the matching columns.
-        ponewcol = eventArgs.NewRow
+        intCol = eventArgs.Column
+        intNewCol = eventArgs.NewColumn
+        intRow = eventArgs.Row
+        intNewRow = eventArgs.NewRow
         ' First the cell being left is expanded from short input. Then the cell being entered is
         ' shrunk back to short form for editing.
-        Select Case por
+        Select Case intCol
             Case 0, 1 '年月日
                 With NEAG66_vaSp.Sheets(0)
                     ' Short date input is seven characters: a key character, then yy, mm and dd.
                     ' If the key is X and an era entry starts with X, "X050401" becomes that entry
                     ' followed by "05年04月01日". Only the first entry whose result also passes
                     ' IsDate_Check is used; otherwise the text stays as typed.
-                    If Len(.Cells(ponewrow, por).Text) = 7 Then
+                    If Len(.Cells(intRow, intCol).Text) = 7 Then
 
-                        strMsg = .Cells(ponewrow, por).Text
+                        strMsg = .Cells(intRow, intCol).Text
                         g_arrNengou = Split(g_strNengou, "/")
 
                         For iCnt As Integer = 0 To UBound(g_arrNengou)
@@ -953,7 +951,7 @@ Form_cmdReset_err:
                             If Strings.Left(strMsg, 1) = Strings.Left(g_arrNengou(iCnt), 1) Then
                                 tmpDate = g_arrNengou(iCnt) & Mid(strMsg, 2, 2) & "年" & Mid(strMsg, 4, 2) & "月" & Strings.Right(strMsg, 2) & "日"
                                 If IsDate_Check(Strings.Right(tmpDate, Len(tmpDate) - 2)) Then
-                                    .Cells(ponewrow, por).Text = tmpDate
+                                    .Cells(intRow, intCol).Text = tmpDate
                                     Exit For
                                 End If
                             End If
@@ -964,16 +962,16 @@ Form_cmdReset_err:
             Case 6, 7 '年月
                 With NEAG66_vaSp.Sheets(0)
                     ' Year-month input is five characters: the key character, then yy and mm.
-                    If Len(.Cells(ponewrow, por).Text) = 5 Then
+                    If Len(.Cells(intRow, intCol).Text) = 5 Then
 
-                        strMsg = .Cells(ponewrow, por).Text
+                        strMsg = .Cells(intRow, intCol).Text
                         g_arrNengou = Split(g_strNengou, "/")
 
                         For iCnt As Integer = 0 To UBound(g_arrNengou)
                             If Strings.Left(strMsg, 1) = Strings.Left(g_arrNengou(iCnt), 1) Then
                                 tmpDate = g_arrNengou(iCnt) & Mid(strMsg, 2, 2) & "年" & Mid(strMsg, 4, 2) & "月"
                                 If IsDate_Check(Strings.Right(tmpDate, Len(tmpDate) - 2)) Then
-                                    .Cells(ponewrow, por).Text = tmpDate
+                                    .Cells(intRow, intCol).Text = tmpDate
                                     Exit For
                                 End If
                             End If
@@ -986,8 +984,8 @@ Form_cmdReset_err:
                     ' Only half-width numeric text is padded. Under a double-byte default code
                     ' page a full-width character counts two bytes, so length and byte count
                     ' differ.
-                    If IsNumeric(.Cells(ponewrow, por).Text) AndAlso Len(.Cells(ponewrow, por).Text) = System.Text.Encoding.Default.GetByteCount(.Cells(ponewrow, por).Text) Then
-                        inputdata = Val(.Cells(ponewrow, por).Text)
+                    If IsNumeric(.Cells(intRow, intCol).Text) AndAlso Len(.Cells(intRow, intCol).Text) = System.Text.Encoding.Default.GetByteCount(.Cells(intRow, intCol).Text) Then
+                        inputdata = Val(.Cells(intRow, intCol).Text)
                         tmpLeaveData = CStr(inputdata)
                         ' Whole numbers of up to three digits get two decimals: "5" becomes
                         ' "5.00", "05" becomes "5.00" and "100" becomes "100.00". One decimal gets
@@ -996,14 +994,14 @@ Form_cmdReset_err:
                         If InStr(tmpLeaveData, ".") = 0 Then
                             If Len(tmpLeaveData) <= 3 Then
                                 tmpLeaveData = tmpLeaveData + ".00"
-                                .Cells(ponewrow, por).Text = tmpLeaveData
+                                .Cells(intRow, intCol).Text = tmpLeaveData
                             End If
                         Else
                             If Len(tmpLeaveData) <= 6 Then
-                                .Cells(ponewrow, por).Text = tmpLeaveData
+                                .Cells(intRow, intCol).Text = tmpLeaveData
 
                                 If Len(tmpLeaveData) - InStr(tmpLeaveData, ".") = 1 AndAlso Len(tmpLeaveData) <= 5 Then
-                                    .Cells(ponewrow, por).Text = tmpLeaveData & "0"
+                                    .Cells(intRow, intCol).Text = tmpLeaveData & "0"
                                 End If
                             End If
                         End If
@@ -1012,26 +1010,26 @@ Form_cmdReset_err:
                 End With
         End Select
 
-        Select Case pocol
+        Select Case intNewCol
             Case 0, 1 '年月日
 
                 With NEAG66_vaSp.Sheets(0)
-                    If .Cells(ponewcol, pocol).Text <> "" Then
-                        tmpDate = NEAG66_vaSp.Sheets(0).Cells(ponewcol, pocol).Text
+                    If .Cells(intNewRow, intNewCol).Text <> "" Then
+                        tmpDate = NEAG66_vaSp.Sheets(0).Cells(intNewRow, intNewCol).Text
 
                         ' Mid from position 3 drops the key and colon before the date is tested.
-                        If IsDate(NEAG00.FormatDate(Mid(.Cells(ponewcol, pocol).Text, 3, Len(.Cells(ponewcol, pocol).Text) - 1), "yyyy/MM/dd")) Then
+                        If IsDate(NEAG00.FormatDate(Mid(.Cells(intNewRow, intNewCol).Text, 3, Len(.Cells(intNewRow, intNewCol).Text) - 1), "yyyy/MM/dd")) Then
                             ' Positions 5, 8 and 11 take yy, mm and dd from the expanded form,
                             ' which assumes a four-character era entry. A result that is not seven
                             ' characters leaves the text unchanged.
-                            strMsg = Strings.Left(.Cells(ponewcol, pocol).Text, 1) & Mid(.Cells(ponewcol, pocol).Text, 5, 2) & Mid(.Cells(ponewcol, pocol).Text, 8, 2) & Mid(.Cells(ponewcol, pocol).Text, 11, 2)
+                            strMsg = Strings.Left(.Cells(intNewRow, intNewCol).Text, 1) & Mid(.Cells(intNewRow, intNewCol).Text, 5, 2) & Mid(.Cells(intNewRow, intNewCol).Text, 8, 2) & Mid(.Cells(intNewRow, intNewCol).Text, 11, 2)
                             If Len(strMsg) = 7 Then
-                                .Cells(ponewcol, pocol).Text = strMsg
+                                .Cells(intNewRow, intNewCol).Text = strMsg
                             Else
-                                .Cells(ponewcol, pocol).Text = tmpDate
+                                .Cells(intNewRow, intNewCol).Text = tmpDate
                             End If
                         Else
-                            .Cells(ponewcol, pocol).Text = tmpDate
+                            .Cells(intNewRow, intNewCol).Text = tmpDate
                         End If
                     End If
                 End With
@@ -1039,18 +1037,18 @@ Form_cmdReset_err:
             Case 6, 7 '年月
 
                 With NEAG66_vaSp.Sheets(0)
-                    If .Cells(ponewcol, pocol).Text <> "" Then
-                        tmpDate = .Cells(ponewcol, pocol).Text
-                        If IsDate(NEAG00.FormatDate(Mid(.Cells(ponewcol, pocol).Text, 3, Len(.Cells(ponewcol, pocol).Text) - 1), "yyyy/MM")) Then
+                    If .Cells(intNewRow, intNewCol).Text <> "" Then
+                        tmpDate = .Cells(intNewRow, intNewCol).Text
+                        If IsDate(NEAG00.FormatDate(Mid(.Cells(intNewRow, intNewCol).Text, 3, Len(.Cells(intNewRow, intNewCol).Text) - 1), "yyyy/MM")) Then
                             ' Same shortening for year-month, giving five characters.
-                            strMsg = Strings.Left(.Cells(ponewcol, pocol).Text, 1) & Mid(.Cells(ponewcol, pocol).Text, 5, 2) & Mid(.Cells(ponewcol, pocol).Text, 8, 2)
+                            strMsg = Strings.Left(.Cells(intNewRow, intNewCol).Text, 1) & Mid(.Cells(intNewRow, intNewCol).Text, 5, 2) & Mid(.Cells(intNewRow, intNewCol).Text, 8, 2)
                             If Len(strMsg) = 5 Then
-                                .Cells(ponewcol, pocol).Text = strMsg
+                                .Cells(intNewRow, intNewCol).Text = strMsg
                             Else
-                                .Cells(ponewcol, pocol).Text = tmpDate
+                                .Cells(intNewRow, intNewCol).Text = tmpDate
                             End If
                         Else
-                            .Cells(ponewcol, pocol).Text = tmpDate
+                            .Cells(intNewRow, intNewCol).Text = tmpDate
                         End If
                     End If
 
