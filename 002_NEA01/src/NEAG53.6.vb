@@ -151,26 +151,26 @@ ErrorHandler:
 		Dim strDisptmp As String = String.Empty
 		Dim strMsg As String = String.Empty
 		Dim strOld As String = String.Empty
-		Dim x As Integer = 0
-		Dim y As Integer = 0
+		Dim Col As Integer = 0
+		Dim NewCol As Integer = 0
 		Dim Row As Integer = 0
 		Dim NewRow As Integer = 0
 		
 		On Error GoTo ErrorHandler
 		
-		x = eventArgs.Column
-		y = eventArgs.NewColumn
+		Col = eventArgs.Column
+		NewCol = eventArgs.NewColumn
 		Row = eventArgs.Row
 		NewRow = eventArgs.NewRow
 		
 		' The cell being left is expanded from its short code to the full era date, and the cell
 		' being entered is shrunk back to the short code for editing. Expansion runs first, so
 		' moving between two date cells handles both.
-		Select Case x
+		Select Case Col
 			Case 0, 1
 				With NEAG53_vaSp.Sheets(0)
-					If Len(.Cells(Row, x).Text) = 7 Then
-						strDisptmp = .Cells(Row, x).Text
+					If Len(.Cells(Row, Col).Text) = 7 Then
+						strDisptmp = .Cells(Row, Col).Text
 						
 						' The era list is re-split from the "/"-separated global string on every
 						' exit, so changes to that string apply at the next cell exit.
@@ -185,7 +185,7 @@ ErrorHandler:
 								' name. If the date test fails, the next era with the same first
 								' letter is tried; with none left the typed text stays as it is.
 								If NEA_Comn.IsDate_Check(Microsoft.VisualBasic.Right(strOld, Len(strOld) - 2)) Then
-									.Cells(Row, x).Text = strOld
+									.Cells(Row, Col).Text = strOld
 									Exit For
 								End If
 							End If
@@ -197,8 +197,8 @@ ErrorHandler:
 				' 適用開始年月チェック
 				' 表示の年号情報を取得
 				With NEAG53_vaSp.Sheets(0)
-					If Len(.Cells(Row, x).Text) = 5 Then
-						strDisptmp = .Cells(Row, x).Text
+					If Len(.Cells(Row, Col).Text) = 5 Then
+						strDisptmp = .Cells(Row, Col).Text
 						
 						NEA_Comn.g_arrNengou = Split(NEA_Comn.g_strNengou, "/")
 						For i As Integer = 0 To UBound(NEA_Comn.g_arrNengou)
@@ -207,7 +207,7 @@ ErrorHandler:
 								' becomes the era name & "01年04月".
 								strOld = NEA_Comn.g_arrNengou(i) & Mid(strDisptmp, 2, 2) & "年" & Mid(strDisptmp, 4, 2) & "月"
 								If NEA_Comn.IsDate_Check(Microsoft.VisualBasic.Right(strOld, Len(strOld) - 2)) Then
-									.Cells(Row, x).Text = strOld
+									.Cells(Row, Col).Text = strOld
 									Exit For
 								End If
 							End If
@@ -216,26 +216,26 @@ ErrorHandler:
 				End With
 		End Select
 		
-		Select Case y
+		Select Case NewCol
 			Case 0, 1
 				With NEAG53_vaSp.Sheets(0)
-					If .Cells(NewRow, y).Text <> "" Then
-						strOld = NEAG53_vaSp.Sheets(0).Cells(NewRow, y).Text
+					If .Cells(NewRow, NewCol).Text <> "" Then
+						strOld = NEAG53_vaSp.Sheets(0).Cells(NewRow, NewCol).Text
 						
 						' Mid from the third character drops the two-character era name before the
 						' date test; if the test fails, or the result below is short, the original
 						' text is put back.
-						If IsDate(NEAG00.FormatDate(Mid(.Cells(NewRow, y).Text, 3, Len(.Cells(NewRow, y).Text) - 1), "yyyy/MM/dd")) Then
+						If IsDate(NEAG00.FormatDate(Mid(.Cells(NewRow, NewCol).Text, 3, Len(.Cells(NewRow, NewCol).Text) - 1), "yyyy/MM/dd")) Then
 							' This yields 7 characters only when the cell text is at least 12
 							' long; the length check returns shorter text unchanged.
-							strDisptmp = Microsoft.VisualBasic.Left(.Cells(NewRow, y).Text, 1) & Mid(.Cells(NewRow, y).Text, 5, 2) & Mid(.Cells(NewRow, y).Text, 8, 2) & Mid(.Cells(NewRow, y).Text, 11, 2)
+							strDisptmp = Microsoft.VisualBasic.Left(.Cells(NewRow, NewCol).Text, 1) & Mid(.Cells(NewRow, NewCol).Text, 5, 2) & Mid(.Cells(NewRow, NewCol).Text, 8, 2) & Mid(.Cells(NewRow, NewCol).Text, 11, 2)
 							If Len(strDisptmp) = 7 Then
-								.Cells(NewRow, y).Text = strDisptmp
+								.Cells(NewRow, NewCol).Text = strDisptmp
 							Else
-								.Cells(NewRow, y).Text = strOld
+								.Cells(NewRow, NewCol).Text = strOld
 							End If
 						Else
-							.Cells(NewRow, y).Text = strOld
+							.Cells(NewRow, NewCol).Text = strOld
 						End If
 					End If
 				End With
@@ -243,20 +243,20 @@ ErrorHandler:
 				' 日付チェック
 				' 適用開始年月チェック
 				With NEAG53_vaSp.Sheets(0)
-					If .Cells(NewRow, y).Text <> "" Then
-						strOld = .Cells(NewRow, y).Text
+					If .Cells(NewRow, NewCol).Text <> "" Then
+						strOld = .Cells(NewRow, NewCol).Text
 						
-						If IsDate(NEAG00.FormatDate(Mid(.Cells(NewRow, y).Text, 3, Len(.Cells(NewRow, y).Text) - 1), "yyyy/MM")) Then
+						If IsDate(NEAG00.FormatDate(Mid(.Cells(NewRow, NewCol).Text, 3, Len(.Cells(NewRow, NewCol).Text) - 1), "yyyy/MM")) Then
 							' Likewise this yields 5 characters only when the text is at least 9
 							' long.
-							strDisptmp = Microsoft.VisualBasic.Left(.Cells(NewRow, y).Text, 1) & Mid(.Cells(NewRow, y).Text, 5, 2) & Mid(.Cells(NewRow, y).Text, 8, 2)
+							strDisptmp = Microsoft.VisualBasic.Left(.Cells(NewRow, NewCol).Text, 1) & Mid(.Cells(NewRow, NewCol).Text, 5, 2) & Mid(.Cells(NewRow, NewCol).Text, 8, 2)
 							If Len(strDisptmp) = 5 Then
-								.Cells(NewRow, y).Text = strDisptmp
+								.Cells(NewRow, NewCol).Text = strDisptmp
 							Else
-								.Cells(NewRow, y).Text = strOld
+								.Cells(NewRow, NewCol).Text = strOld
 							End If
 						Else
-							.Cells(NewRow, y).Text = strOld
+							.Cells(NewRow, NewCol).Text = strOld
 						End If
 					End If
 				End With
