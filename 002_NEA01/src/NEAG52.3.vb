@@ -33,7 +33,7 @@ Partial Friend Class NEAG52
 
         Dim lResult As Integer          '４．ウィンドウのチェック用
 
-        Dim I15byte As Integer
+        Dim CodeCount As Integer
 
         '20/10/02 権限チェック Mod End
 
@@ -355,13 +355,13 @@ Partial Friend Class NEAG52
                     .Cells(i, 0).Text = NEAG52_FormatGYMD(m_retNEAG52info.Fields("N9006_IDOYMD").Value)
 
                     .Cells(i, 1).CellType = cmbIdokbnType
-                    For I15byte = 0 To UBound(arrIdokbn)
+                    For CodeCount = 0 To UBound(arrIdokbn)
                         ' An entry matches when its first character equals the stored change-type
                         ' code. Exit For keeps the first match, so if two entries share that
                         ' character, the earlier one in list 24 is shown. If nothing matches, the
                         ' cell keeps the dropdown type but stays empty.
-                        If m_retNEAG52info.Fields("N9006_IDOKBNCD").Value.ToString = Strings.Left(arrIdokbn(I15byte), 1) Then
-                            .Cells(i, 1).Text = arrIdokbn(I15byte)
+                        If m_retNEAG52info.Fields("N9006_IDOKBNCD").Value.ToString = Strings.Left(arrIdokbn(CodeCount), 1) Then
+                            .Cells(i, 1).Text = arrIdokbn(CodeCount)
                             Exit For
                         End If
                     Next
@@ -373,12 +373,12 @@ Partial Friend Class NEAG52
                     End If
 
                     .Cells(i, 3).CellType = cmbSvcesrType
-                    For I15byte = 0 To UBound(arrSvcesr)
+                    For CodeCount = 0 To UBound(arrSvcesr)
                         ' The service type code is compared with the first two characters of each
                         ' list 515 entry. A one-character code will not match a two-character
                         ' prefix, so that row shows an empty cell.
-                        If m_retNEAG52info.Fields("N9006_SVCESRCD").Value.ToString = Strings.Left(arrSvcesr(I15byte), 2) Then
-                            .Cells(i, 3).Text = arrSvcesr(I15byte)
+                        If m_retNEAG52info.Fields("N9006_SVCESRCD").Value.ToString = Strings.Left(arrSvcesr(CodeCount), 2) Then
+                            .Cells(i, 3).Text = arrSvcesr(CodeCount)
                             Exit For
                         End If
                     Next
@@ -414,11 +414,11 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_SANTEITANICD").Value.ToString, g_strInit) Then
                             .Cells(i, 9).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrSougojgstty)
+                            For CodeCount = 0 To UBound(arrSougojgstty)
                                 ' This field is matched against two-character prefixes of list
                                 ' 516, the same list as the combo set on this column.
-                                If String.Equals(m_retNEAG52info.Fields("N9006_SANTEITANICD").Value.ToString, Strings.Left(arrSougojgstty(I15byte), 2)) Then
-                                    .Cells(i, 9).Text = arrSougojgstty(I15byte)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_SANTEITANICD").Value.ToString, Strings.Left(arrSougojgstty(CodeCount), 2)) Then
+                                    .Cells(i, 9).Text = arrSougojgstty(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -434,9 +434,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_SANTEIKKNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 11).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrSanteikys)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_SANTEIKKNCD").Value.ToString, Strings.Left(arrSanteikys(I15byte), 2)) Then
-                                    .Cells(i, 11).Text = arrSanteikys(I15byte)
+                            For CodeCount = 0 To UBound(arrSanteikys)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_SANTEIKKNCD").Value.ToString, Strings.Left(arrSanteikys(CodeCount), 2)) Then
+                                    .Cells(i, 11).Text = arrSanteikys(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -448,12 +448,12 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_GENDOTSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 12).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrSikyugd)
+                            For CodeCount = 0 To UBound(arrSikyugd)
                                 ' From here on, the codes are compared with one-character
                                 ' prefixes. A stored value longer than one character never matches
                                 ' and leaves the cell empty.
-                                If String.Equals(m_retNEAG52info.Fields("N9006_GENDOTSKBNCD").Value.ToString, Strings.Left(arrSikyugd(I15byte), 1)) Then
-                                    .Cells(i, 12).Text = arrSikyugd(I15byte)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_GENDOTSKBNCD").Value.ToString, Strings.Left(arrSikyugd(CodeCount), 1)) Then
+                                    .Cells(i, 12).Text = arrSikyugd(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -475,9 +475,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_JIGYOTSSJSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 15).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_JIGYOTSSJSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 15).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_JIGYOTSSJSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 15).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -489,9 +489,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_YOSIEN1JSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 16).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_YOSIEN1JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 16).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_YOSIEN1JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 16).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -503,9 +503,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_YOSIEN2JSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 17).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_YOSIEN2JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 17).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_YOSIEN2JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 17).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -517,9 +517,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG1JSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 18).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG1JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 18).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG1JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 18).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -531,9 +531,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG2JSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 19).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG2JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 19).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG2JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 19).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -545,9 +545,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG3JSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 20).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG3JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 20).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG3JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 20).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -559,9 +559,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG4JSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 21).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG4JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 21).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG4JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 21).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -573,9 +573,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG5JSKBNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 22).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJissiKBN519)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG5JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(I15byte), 1)) Then
-                                    .Cells(i, 22).Text = arrJissiKBN519(I15byte)
+                            For CodeCount = 0 To UBound(arrJissiKBN519)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_YOKAIG5JSKBNCD").Value.ToString, Strings.Left(arrJissiKBN519(CodeCount), 1)) Then
+                                    .Cells(i, 22).Text = arrJissiKBN519(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -589,9 +589,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_UNDOKNKTSEICD").Value.ToString, g_strInit) Then
                             .Cells(i, 23).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrUndoknktSei)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_UNDOKNKTSEICD").Value.ToString, Strings.Left(arrUndoknktSei(I15byte), 1)) Then
-                                    .Cells(i, 23).Text = arrUndoknktSei(I15byte)
+                            For CodeCount = 0 To UBound(arrUndoknktSei)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_UNDOKNKTSEICD").Value.ToString, Strings.Left(arrUndoknktSei(CodeCount), 1)) Then
+                                    .Cells(i, 23).Text = arrUndoknktSei(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -603,9 +603,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_EIYOMNGTSEICD").Value.ToString, g_strInit) Then
                             .Cells(i, 24).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrEiyomngtSei)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_EIYOMNGTSEICD").Value.ToString, Strings.Left(arrEiyomngtSei(I15byte), 1)) Then
-                                    .Cells(i, 24).Text = arrEiyomngtSei(I15byte)
+                            For CodeCount = 0 To UBound(arrEiyomngtSei)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_EIYOMNGTSEICD").Value.ToString, Strings.Left(arrEiyomngtSei(CodeCount), 1)) Then
+                                    .Cells(i, 24).Text = arrEiyomngtSei(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -617,9 +617,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_KOKUKNKTSEICD").Value.ToString, g_strInit) Then
                             .Cells(i, 25).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrKokuknktSei)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_KOKUKNKTSEICD").Value.ToString, Strings.Left(arrKokuknktSei(I15byte), 1)) Then
-                                    .Cells(i, 25).Text = arrKokuknktSei(I15byte)
+                            For CodeCount = 0 To UBound(arrKokuknktSei)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_KOKUKNKTSEICD").Value.ToString, Strings.Left(arrKokuknktSei(CodeCount), 1)) Then
+                                    .Cells(i, 25).Text = arrKokuknktSei(CodeCount)
                                     Exit For
                                 End If
                             Next
@@ -631,9 +631,9 @@ Partial Friend Class NEAG52
                         If String.Equals(m_retNEAG52info.Fields("N9006_JIGYOHYOKKSNCD").Value.ToString, g_strInit) Then
                             .Cells(i, 26).Text = g_strInit
                         Else
-                            For I15byte = 0 To UBound(arrJigyohyokkSn)
-                                If String.Equals(m_retNEAG52info.Fields("N9006_JIGYOHYOKKSNCD").Value.ToString, Strings.Left(arrJigyohyokkSn(I15byte), 1)) Then
-                                    .Cells(i, 26).Text = arrJigyohyokkSn(I15byte)
+                            For CodeCount = 0 To UBound(arrJigyohyokkSn)
+                                If String.Equals(m_retNEAG52info.Fields("N9006_JIGYOHYOKKSNCD").Value.ToString, Strings.Left(arrJigyohyokkSn(CodeCount), 1)) Then
+                                    .Cells(i, 26).Text = arrJigyohyokkSn(CodeCount)
                                     Exit For
                                 End If
                             Next
