@@ -51,9 +51,9 @@ Friend Class NEAG61
         Exit Sub
 
 ErrorHandler:
-        Dim Stime As String = "NEAG61(NEAG61_FormClosed)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
+        Dim strMessage As String = "NEAG61(NEAG61_FormClosed)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
                                 & vbCrLf & " Reason=" & Err.Description
-        MsgBox(Stime, MsgBoxStyle.Critical, Me.Text)
+        MsgBox(strMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     ''' <summary>
@@ -87,9 +87,9 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
-        Dim Stime As String = "NEAG61(NEAG61_cmdAddLine_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
+        Dim strMessage As String = "NEAG61(NEAG61_cmdAddLine_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
                                 & vbCrLf & " Reason=" & Err.Description
-        MsgBox(Stime, MsgBoxStyle.Critical, Me.Text)
+        MsgBox(strMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     ''' <summary>
@@ -113,9 +113,9 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
-        Dim Stime As String = "NEAG61(NEAG61_cmdDelLine_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
+        Dim strMessage As String = "NEAG61(NEAG61_cmdDelLine_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
                                 & vbCrLf & " Reason=" & Err.Description
-        MsgBox(Stime, MsgBoxStyle.Critical, Me.Text)
+        MsgBox(strMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     ''' <summary>
@@ -136,7 +136,7 @@ ErrorHandler:
     ''' <param name="eventArgs"></param>
     Private Sub NEAG61_Load(eventSender As Object, eventArgs As EventArgs) Handles Me.Load
 
-        Dim Stime As String
+        Dim strMessage As String
         Dim idx As Integer
 
         ' 自動完成
@@ -266,7 +266,7 @@ ErrorHandler:
             m_retNEAG61info = NEA_Comn.g_objADOCn.Execute(strSQL)
             ' End stops the whole application, not just this form.
             If m_retNEAG61info.RecordCount = 0 Then
-                MsgBox("原案作成委託料異動連絡票（基本）情報取得でエラーが発生しました。" & vbCrLf & "処理を終了します。" & vbCrLf & vbCrLf & " Code=" & idx & vbCrLf & " Reason=" & Stime, MsgBoxStyle.Critical, Me.Text)
+                MsgBox("原案作成委託料異動連絡票（基本）情報取得でエラーが発生しました。" & vbCrLf & "処理を終了します。" & vbCrLf & vbCrLf & " Code=" & idx & vbCrLf & " Reason=" & strMessage, MsgBoxStyle.Critical, Me.Text)
                 End
             End If
             ' The row count is set before filling, so every cell addressed below exists.
@@ -363,9 +363,9 @@ ErrorHandler:
 LoadError:
         ' After an error in Load the whole application ends.
         Me.Cursor = System.Windows.Forms.Cursors.Default
-        Stime = "NEAG61(Form_Load関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
+        strMessage = "NEAG61(Form_Load関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
              & vbCrLf & " Reason=" & Err.Description
-        MsgBox(Stime, MsgBoxStyle.Critical, Me.Text)
+        MsgBox(strMessage, MsgBoxStyle.Critical, Me.Text)
         End
     End Sub
 
@@ -420,9 +420,9 @@ LoadError:
         Exit Sub
 
 ErrorHandler:
-        Dim Stime As String = "NEAG61(NEAG61_cmdEnd_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
+        Dim strMessage As String = "NEAG61(NEAG61_cmdEnd_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
                                 & vbCrLf & " Reason=" & Err.Description
-        MsgBox(Stime, MsgBoxStyle.Critical, Me.Text)
+        MsgBox(strMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     ''' <summary>
@@ -899,9 +899,9 @@ ErrorHandler:
         Exit Sub
 
 ErrorHandler:
-        Dim Stime As String = "NEAG61(NEAG61_cmdReset_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
+        Dim strMessage As String = "NEAG61(NEAG61_cmdReset_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number _
                                 & vbCrLf & " Reason=" & Err.Description
-        MsgBox(Stime, MsgBoxStyle.Critical, Me.Text)
+        MsgBox(strMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
 
     ''' <summary>
