@@ -238,7 +238,7 @@ ErrorHandler:
 		Dim SaisinTxt As String = ""
 		Dim SvcesrTxt As String = ""
 		Dim SaRuDate() As String
-		Dim Dad As String
+		Dim strToday As String
 		Dim SaRuDate2() As String
 		Dim int1 As Integer
 		On Error GoTo ErrorHandler
@@ -417,13 +417,13 @@ ErrorHandler:
 			' Element 1 is the month, and element 2 starts with the day followed by the time,
 			' hence Left 2.
 			SaRuDate = Split(CStr(Now), "/")
-			Dad = NEAG00.FormatDate((Now).ToString("yyyy/MM/dd"), "ggge年m月d日")
-			SaRuDate2 = Split(Dad, "年")
+			strToday = NEAG00.FormatDate((Now).ToString("yyyy/MM/dd"), "ggge年m月d日")
+			SaRuDate2 = Split(strToday, "年")
 			'申立て日付の年月日
 			For i = 0 To UBound(g_arrNengou)
 				' The first two characters of the formatted date are taken as the era name and
 				' matched against the end of each list entry.
-				If g_arrNengou(i).EndsWith(Mid(Dad, 1, 2)) Then
+				If g_arrNengou(i).EndsWith(Mid(strToday, 1, 2)) Then
 					NEAG03_cboSaRuYMDGG.Text = g_arrNengou(i)
 					Exit For
 				End If
