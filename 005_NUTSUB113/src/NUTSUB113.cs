@@ -256,11 +256,11 @@ namespace NUTSUB113
             sb.Append(string.Format("   FROM N1030_DATASBTTBL"));
             sb.Append(string.Format("  WHERE        N1030_DATASBT = ?"));
 
-            OdbcCommand func = new OdbcCommand(sb.ToString(), odbcConn);
+            OdbcCommand cmd = new OdbcCommand(sb.ToString(), odbcConn);
             // ODBC binds "?" markers by position, not by name. Each command's Add order must
             // therefore match its marker order.
-            func.Parameters.Add("DATASBT", OdbcType.Text);
-            return func;
+            cmd.Parameters.Add("DATASBT", OdbcType.Text);
+            return cmd;
         }
 
         private static OdbcCommand MakeCmdUpdateN1030(OdbcConnection odbcConn)
@@ -284,13 +284,13 @@ namespace NUTSUB113
             sb.Append(string.Format("   WHERE"));
             sb.Append(string.Format("   N1030_DATASBT = ?"));                //'STRING
 
-            OdbcCommand func = new OdbcCommand(sb.ToString(), odbcConn);
+            OdbcCommand cmd = new OdbcCommand(sb.ToString(), odbcConn);
             // The UPDATE text puts the name marker before the key marker, so DATASBTNM is added
             // first. The INSERT adds them in the opposite order. Reordering either list silently
             // swaps code and name.
-            func.Parameters.Add("DATASBTNM", OdbcType.Text);
-            func.Parameters.Add("DATASBT", OdbcType.Text);
-            return func;
+            cmd.Parameters.Add("DATASBTNM", OdbcType.Text);
+            cmd.Parameters.Add("DATASBT", OdbcType.Text);
+            return cmd;
         }
 
         private static OdbcCommand MakeCmdInsertN1030(OdbcConnection odbcConn)
@@ -312,10 +312,10 @@ namespace NUTSUB113
             // UPDATE writes.
             sb.Append(string.Format("    N1030_DUMMY) VALUES(?,?,'','0','0',0,'NAA01',#2024/04/24 00:00:00#,#2024/04/24 00:00:00#,'')"));            //'STRING
 
-            OdbcCommand func = new OdbcCommand(sb.ToString(), odbcConn);
-            func.Parameters.Add("DATASBT", OdbcType.Text);
-            func.Parameters.Add("DATASBTNM", OdbcType.Text);
-            return func;
+            OdbcCommand cmd = new OdbcCommand(sb.ToString(), odbcConn);
+            cmd.Parameters.Add("DATASBT", OdbcType.Text);
+            cmd.Parameters.Add("DATASBTNM", OdbcType.Text);
+            return cmd;
         }
 
         private static OdbcCommand MakeCmdQueryN2030(OdbcConnection odbcConn)
@@ -328,9 +328,9 @@ namespace NUTSUB113
             sb.Append(string.Format("   FROM N2030_PRTDATASBTTBL"));
             sb.Append(string.Format("  WHERE        N2030_DATASBT = ?"));
 
-            OdbcCommand func = new OdbcCommand(sb.ToString(), odbcConn);
-            func.Parameters.Add("DATASBT", OdbcType.Text);
-            return func;
+            OdbcCommand cmd = new OdbcCommand(sb.ToString(), odbcConn);
+            cmd.Parameters.Add("DATASBT", OdbcType.Text);
+            return cmd;
         }
 
         private static OdbcCommand MakeCmdUpdateN2030(OdbcConnection odbcConn)
@@ -350,10 +350,10 @@ namespace NUTSUB113
             sb.Append(string.Format("   WHERE"));
             sb.Append(string.Format("   N2030_DATASBT = ?"));                //'STRING
 
-            OdbcCommand func = new OdbcCommand(sb.ToString(), odbcConn);
-            func.Parameters.Add("DATASBTNM", OdbcType.Text);
-            func.Parameters.Add("DATASBT", OdbcType.Text);
-            return func;
+            OdbcCommand cmd = new OdbcCommand(sb.ToString(), odbcConn);
+            cmd.Parameters.Add("DATASBTNM", OdbcType.Text);
+            cmd.Parameters.Add("DATASBT", OdbcType.Text);
+            return cmd;
         }
 
         private static OdbcCommand MakeCmdInsertN2030(OdbcConnection odbcConn)
@@ -373,10 +373,10 @@ namespace NUTSUB113
             sb.Append(string.Format("    N2030_SYSUPDDATE,"));    //'DATE
             sb.Append(string.Format("    N2030_DUMMY) VALUES(?,?,'','0','0',0,'NAA01',#2024/04/24 00:00:00#,#2024/04/24 00:00:00#,'')"));            //'STRING
 
-            OdbcCommand func = new OdbcCommand(sb.ToString(), odbcConn);
-            func.Parameters.Add("DATASBT", OdbcType.Text);
-            func.Parameters.Add("DATASBTNM", OdbcType.Text);
-            return func;
+            OdbcCommand cmd = new OdbcCommand(sb.ToString(), odbcConn);
+            cmd.Parameters.Add("DATASBT", OdbcType.Text);
+            cmd.Parameters.Add("DATASBTNM", OdbcType.Text);
+            return cmd;
         }
     }
 }
