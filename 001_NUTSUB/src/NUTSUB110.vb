@@ -573,18 +573,18 @@ AP_end_Err:
 
         On Error GoTo AP_end_Err
 
-        Dim gIntFileNo As Short
+        Dim intFileNo As Short
 
         ' FreeFile returns an unused file number, so this does not collide with other open VB file
         ' handles.
-        gIntFileNo = FreeFile()
+        intFileNo = FreeFile()
 
         ' The log is written next to the executable, not in the current directory.
-        FileOpen(gIntFileNo, My.Application.Info.DirectoryPath & "\" & ERR_LOGNM, OpenMode.Output)
+        FileOpen(intFileNo, My.Application.Info.DirectoryPath & "\" & ERR_LOGNM, OpenMode.Output)
 
-        PrintLine(gIntFileNo, pStrMsg)
+        PrintLine(intFileNo, pStrMsg)
 
-        FileClose(gIntFileNo)
+        FileClose(intFileNo)
         Return
 
 AP_end_Err:
