@@ -261,13 +261,13 @@ ErrorHandle:
     Private Sub Timer1_Tick(sender As Object, e As EventArgs) Handles Timer1.Tick
         ' BeginInvoke queues the update on the form's thread and returns at once, so the tick
         ' handler does not wait for the repaint.
-        BeginInvoke(New InvokeDelegate(AddressOf RefressTimeStatus))
+        BeginInvoke(New InvokeDelegate(AddressOf RefreshTimeStatus))
     End Sub
 
     ''' <summary>
     ''' ステータスバーの時刻更新
     ''' </summary>
-    Private Sub RefressTimeStatus()
+    Private Sub RefreshTimeStatus()
         '日付表示更新 
         If Me._NAGG04_stbStatusBar_Panel2.Text <> Date.Now.ToString("yyyy/MM/dd") Then
             ' In .NET format strings, "/" is the current culture's date separator, not a literal
