@@ -18,8 +18,8 @@ Module NUTSUB110
     Dim m_objADOCn As ADODB.Connection
 
     ''' <summary>
-    ''' The schema loops use the literals 2 and 3, which equal these values: TABLE_NAME and
-    ''' COLUMN_NAME in the ODBC Columns result.
+    ''' The positions of TABLE_NAME and COLUMN_NAME in the ODBC Columns result, which the schema
+    ''' loops read.
     ''' </summary>
     Private Const m_ColIndex_TableName As Integer = 2
     Private Const m_ColIndex_ColName As Integer = 3
@@ -135,9 +135,9 @@ Module NUTSUB110
                     ' The table restriction in GetSchema is an ODBC search pattern in which "_"
                     ' matches any character, so the exact name is checked again. The match is a
                     ' case-sensitive string comparison.
-                    If dr.Item(2).ToString = "N9004_TEISEITBL" Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9004_TEISEITBL" Then
                         '1996/10/26(土)
-                        If (dr.Item(3).ToString = "N9004_TOKSYOKUGENGAKTAN") Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9004_TOKSYOKUGENGAKTAN") Then
                             ' False means the column already exists, so the ADD is skipped.
                             Tbl_flg = False
                             Exit For
@@ -146,9 +146,9 @@ Module NUTSUB110
                 Next
 
                 For Each dr As DataRow In dt.Rows
-                    If dr.Item(2).ToString = "N9004_TEISEITBL" Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9004_TEISEITBL" Then
                         '期限付きフラグ
-                        If (dr.Item(3).ToString = "N9004_SIN1GENGAK") Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9004_SIN1GENGAK") Then
                             ' Here False means the obsolete column is present, and that is what
                             ' triggers the DROP.
                             exec_flg = False
@@ -211,8 +211,8 @@ Module NUTSUB110
                 exec_flg = True
                 For Each dr In dt.Rows
                     '1997/12/09
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG1JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG1JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -228,8 +228,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG1JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG1JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -243,8 +243,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG2JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG2JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -258,8 +258,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG2JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG2JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -273,8 +273,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG3JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG3JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -288,8 +288,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG3JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG3JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -303,8 +303,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG4JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG4JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -318,8 +318,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG4JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG4JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -333,8 +333,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG5JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG5JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -348,8 +348,8 @@ Module NUTSUB110
                 '1997/12/09
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9006_SGSARVIDOTBL" Then
-                        If (dr.Item(3).ToString = "N9006_YOKAIG5JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9006_SGSARVIDOTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9006_YOKAIG5JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -397,8 +397,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG1JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG1JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -411,8 +411,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG1JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG1JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -425,8 +425,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG2JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG2JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -439,8 +439,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG2JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG2JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -453,8 +453,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG3JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG3JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -467,8 +467,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG3JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG3JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -481,8 +481,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG4JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG4JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -495,8 +495,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG4JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG4JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -509,8 +509,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG5JSKBNCD") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG5JSKBNCD") Then
                             exec_flg = False
                             Exit For
                         End If
@@ -523,8 +523,8 @@ Module NUTSUB110
 
                 exec_flg = True
                 For Each dr In dt.Rows
-                    If dr.Item(2).ToString = "N9008_SGSARVTSTBL" Then
-                        If (dr.Item(3).ToString = "N9008_YOKAIG5JSKBNNM") Then
+                    If dr.Item(m_ColIndex_TableName).ToString = "N9008_SGSARVTSTBL" Then
+                        If (dr.Item(m_ColIndex_ColName).ToString = "N9008_YOKAIG5JSKBNNM") Then
                             exec_flg = False
                             Exit For
                         End If
