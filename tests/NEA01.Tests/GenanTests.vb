@@ -1,4 +1,4 @@
-' Issue 7: 原案作成委託料 slips (R1CC 異動: menu NEAG60 -> NEAG61 / NEAG62 RecKbn 2, 3; R1CD 訂正: menu NEAG64 ->
+' 原案作成委託料 slips (R1CC 異動: menu NEAG60 -> NEAG61 / NEAG62 RecKbn 2, 3; R1CD 訂正: menu NEAG64 ->
 ' NEAG65 / NEAG66 RecKbn 2, 3), entered, edited and checked through NEAG00's toolbar as a user does.
 Public Class GenanTests
     Shared ReadOnly Row61 As String()() = {

@@ -1,4 +1,4 @@
-' Issue 7: 給付管理票 (R1C1 NEAG01), 介護給付費再審査申立書 (R1C2 NEAG03), 介護給付費過誤申立書 (R1C3 NEAG02) and
+' 給付管理票 (R1C1 NEAG01), 介護給付費再審査申立書 (R1C2 NEAG03), 介護給付費過誤申立書 (R1C3 NEAG02) and
 ' 地域密着型サービスコード異動連絡票 (R1C4 NEAG11), entered, edited and checked through NEAG00's toolbar.
 Public Class KyufuSlipTests
     Shared ReadOnly Row01 As String()() = {

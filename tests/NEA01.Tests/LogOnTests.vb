@@ -1,6 +1,6 @@
 <Assembly: CollectionBehavior(DisableTestParallelization:=True)>
 
-' Issue 6: start, version check, log-on and main screen of NEA01, through the program's own forms.
+' Start, version check, log-on and main screen of NEA01, through the program's own forms.
 Public Class LogOnTests
     Private Const AskEnd As String = "処理を終了します。よろしいですか？"
 

@@ -1,4 +1,4 @@
-' Issue 8: the jobs NEAG00's toolbar runs across slip types (CSV作成, 帳票印刷, データ削除, CSV取込),
+' The jobs NEAG00's toolbar runs across slip types (CSV作成, 帳票印刷, データ削除, CSV取込),
 ' each started through tbToolbar_ButtonClick on rows put into N_EntryDB as the input forms leave them.
 Imports System.IO
 

@@ -1,7 +1,7 @@
 Imports System.Drawing
 Imports System.Reflection
 
-' Issue 7: the recipient correction notice (NEAG04 with tabs Tab11..Tab14), filled from the ledger search
+' The recipient correction notice (NEAG04 with tabs Tab11..Tab14), filled from the ledger search
 ' (NEAG41 -> NEAG42 -> NEAG43 over HCAJukyuusha and VALNENIXJukyuusha) and saved from NEAG00.
 Public Class RecipientCorrectionTests
     <Fact>

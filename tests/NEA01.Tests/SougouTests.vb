@@ -1,4 +1,4 @@
-' Issue 7: 総合事業 slips (R1C6 過誤申立書 NEAG51, R1C7 サービスコード異動 NEAG52, R1C8 サービスコード訂正 NEAG53),
+' 総合事業 slips (R1C6 過誤申立書 NEAG51, R1C7 サービスコード異動 NEAG52, R1C8 サービスコード訂正 NEAG53),
 ' entered, edited and checked through NEAG00's toolbar as a user does.
 Public Class SougouTests
     Shared ReadOnly Row51 As String()() = {
@@ -61,7 +61,7 @@ Public Class SougouTests
         Assert.Equal("202405|31|02", Nea.Sql("N_EntryDB", "SELECT N9007_SVCETEIKYOYM||'|'||N9007_KAGOYOSIKINO||'|'||N9007_KAGORIYUCD FROM N9007_SGKAGOTBL WHERE N9007_RECSEQ='0002'"))
     End Sub
 
-    ' Issue 12: the K of K001 typed on the selected cell goes into it, not to 行削除(&K).
+    ' The K of K001 typed on the selected cell goes into it, not to 行削除(&K).
     <Fact>
     Public Sub Neag52_SavesNewNoticeAndEditReplacesIt()
         Ui.Run(Sub() NewThenEdit("R1C7C1", "NEAG52", Row52, 4, "K001", "SJSCIDO.csv", Csv52))

@@ -1,5 +1,5 @@
-' Issue 7: the welfare office's two per-person notices (NEAG56 異動, NEAG57 訂正), entered from NEAG00.
-' Issue 13: their 帳票印刷.
+' The welfare office's two per-person notices (NEAG56 異動, NEAG57 訂正), entered from NEAG00.
+' Also their 帳票印刷.
 Imports System.IO
 
 Public Class WelfareNoticeTests
