@@ -131,11 +131,11 @@ Friend Class NEAG02
 
         ' Built-in search is off because the KeyPress handler does its own matching on
         ' two-character codes.
-        cmbNumberType.AutoSearch = AutoSearch.Off
+        cmbNumberType.AutoSearch = AutoSearch.None
         cmbNumberType.Items = arrNumber
 
 
-        cmbSaisinType.AutoSearch = AutoSearch.Off
+        cmbSaisinType.AutoSearch = AutoSearch.None
         cmbSaisinType.Items = arrSaisin
 
         ' Only the rows present now get the combo cell types. NEAG02_cmdAddLine_Click sets them on

@@ -12,10 +12,8 @@ Namespace FarPoint.Win
         AlphaNumeric = 2
     End Enum
 
-    ' "Off" is a name the program uses (NEAG02); it means no built-in search, like None.
     Public Enum AutoSearch
         None = 0
-        Off = 0
         MultipleCharacter = 3
     End Enum
 
