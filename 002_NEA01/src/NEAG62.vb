@@ -1366,12 +1366,12 @@ NEAG62_InputSpCheck_Proc_Error:
 
     Private Sub NEAG62_vaSp_KeyDown(sender As Object, e As KeyEventArgs) Handles NEAG62_vaSp.KeyDown
         ' With AutoClipboard off, only this explicit copy runs, placing the selection on the
-        ' clipboard as data. Ctrl+V and EnterCell switch it back on so pasting uses the grid's own
+        ' clipboard as text. Ctrl+V and EnterCell switch it back on so pasting uses the grid's own
         ' handling.
         If e.KeyCode = Keys.C AndAlso e.Control Then
             '　Spreadのコピーを使用する
             NEAG62_vaSp.AutoClipboard = False
-            NEAG62_vaSp_Sheet1.ClipboardCopy(FarPoint.Win.Spread.ClipboardCopyOptions.AsDataFormat)
+            NEAG62_vaSp_Sheet1.ClipboardCopy(FarPoint.Win.Spread.ClipboardCopyOptions.AsString)
         ElseIf e.KeyCode = Keys.V AndAlso e.Control Then
             '　Spreadのペーストを使用する
             NEAG62_vaSp.AutoClipboard = True

@@ -59,12 +59,11 @@ Namespace FarPoint.Win.Spread
         WhenAncestorOfFocused = 1
     End Enum
 
-    ' AsDataFormat and ActiveSheetIncludeHeading are names the program uses (NEAG62, NEAG66).
+    ' ActiveSheetIncludeHeading is a name the program uses (NEAG66).
     ' Every option copies the active cell's text; ActiveSheetIncludeHeading puts the column
     ' caption on a line before it.
     Public Enum ClipboardCopyOptions
         AsString = 5
-        AsDataFormat = 101
         ActiveSheetIncludeHeading = 102
     End Enum
 End Namespace
