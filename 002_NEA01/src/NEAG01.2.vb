@@ -424,7 +424,7 @@ LABEL_PROC_ERR:
             Exit Sub
         End If
 
-        If objRs.State = 1 Then objRs.Close()
+        If objRs.State = ADODB.ObjectStateEnum.adStateOpen Then objRs.Close()
 
         ' Each field is read with its own query. Sorting by 異動年月日 descending makes the first row
         ' the latest ledger entry for this number.
@@ -447,7 +447,7 @@ LABEL_PROC_ERR:
         End If
 
 
-        If objRs.State = 1 Then objRs.Close()
+        If objRs.State = ADODB.ObjectStateEnum.adStateOpen Then objRs.Close()
 
         strSQL = "SELECT 生年月日 FROM D5311_受給者台帳"
         strSQL = strSQL & " where 被保険者番号='" & Replace(strJNo, "'", "''") & "'" & ""
@@ -462,7 +462,7 @@ LABEL_PROC_ERR:
             strBirthday = Trim(objRs.Fields("生年月日").Value)
         End If
 
-        If objRs.State = 1 Then objRs.Close()
+        If objRs.State = ADODB.ObjectStateEnum.adStateOpen Then objRs.Close()
 
         strSQL = "SELECT 性別 FROM D5311_受給者台帳"
         strSQL = strSQL & " where 被保険者番号='" & Replace(strJNo, "'", "''") & "'" & ""
@@ -477,7 +477,7 @@ LABEL_PROC_ERR:
             strSex = Trim(objRs.Fields("性別").Value)
         End If
 
-        If objRs.State = 1 Then objRs.Close()
+        If objRs.State = ADODB.ObjectStateEnum.adStateOpen Then objRs.Close()
 
         strSQL = "SELECT 要介護区分 FROM D5311_受給者台帳"
         strSQL = strSQL & " where 被保険者番号='" & Replace(strJNo, "'", "''") & "'" & ""
@@ -494,7 +494,7 @@ LABEL_PROC_ERR:
             strCode = Trim(IIf(IsDBNull(objRs.Fields("要介護区分").Value) = True, "", objRs.Fields("要介護区分").Value))
         End If
 
-        If objRs.State = 1 Then objRs.Close()
+        If objRs.State = ADODB.ObjectStateEnum.adStateOpen Then objRs.Close()
 
         strSQL = "SELECT 認定開始日 FROM D5311_受給者台帳"
         strSQL = strSQL & " where 被保険者番号='" & Replace(strJNo, "'", "''") & "'" & ""
@@ -509,7 +509,7 @@ LABEL_PROC_ERR:
             strStartdate = Trim(IIf(IsDBNull(objRs.Fields("認定開始日").Value) = True, "", objRs.Fields("認定開始日").Value))
         End If
 
-        If objRs.State = 1 Then objRs.Close()
+        If objRs.State = ADODB.ObjectStateEnum.adStateOpen Then objRs.Close()
 
         strSQL = "SELECT 認定終了日 FROM D5311_受給者台帳"
         strSQL = strSQL & " where 被保険者番号='" & Replace(strJNo, "'", "''") & "'" & ""

@@ -153,8 +153,8 @@ Partial Friend Class NEAG01
         '選択されたレコードから合計レコードを読み込み
         If m_strTblCreateDate <> "" Then
 
-            ' State 1 is an open recordset; it is closed before the variable is reused.
-            If m_retNEAG01info.State = 1 Then m_retNEAG01info.Close()
+            ' An open recordset is closed before the variable is reused.
+            If m_retNEAG01info.State = ADODB.ObjectStateEnum.adStateOpen Then m_retNEAG01info.Close()
 
             ' Detail rows exclude RECSEQ '0099', which is the total record read below. They are
             ' ordered by RECSEQ so the grid follows the stored sequence.
@@ -295,7 +295,7 @@ Partial Friend Class NEAG01
 
             End If
 
-            If m_retNEAG01info_SUM.State = 1 Then m_retNEAG01info_SUM.Close()
+            If m_retNEAG01info_SUM.State = ADODB.ObjectStateEnum.adStateOpen Then m_retNEAG01info_SUM.Close()
             strSQL = "SELECT * FROM N9001_KYUFUTBL where N9001_HOKENSYANO=? and  N9001_CREDATE =? and N9001_RECSEQ='0099'"
 
             cmdSel = New ADODB.Command

@@ -159,7 +159,7 @@ Friend Class NEAG02
         If m_strTblCreateDate <> "" Then
             '前画面からの申立年月日ありの場合はテーブルから該当データを抽出し、その内容を表示する
             'ADOレコードセットの生成
-            If m_retNEAG02info.State = 1 Then
+            If m_retNEAG02info.State = ADODB.ObjectStateEnum.adStateOpen Then
                 m_retNEAG02info.Close()
             End If
 
@@ -1058,7 +1058,7 @@ LeaveCellERR:
 
         End If
 
-        If ropHCAD.State = 1 Then
+        If ropHCAD.State = ADODB.ObjectStateEnum.adStateOpen Then
             ropHCAD.Close()
         End If
 
@@ -1124,7 +1124,7 @@ HCAD_ConnectERR:
 
         End If
 
-        If ropHCAJ.State = 1 Then
+        If ropHCAJ.State = ADODB.ObjectStateEnum.adStateOpen Then
             ropHCAJ.Close()
         End If
 

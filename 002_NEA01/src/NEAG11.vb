@@ -259,7 +259,7 @@ NEAG11_SetCreateDate_err:
         '過去情報を表示
         If m_strTblCreateDate <> "" Then
             'もし、変化点またはレコードセットが開かれていたら、閉じる
-            If m_retNEAG11info.State = 1 Then
+            If m_retNEAG11info.State = ADODB.ObjectStateEnum.adStateOpen Then
                 m_retNEAG11info.Close()
             End If
             '作成日をキーに過去情報を取得

@@ -110,7 +110,7 @@ Friend Class NEAG51
         '遷移形態・処理区分により内容を設定する---------------------------------------
         If m_strTblCreateDate <> "" Then
             '個別復元-----------------------------------------------------------
-            If m_retNEAG51info.State = 1 Then m_retNEAG51info.Close()
+            If m_retNEAG51info.State = ADODB.ObjectStateEnum.adStateOpen Then m_retNEAG51info.Close()
             '介護予防・日常生活支援総合事業費過誤申立書レコードセット取得-----------
             strSQL = "SELECT * FROM N9007_SGKAGOTBL WHERE N9007_HOKENSYANO='" & m_strHonkenId & "' AND  N9007_CREDATE =#"
             ' The filter uses the same yyyy/MM/dd HH:mm:ss form the inserts write. ORDER BY RECSEQ
@@ -929,7 +929,7 @@ ErrorHandler:
         If NEA_MdbConnection_HCAJ("HCAJukyuusha", lngCode, strMsg) = False Then Return ""
 
         '受給者台帳レコードセットのクローズ---------------------------------------------
-        If rsTmp.State = 1 Then rsTmp.Close()
+        If rsTmp.State = ADODB.ObjectStateEnum.adStateOpen Then rsTmp.Close()
 
         '受給者台帳レコードセット作成---------------------------------------------------
         strSQL = "SELECT 氏名カナ FROM D5311_受給者台帳"

@@ -311,10 +311,10 @@ Partial Friend Class NEAG52
         ' m_strTblCloseDate  抽出時は現状データを開いただけなので値が無い。
         If m_strTblCreateDate <> "" Then
 
-            ' State 1 is adStateOpen. The recordset is closed only when open, because calling
+            ' The recordset is closed only when open, because calling
             ' Close on a closed ADO recordset raises an error, which would go to Form_Load_Err and
             ' end the program.
-            If m_retNEAG52info.State = 1 Then m_retNEAG52info.Close()
+            If m_retNEAG52info.State = ADODB.ObjectStateEnum.adStateOpen Then m_retNEAG52info.Close()
 
             ' 11/21 複合キー対応 送信ファイル作成履歴
             '20/06/22 テーブルの統一対応 Mod Start

@@ -75,7 +75,7 @@ Partial Public Class NEAG56
             m_retNEAG56info = New ADODB.Recordset
             If Not m_strTblCreateDate = "" Then
 
-                If m_retNEAG56info.State = 1 Then
+                If m_retNEAG56info.State = ADODB.ObjectStateEnum.adStateOpen Then
                     m_retNEAG56info.Close()
                 End If
                 sWK = "SELECT * FROM N9011_HIHGSIDOTBL "

@@ -103,7 +103,7 @@ Partial Public Class NEAG57
             ' empty one means a new notice, and only the insurer number is proposed.
             If Not m_strTblCreateDate = "" Then
 
-                If m_retNEAG57info.State = 1 Then
+                If m_retNEAG57info.State = ADODB.ObjectStateEnum.adStateOpen Then
                     m_retNEAG57info.Close()
                 End If
                 sWK = "SELECT * FROM N9012_HIHGSTSTBL "

@@ -50,7 +50,7 @@ Public Class NEAG60
 		End If
 		
 		'抽出結果確認ADOの解放
-		If m_retNEAG60info.State = 1 Then
+		If m_retNEAG60info.State = ADODB.ObjectStateEnum.adStateOpen Then
 			m_retNEAG60info.Close()
 		End If
 		
@@ -71,7 +71,7 @@ Public Class NEAG60
 		Dim iCount As Integer = CInt(m_retNEAG60info.Fields(0).Value)
 		
 		'抽出結果確認ADOの解放
-		If m_retNEAG60info.State = 1 Then
+		If m_retNEAG60info.State = ADODB.ObjectStateEnum.adStateOpen Then
 			m_retNEAG60info.Close()
 		End If
 		
@@ -128,7 +128,7 @@ Public Class NEAG60
 cmdExec_Click_Error: 
 		
 		'抽出結果確認ADOの解放
-		If m_retNEAG60info.State = 1 Then
+		If m_retNEAG60info.State = ADODB.ObjectStateEnum.adStateOpen Then
 			m_retNEAG60info.Close()
 		End If
 		

@@ -258,7 +258,7 @@ ErrorHandler:
             .Cells(0, 8).CellType = cmbItakukeisanType
         End With
         If m_strTblCreateDate <> "" Then
-            If m_retNEAG61info.State = 1 Then m_retNEAG61info.Close()
+            If m_retNEAG61info.State = ObjectStateEnum.adStateOpen Then m_retNEAG61info.Close()
             ' Loads only this insurer's change-notice rows (record kind '1') whose create date
             ' equals the one passed in. The date is written as a #-delimited literal in the query.
             strSQL = "SELECT * FROM N9014_GENIDOTBL WHERE N9014_HOKENSYANO=" & NEAG61_SqlQuote(m_strHonkenId) & " AND N9014_RECKBN='1'" & " AND N9014_CREDATE =#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#" & " ORDER BY N9014_RECSEQ"

@@ -250,7 +250,7 @@ NEAG62_cmdDelLine_Click_Error:
         '転入ファイルの場合直接登録する、かぎかっこの中身、日本語追加ばだめ。
         If m_strTblCreateDate <> "" Then
 
-            If m_retNEAG62info.State = 1 Then m_retNEAG62info.Close()
+            If m_retNEAG62info.State = ObjectStateEnum.adStateOpen Then m_retNEAG62info.Close()
             ' Rows of one entry are identified by insurer number, record kind and creation date.
             ' ORDER BY RECSEQ brings them back in the order they were saved.
             strSQL = "SELECT * FROM N9014_GENIDOTBL" & " WHERE N9014_HOKENSYANO='" & NEAG62_SqlText(m_strHonkenId) & "' AND " & "N9014_RECKBN='" & NEAG62_SqlText(m_strRecKbn) & "' AND N9014_CREDATE =#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "# ORDER BY N9014_RECSEQ"

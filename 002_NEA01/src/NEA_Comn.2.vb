@@ -123,8 +123,7 @@ Main_Err:
         ' NEA_GetEntryDBInfo sizes its array from that count.
         g_objADOCn.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        ' State 1 is adStateOpen.
-        If g_objADOCn.State = 1 Then
+        If g_objADOCn.State = ADODB.ObjectStateEnum.adStateOpen Then
             lngErrCode = 0
             strErrMsg = Nothing
             Return True
@@ -155,7 +154,7 @@ NEA_MdbConnection_Err:
 
         g_objADOCn_HCAD.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        If g_objADOCn_HCAD.State = 1 Then
+        If g_objADOCn_HCAD.State = ADODB.ObjectStateEnum.adStateOpen Then
             lngErrCode = 0
             strErrMsg = Nothing
             Return True
@@ -184,7 +183,7 @@ NEA_MdbConnection_HCAD_Err:
 
         g_objADOCn_HCAJ.CursorLocation = ADODB.CursorLocationEnum.adUseClient
 
-        If g_objADOCn_HCAJ.State = 1 Then
+        If g_objADOCn_HCAJ.State = ADODB.ObjectStateEnum.adStateOpen Then
             lngErrCode = 0
             strErrMsg = Nothing
             Return True
@@ -255,7 +254,7 @@ NEA_RequestQuery_Err:
         strQuery = "select N9010_CODEKBN,N9010_CODEDATA,N9010_CODEITEMNM from N9010_CODETBL where N9010_CODEKBN=" & strCode & " order by N9010_CODEDATA"
 
         ' Every call reopens N_EntryDB and replaces g_objADOCn.
-        If Not g_objADOCn Is Nothing AndAlso g_objADOCn.State = 1 Then g_objADOCn.Close()
+        If Not g_objADOCn Is Nothing AndAlso g_objADOCn.State = ADODB.ObjectStateEnum.adStateOpen Then g_objADOCn.Close()
         If NEA_MdbConnection("N_EntryDB;pwd=password", lngErrCode, strErrMsg) = False Then
             MsgBox("介護給付費再審査申立書MDBへの接続に失敗しました。" & vbCrLf & vbCrLf & _
                     " Code=" & lngErrCode & vbCrLf & _
@@ -284,7 +283,7 @@ NEA_GetEntryDBInfo_Err:
         MsgBox(strErrMsg, MsgBoxStyle.Critical, NEA_MSG_ID)
 
         On Error Resume Next
-        If Not rs Is Nothing AndAlso rs.State <> 0 Then rs.Close()
+        If Not rs Is Nothing AndAlso rs.State <> ADODB.ObjectStateEnum.adStateClosed Then rs.Close()
 
         Exit Function
     End Function
