@@ -72,7 +72,7 @@ Public NotInheritable Class Nea
         Next
         For Each cn In {"g_objADOCn", "g_objADOCn_HCAD", "g_objADOCn_HCAJ"}
             Dim c = Comn(cn)
-            If c IsNot Nothing AndAlso c.State = 1 Then c.Close()
+            If c IsNot Nothing AndAlso c.State = ADODB.ObjectStateEnum.adStateOpen Then c.Close()
             SetComn(cn, Nothing)
         Next
         ' The modules' globals start as in a new process: defaults, then their declared initial values.
