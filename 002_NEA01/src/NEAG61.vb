@@ -1244,7 +1244,7 @@ ErrorHandler:
         ' switches it back on so the built-in paste runs.
         If e.KeyCode = Keys.C AndAlso e.Control Then
             NEAG61_vaSp.AutoClipboard = False
-            Me.NEAG61_vaSp_Sheet1.ClipboardCopy(CType(5, ClipboardCopyOptions))
+            Me.NEAG61_vaSp_Sheet1.ClipboardCopy(ClipboardCopyOptions.AsString)
         ElseIf e.KeyCode = Keys.V AndAlso e.Control Then
             NEAG61_vaSp.AutoClipboard = True
         End If

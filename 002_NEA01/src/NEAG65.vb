@@ -1321,7 +1321,7 @@ ErrorHandler:
         If e.KeyCode = Keys.C AndAlso e.Control Then
             '自動クリップボードコピー
             NEAG65_vaSp.AutoClipboard = False
-            NEAG65_vaSp_Sheet1.ClipboardCopy(CType(5, ClipboardCopyOptions))
+            NEAG65_vaSp_Sheet1.ClipboardCopy(ClipboardCopyOptions.AsString)
         ElseIf e.KeyCode = Keys.V AndAlso e.Control Then
             '自動クリップボードペースト
             NEAG65_vaSp.AutoClipboard = True
