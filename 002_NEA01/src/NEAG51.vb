@@ -812,7 +812,7 @@ ErrorHandler:
             .ActiveRowIndex = 0
             .ActiveColumnIndex = 0
             NEAG51_vaSp.ActiveSheet.SetActiveCell(0, 0)
-            NEAG51_vaSp.ShowActiveCell(CType(0, FarPoint.Win.Spread.VerticalPosition), CType(0, FarPoint.Win.Spread.HorizontalPosition))
+            NEAG51_vaSp.ShowActiveCell(FarPoint.Win.Spread.VerticalPosition.Top, FarPoint.Win.Spread.HorizontalPosition.Left)
         End With
         '行追加ボタンにフォーカス移動
         NEAG51_cmdAddLine.Focus()
@@ -1300,10 +1300,10 @@ ErrorHandler:
     Private Sub NEAG51_EditEnter()
         Dim input_map As New FarPoint.Win.Spread.InputMap
 
-        input_map = NEAG51_vaSp.GetInputMap(CType(0, FarPoint.Win.Spread.InputMapMode))
+        input_map = NEAG51_vaSp.GetInputMap(FarPoint.Win.Spread.InputMapMode.WhenFocused)
         input_map.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), FarPoint.Win.Spread.SpreadActions.MoveToNextColumnWrap)
         input_map.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.Shift), FarPoint.Win.Spread.SpreadActions.MoveToPreviousColumnWrap)
-        input_map = NEAG51_vaSp.GetInputMap(CType(1, FarPoint.Win.Spread.InputMapMode))
+        input_map = NEAG51_vaSp.GetInputMap(FarPoint.Win.Spread.InputMapMode.WhenAncestorOfFocused)
         input_map.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.None), FarPoint.Win.Spread.SpreadActions.MoveToNextColumnWrap)
         input_map.Put(New FarPoint.Win.Spread.Keystroke(Keys.Enter, Keys.Shift), FarPoint.Win.Spread.SpreadActions.MoveToPreviousColumnWrap)
         NEAG51_vaSp.Focus()
