@@ -70,8 +70,8 @@ Partial Public Class NEAG56
         Dim strIdouKbn As String = String.Empty
         Dim strYoKaiGKbn As String = String.Empty
         Try
-            strIdouKbn = NEA_Comn.NEA_GetValue(Me.Tab21.NEAG56_cboIdouKBN.Text, CStr(1))
-            strYoKaiGKbn = NEA_Comn.NEA_GetValue(Me.Tab21.NEAG56_cboYoKaiGKBN.Text, CStr(1))
+            strIdouKbn = NEA_Comn.NEA_GetValue(Me.Tab21.NEAG56_cboIdouKBN.Text, "1")
+            strYoKaiGKbn = NEA_Comn.NEA_GetValue(Me.Tab21.NEAG56_cboYoKaiGKBN.Text, "1")
             If dtChkType = DateChkType.Required Then
                 If strYmdgg = "" AndAlso strYmdyy = "" AndAlso strYmdmm = "" AndAlso strYmddd = "" Then
                     Return False
@@ -114,7 +114,7 @@ Partial Public Class NEAG56
                 If Not isAsteriskValid Then
                     Return False
                 End If
-                If NEA_Comn.NEA_GetValue(Me.Tab21.NEAG56_cboIdouKBN.Text, CStr(1)) = "1" Then
+                If NEA_Comn.NEA_GetValue(Me.Tab21.NEAG56_cboIdouKBN.Text, "1") = "1" Then
                     Return False
                 End If
                 If strYmdyy = "" AndAlso strYmdmm = "" AndAlso strYmddd = "" Then
@@ -149,8 +149,8 @@ Partial Public Class NEAG56
                 If strYmdgg1 = "" AndAlso strYmdyy1 = "" AndAlso strYmdmm1 = "" AndAlso strYmddd1 = "" Then
                     Return 1
                 End If
-                strDate1 = NEAG56_GetTYMD(NEA_Comn.NEA_GetValue(strYmdgg1, CStr(2)), strYmdyy1, strYmdmm1, strYmddd1)
-                strDate2 = NEAG56_GetTYMD(NEA_Comn.NEA_GetValue(strYmdgg2, CStr(2)), strYmdyy2, strYmdmm2, strYmddd2)
+                strDate1 = NEAG56_GetTYMD(NEA_Comn.NEA_GetValue(strYmdgg1, "2"), strYmdyy1, strYmdmm1, strYmddd1)
+                strDate2 = NEAG56_GetTYMD(NEA_Comn.NEA_GetValue(strYmdgg2, "2"), strYmdyy2, strYmdmm2, strYmddd2)
                 ' The g_strInit marker on either side skips the comparison.
                 If strDate1 = NEA_Comn.g_strInit OrElse strDate2 = NEA_Comn.g_strInit Then
                     Return 0

@@ -69,7 +69,7 @@ Partial Public Class NEAG57
 
             ' Each code list is read from the entry table by its numeric id. The resulting array
             ' is kept in a field so that stored codes can be matched back to full entries.
-            arrIDoJiYu = NEA_GetEntryDBInfo(CStr(25))
+            arrIDoJiYu = NEA_GetEntryDBInfo("25")
             Dim arrIDoJiYuAll() As String = arrIDoJiYu
             Dim NEAG57IDOJIYU_list As ArrayList = New ArrayList(arrIDoJiYu)
             ' The change-reason entry whose code starts with "04" is dropped, so it can never be
@@ -81,21 +81,21 @@ Partial Public Class NEAG57
             arrIDoJiYu = NEAG57IDOJIYU_list.ToArray(GetType(String))
 
             Tab31.NEAG57_cboIDoJiYu.Items.AddRange(arrIDoJiYu)
-            arrSex = NEA_GetEntryDBInfo(CStr(18))
+            arrSex = NEA_GetEntryDBInfo("18")
             Tab31.NEAG57_cboSex.Items.AddRange(arrSex)
-            arrMYoKaiGKbn = NEA_GetEntryDBInfo(CStr(27))
+            arrMYoKaiGKbn = NEA_GetEntryDBInfo("27")
             Tab31.NEAG57_cboMYoKaiGKBN.Items.AddRange(arrMYoKaiGKbn)
-            arrYoKaiGKbn = NEA_GetEntryDBInfo(CStr(1))
+            arrYoKaiGKbn = NEA_GetEntryDBInfo("1")
             Tab31.NEAG57_cboYoKaiGKBN.Items.AddRange(arrYoKaiGKbn)
-            arrSaKuSeiKbn = NEA_GetEntryDBInfo(CStr(17))
+            arrSaKuSeiKbn = NEA_GetEntryDBInfo("17")
             Tab31.NEAG57_cboSaKuSeiKBN.Items.AddRange(arrSaKuSeiKbn)
-            arrHNSNSeiKbn = NEA_GetEntryDBInfo(CStr(30))
+            arrHNSNSeiKbn = NEA_GetEntryDBInfo("30")
             Tab31.NEAG57_cboHNSNSeiKBN.Items.AddRange(arrHNSNSeiKbn)
-            arrKoHiFTJGNum = NEA_GetEntryDBInfo(CStr(28))
+            arrKoHiFTJGNum = NEA_GetEntryDBInfo("28")
             Tab31.NEAG57_cboKoHiFTJGNum.Items.AddRange(arrKoHiFTJGNum)
-            arrSNSeiSbt = NEA_GetEntryDBInfo(CStr(29))
+            arrSNSeiSbt = NEA_GetEntryDBInfo("29")
             Tab31.NEAG57_cboSNSeiSBT.Items.AddRange(arrSNSeiSbt)
-            arrSyokiboSvKbn = NEA_GetEntryDBInfo(CStr(513))
+            arrSyokiboSvKbn = NEA_GetEntryDBInfo("513")
             Tab32.NEAG57_cboSyokiboKyotakuServiceRiyo.Items.AddRange(arrSyokiboSvKbn)
 
             m_retNEAG57info = New ADODB.Recordset

@@ -175,17 +175,17 @@ ErrorHandler:
         Call NEAG61_EditEnter()
 
         ''異動区分マスタ
-        arrIdokbn = NEA_Comn.NEA_GetEntryDBInfo(CStr(24))
+        arrIdokbn = NEA_Comn.NEA_GetEntryDBInfo("24")
         'サービス種類
-        arrSvcesr = NEA_Comn.NEA_GetEntryDBInfo(CStr(532))
+        arrSvcesr = NEA_Comn.NEA_GetEntryDBInfo("532")
         ''委託料設定単位
-        arrItakutani = NEA_Comn.NEA_GetEntryDBInfo(CStr(528))
+        arrItakutani = NEA_Comn.NEA_GetEntryDBInfo("528")
         ''原案作成委託料請求先マスタ
-        arrItakuseikyu = NEA_Comn.NEA_GetEntryDBInfo(CStr(529))
+        arrItakuseikyu = NEA_Comn.NEA_GetEntryDBInfo("529")
         ''委託料種類マスタ
-        arrItakusyurui = NEA_Comn.NEA_GetEntryDBInfo(CStr(530))
+        arrItakusyurui = NEA_Comn.NEA_GetEntryDBInfo("530")
         ''委託料計算端数処理方法マスタ
-        arrItakukeisan = NEA_Comn.NEA_GetEntryDBInfo(CStr(531))
+        arrItakukeisan = NEA_Comn.NEA_GetEntryDBInfo("531")
 
         ' 異動年月日に対するエントリー制御を行う
         txtIdoymdType.MaxLength = 13
