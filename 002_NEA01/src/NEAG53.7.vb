@@ -181,7 +181,7 @@ Partial Friend Class NEAG53
 
         '証記載保険者番号
         If String.IsNullOrEmpty(dicSpContent(4)) Then
-            strSpCode = CStr(4)
+            strSpCode = 4
             strErrMsg = "証記載保険者番号が設定されていません。設定してください。"
             Return False
         ElseIf Not Regex.Match(dicSpContent(4), "^[0-9]+$").Success Then
@@ -373,7 +373,7 @@ Partial Friend Class NEAG53
         '事業対象者実施区分
         If String.IsNullOrEmpty(dicSpContent(17)) = False AndAlso dicSpContent(17) <> g_strInit Then
             If Array.LastIndexOf(arrJissiKBN, dicSpContent(17)) < 0 Then
-                strSpCode = CStr(17)
+                strSpCode = 17
                 strErrMsg = "事業対象者実施区分に誤りがあります。もう一度入力してください。"
                 Return False
             End If
@@ -400,7 +400,7 @@ Partial Friend Class NEAG53
         '要介護１受給者実施区分
         If String.IsNullOrEmpty(dicSpContent(20)) = False AndAlso dicSpContent(20) <> g_strInit Then
             If Array.LastIndexOf(arrJissiKBN, dicSpContent(20)) < 0 Then
-                strSpCode = CStr(20)
+                strSpCode = 20
                 strErrMsg = "要介護１受給者実施区分に誤りがあります。もう一度入力してください。"
                 Return False
             End If
