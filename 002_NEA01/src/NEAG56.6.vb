@@ -19,8 +19,8 @@ Partial Public Class NEAG56
             '被保険者番号
             m_strHonkenId = Mid$(g_strHihknNo, 2, 10)
             ' フォームの表示位置を設定する
-            Me.Left = CInt((CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width) - CInt(Me.Width)) / 2)
-            Me.Top = CInt((CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height) - CInt(Me.Height)) / 2)
+            Me.Left = CInt((System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - Me.Width) / 2)
+            Me.Top = CInt((System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - Me.Height) / 2)
 
             _NEAG56_stbInf_Panel2.Text = Date.Now.ToString("yyyy/MM/dd")
             _NEAG56_stbInf_Panel3.Text = Date.Now.ToString("HH:mm")

@@ -22,11 +22,11 @@ Partial Public Class NEAG57
             '被保険者番号
             m_strHonkenId = Mid$(g_strHihknNo, 2, 10)
             ' フォームの表示位置を設定する
-            Me.Left = CInt((CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width) - CInt(Me.Width)) / 2)
+            Me.Left = CInt((System.Windows.Forms.Screen.PrimaryScreen.Bounds.Width - Me.Width) / 2)
             ' The form is centred on the primary screen. For example, a 1080-pixel-high screen and
             ' a 601-pixel-high form give 479 / 2 = 239.5, and CInt rounds this to the even value
             ' 240.
-            Me.Top = CInt((CInt(System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height) - CInt(Me.Height)) / 2)
+            Me.Top = CInt((System.Windows.Forms.Screen.PrimaryScreen.Bounds.Height - Me.Height) / 2)
 
             ' The status bar shows the date and time the form was opened. They are not refreshed
             ' here.
