@@ -19,18 +19,13 @@ Partial Friend Class NEAG05
 		Dim strCsvKLine As String
 		Dim strCsvMLine As String
 		
-		Dim lngRecCount As Integer
 		' This counter and lngGyoCount are Short. Converting the incremented values back to Short
 		' overflows above 32767, so the records plus the header and closing lines must stay within
 		' that; an overflow ends in the Catch with False.
 		Dim lngLoopCount As Short
-		Dim strWork As String
 		
 		Dim intFileNo As Integer
-		Dim cSK As String
-		Dim sOtherKind As String
 		Dim strCsvFileName As String
-		Dim strPgmId As String
         Dim lngGyoCount As Short
 		Dim strHihknnum As String
 

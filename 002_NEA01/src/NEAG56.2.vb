@@ -37,7 +37,6 @@ Partial Public Class NEAG56
     '''</summary>
     Private Sub NEAG56_cmdReset_Click() Handles NEAG56_cmdReset.Click
 
-        Dim intRet As Integer
         Dim strErrMsg As String
         strErrMsg = String.Empty
 

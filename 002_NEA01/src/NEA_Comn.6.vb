@@ -825,7 +825,6 @@ ErrorHandler:
         If String.Equals(strDate, g_strInit) Then
             NEA_FormatYMD = g_strInit
         Else
-            Dim sDate As String
             Dim temp As String
             If strDate.Length = 10 Then
                 temp = NEAG00.FormatDate(Microsoft.VisualBasic.Mid(strDate, 3), "yyyy/MM")
