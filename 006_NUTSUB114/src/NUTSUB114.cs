@@ -60,7 +60,7 @@ namespace NUTSUB114
                     }
                 }
             }
-            catch (Exception ex)
+            catch (Exception)
             {
 
             }
@@ -199,7 +199,7 @@ namespace NUTSUB114
                         tran.Rollback();
                         conn.Close();
                     }
-                    catch (Exception exInner)
+                    catch (Exception)
                     {
 
                     }
