@@ -116,7 +116,6 @@ Module NUTSUB110
         Dim SQL As String = String.Empty
         Dim exec_flg As Boolean = True
         Dim Tbl_flg As Boolean = True
-        Dim dateStr As String = String.Empty
 
         Try
             ' The schema is read on a separate ODBC connection with the same string, while the
@@ -195,7 +194,6 @@ Module NUTSUB110
 
             Dim dr As DataRow
             Dim dt As DataTable
-            Dim dateStr As String = String.Empty
 
             Using cn As New System.Data.Odbc.OdbcConnection()
 
@@ -384,7 +382,6 @@ Module NUTSUB110
 
             Dim dr As DataRow
             Dim dt As DataTable
-            Dim dateStr As String = String.Empty
 
             Using cn As New System.Data.Odbc.OdbcConnection()
 
