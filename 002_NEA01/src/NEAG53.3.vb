@@ -28,8 +28,6 @@ Partial Friend Class NEAG53
         Dim autoCompleteEiyomngtSei As New AutoCompleteStringCollection
         Dim autoCompleteKokuknktSei As New AutoCompleteStringCollection
         Dim autoCompleteJigyohyokkSn As New AutoCompleteStringCollection
-        Dim sglKokuho As New AutoCompleteStringCollection
-        Dim sglJigyosya As New AutoCompleteStringCollection
 
 
         '初期処理

@@ -144,10 +144,6 @@ NEAG62_cmdDelLine_Click_Error:
 	Private Sub NEAG62_Load(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles MyBase.Load
         Dim ACSource1 As New System.Windows.Forms.AutoCompleteStringCollection
         Dim ACSource2 As New System.Windows.Forms.AutoCompleteStringCollection
-        Dim ACSource3 As New System.Windows.Forms.AutoCompleteStringCollection
-        Dim ACSource4 As New System.Windows.Forms.AutoCompleteStringCollection
-        Dim ACSource5 As New System.Windows.Forms.AutoCompleteStringCollection
-        Dim ACSource6 As New System.Windows.Forms.AutoCompleteStringCollection
 		'項目設定
 		Dim strErrNo As Integer
 		Dim i As Integer

@@ -152,12 +152,8 @@ Form_DellLine_err:
         Dim i As Integer
         Dim strMessage As String
 
-        Dim strSource As New AutoCompleteStringCollection()
         Dim cmbSource As New AutoCompleteStringCollection()
         Dim cmbSource1 As New AutoCompleteStringCollection()
-        Dim cmbSource2 As New AutoCompleteStringCollection()
-        Dim cmbSource3 As New AutoCompleteStringCollection()
-        Dim cmbSource4 As New AutoCompleteStringCollection()
 
         strMessage = ""
         On Error GoTo Form_Load_err
