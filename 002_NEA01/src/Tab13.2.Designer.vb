@@ -1,4 +1,0 @@
-Partial Class Tab13
-    Inherits System.Windows.Forms.UserControl
-
-End Class
