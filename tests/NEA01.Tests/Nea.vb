@@ -95,7 +95,7 @@ Public NotInheritable Class Nea
         Next
     End Sub
 
-    ''' <summary>Fresh DBs, then Sub Main's steps (NEA_Comn.2.vb) up to NEAG99, each failing the test
+    ''' <summary>Fresh DBs, then Sub Main's steps (NEA_Comn.MainAndDatabase.vb) up to NEAG99, each failing the test
     ''' where Main would show its message and End. NEAGWT (the version check) is shown as Main shows it.</summary>
     Public Shared Sub Start()
         ResetDb()
