@@ -4,7 +4,7 @@
 #    the GetProfileString stand-in (stubs/win32) through NEA01_WININI=DIR/win.ini;
 #  - the registry value HKEY_CLASSES_ROOT\<RegistryPath>\Version that NEAGWT compares with the
 #    newest N9010_VERSIONTBL row of DIR/N_ValderiaDB.mdb. RegistryPath comes from
-#    [NAA01 Information] of DIR/N_ValderiaEx.ini (or the one shipped in 002_NEA01/src). Mono keeps
+#    [NAA01 Information] of DIR/N_ValderiaEx.ini (or the one shipped in NEA01/src). Mono keeps
 #    ClassesRoot in files under $MONO_REGISTRY_PATH/ClassesRoot (default here: DIR/registry).
 set -euo pipefail
 
@@ -16,7 +16,7 @@ if [ ! -f "$DIR/win.ini" ]; then
 fi
 
 INI="$DIR/N_ValderiaEx.ini"
-[ -f "$INI" ] || INI="$ROOT/002_NEA01/src/N_ValderiaEx.ini"
+[ -f "$INI" ] || INI="$ROOT/NEA01/src/N_ValderiaEx.ini"
 KEY=$(sed '1s/^\xEF\xBB\xBF//; s/\r$//' "$INI" | awk '
     /^[ \t]*\[/ { s = $0; sub(/^[ \t]*\[[ \t]*/, "", s); sub(/[ \t]*\].*$/, "", s); in_sec = (tolower(s) == "naa01 information"); next }
     in_sec && index($0, "=") {

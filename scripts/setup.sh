@@ -20,7 +20,7 @@ done
 for dsn in $DSNS; do
     [ -f "$DIR/$dsn.mdb" ] && continue
     sql="$ROOT/stubs/db/$dsn.sql"
-    [ "$dsn" = N_EntryDB ] && sql="$ROOT/002_NEA01/db/N_EntryDB.sql"
+    [ "$dsn" = N_EntryDB ] && sql="$ROOT/NEA01/db/N_EntryDB.sql"
     rm -f "$DIR/$dsn.mdb.new"
     (cd "$(dirname "$sql")" && sqlite3 -bail "$DIR/$dsn.mdb.new" < "$(basename "$sql")")
     mv "$DIR/$dsn.mdb.new" "$DIR/$dsn.mdb"

@@ -127,7 +127,7 @@ Public Class NUTSUB110Tests
 
     Private Shared Function FindRoot() As String
         Dim d As New DirectoryInfo(AppContext.BaseDirectory)
-        While d IsNot Nothing AndAlso Not Directory.Exists(Path.Combine(d.FullName, "001_NUTSUB"))
+        While d IsNot Nothing AndAlso Not Directory.Exists(Path.Combine(d.FullName, "NUTSUB"))
             d = d.Parent
         End While
         Return d.FullName
