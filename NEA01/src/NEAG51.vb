@@ -465,8 +465,8 @@ ErrorHandler:
             Else
                 intRet = MsgBox("既に入力データが存在します。" & vbCrLf & "このデータで置き換えますか？", MsgBoxStyle.Question + MsgBoxStyle.YesNo, Me.Text)
                 retNEAG51info.Close()
-                ' 7 is MsgBoxResult.No. Declining returns before anything is checked or written.
-                If intRet = 7 Then
+                ' Declining returns before anything is checked or written.
+                If intRet = MsgBoxResult.No Then
                     Me.Cursor = Cursors.Default
                     Exit Sub
                 End If
