@@ -220,9 +220,9 @@ Partial Friend Class NEAG04
 
                 strSql = strSql & "'" & NEAG04_GetTeiSeiKbn() & "',"
 
-                strSql = strSql & "'" & NEAG04_SqlStr(NEAG04_txtKiSaiHKNNo.Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(NEAG04_txtHiHKNNo.Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab11.Controls_Renamed("NEAG04_txtHiHKNKaNa").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(NEAG04_txtKiSaiHKNNo.Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(NEAG04_txtHiHKNNo.Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab11.Controls_Renamed("NEAG04_txtHiHKNKaNa").Text) & "',"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboBirthdayGG").Text, 2),
                                                        Tab11.Controls_Renamed("NEAG04_cboBirthdayYY").Text,
@@ -241,8 +241,8 @@ Partial Friend Class NEAG04
                                                        Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDMM").Text,
                                                        Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDDD").Text) & "',"
 
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtRJNSiCyoSNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtRJNJuKyuNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtRJNSiCyoSNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtRJNJuKyuNo").Text) & "',"
 
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSNSeiSBT").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSNSeiSBT").Text, 2) & "',"
@@ -271,7 +271,7 @@ Partial Friend Class NEAG04
 
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSaKuSeiKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSaKuSeiKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab11.Controls_Renamed("NEAG04_txtSienJGYSyoNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab11.Controls_Renamed("NEAG04_txtSienJGYSyoNo").Text) & "',"
                 strSql = strSql & "null,"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboKTKPLNStrYMDGG").Text, 2),
@@ -284,7 +284,7 @@ Partial Friend Class NEAG04
                                                        Tab11.Controls_Renamed("NEAG04_cboKTKPLNEndYMDMM").Text,
                                                        Tab11.Controls_Renamed("NEAG04_cboKTKPLNEndYMDDD").Text) & "',"
 
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtHMNGNDGK").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtHMNGNDGK").Text) & "',"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHMNGNDStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboHMNGNDStrYMDYY").Text,
@@ -296,7 +296,7 @@ Partial Friend Class NEAG04
                                                        Tab12.Controls_Renamed("NEAG04_cboHMNGNDEndYMDMM").Text,
                                                        Tab12.Controls_Renamed("NEAG04_cboHMNGNDEndYMDDD").Text) & "',"
 
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtTNKGNDGK").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtTNKGNDGK").Text) & "',"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboTNKGNDStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboTNKGNDStrYMDYY").Text,
@@ -330,7 +330,7 @@ Partial Friend Class NEAG04
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboGenSNSeiKBN").Text, 2) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboRiYoKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboRiYoKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtRiYoKYFRIT").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtRiYoKYFRIT").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboRiYoStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboRiYoStrYMDYY").Text,
                                                        Tab12.Controls_Renamed("NEAG04_cboRiYoStrYMDMM").Text,
@@ -341,7 +341,7 @@ Partial Friend Class NEAG04
                                                        Tab12.Controls_Renamed("NEAG04_cboRiYoEndYMDDD").Text) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHYJNKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHYJNKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtHYJNFTNGK").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtHYJNFTNGK").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHYJNStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboHYJNStrYMDYY").Text,
                                                        Tab12.Controls_Renamed("NEAG04_cboHYJNStrYMDMM").Text,
@@ -356,12 +356,12 @@ Partial Friend Class NEAG04
                 strSql = strSql & "'" & NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokKaisaKbn").Text, 2) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokGenTai").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokGenTai").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokUniKoGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokUniJunGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokJurTokGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokJurRouGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokTatoGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokUniKoGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokUniJunGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokJurTokGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokJurRouGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokTatoGenGak").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokStrYMDGG").Text, 2),
                                                        Tab13.Controls_Renamed("NEAG04_cboTokStrYMDYY").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboTokStrYMDMM").Text,
@@ -370,7 +370,7 @@ Partial Friend Class NEAG04
                                                        Tab13.Controls_Renamed("NEAG04_cboTokEndYMDYY").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboTokEndYMDMM").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboTokEndYMDDD").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtFukuKeigenRt").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtFukuKeigenRt").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboFukuStrYMDGG").Text, 2),
                                                        Tab13.Controls_Renamed("NEAG04_cboFukuStrYMDYY").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboFukuStrYMDMM").Text,
@@ -381,11 +381,11 @@ Partial Friend Class NEAG04
                                                        Tab13.Controls_Renamed("NEAG04_cboFukuEndYMDDD").Text) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboSyokiboKyotakuServiceRiyo").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboSyokiboKyotakuServiceRiyo").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKOKIHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKOKIHIHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKNPHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKNPHIHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKNPKJNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKOKIHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKOKIHIHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKNPHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKNPHIHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKNPKJNNo").Text) & "',"
                 strSql = strSql & "'0',"
                 strSql = strSql & "null,"
                 strSql = strSql & "'',"
@@ -404,12 +404,12 @@ Partial Friend Class NEAG04
                                                        Tab14.Controls_Renamed("NEAG04_cboYobouEndYMDYY").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboYobouEndYMDMM").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboYobouEndYMDDD").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGakTan").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSin2GenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSin3GenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGakTan").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSin2GenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSin3GenGak").Text) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab14.Controls_Renamed("NEAG04_cboTokureiKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab14.Controls_Renamed("NEAG04_cboTokureiKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtSisetuHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtSisetuHKNNo").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDGG").Text, 2),
                                                        Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDYY").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDMM").Text,
@@ -435,7 +435,7 @@ Partial Friend Class NEAG04
                                                        Tab14.Controls_Renamed("NEAG04_cboSanwariEndYMDMM").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboSanwariEndYMDDD").Text) & "'"
 
-                strSql = strSql & ",'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtPostCode3Bit").Text & Tab14.Controls_Renamed("NEAG04_txtPostCode4Bit").Text) & "'"
+                strSql = strSql & ",'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtPostCode3Bit").Text & Tab14.Controls_Renamed("NEAG04_txtPostCode4Bit").Text) & "'"
 
                 strSql = strSql & ")"
             End If
@@ -494,9 +494,9 @@ Partial Friend Class NEAG04
 
                 strSql = strSql & "'" & NEAG04_GetTeiSeiKbn() & "',"
 
-                strSql = strSql & "'" & NEAG04_SqlStr(NEAG04_txtKiSaiHKNNo.Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(NEAG04_txtHiHKNNo.Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab11.Controls_Renamed("NEAG04_txtHiHKNKaNa").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(NEAG04_txtKiSaiHKNNo.Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(NEAG04_txtHiHKNNo.Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab11.Controls_Renamed("NEAG04_txtHiHKNKaNa").Text) & "',"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboBirthdayGG").Text, 2),
                                                        Tab11.Controls_Renamed("NEAG04_cboBirthdayYY").Text,
@@ -514,8 +514,8 @@ Partial Friend Class NEAG04
                                                        Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDYY").Text,
                                                        Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDMM").Text,
                                                        Tab11.Controls_Renamed("NEAG04_cboSKAKLosYMDDD").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtRJNSiCyoSNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtRJNJuKyuNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtRJNSiCyoSNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtRJNJuKyuNo").Text) & "',"
 
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSNSeiSBT").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSNSeiSBT").Text, 2) & "',"
@@ -542,7 +542,7 @@ Partial Friend Class NEAG04
                                                        Tab11.Controls_Renamed("NEAG04_cboNyuKoEndYMDDD").Text) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSaKuSeiKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboSaKuSeiKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab11.Controls_Renamed("NEAG04_txtSienJGYSyoNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab11.Controls_Renamed("NEAG04_txtSienJGYSyoNo").Text) & "',"
                 strSql = strSql & "null,"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab11.Controls_Renamed("NEAG04_cboKTKPLNStrYMDGG").Text, 2),
@@ -554,7 +554,7 @@ Partial Friend Class NEAG04
                                                        Tab11.Controls_Renamed("NEAG04_cboKTKPLNEndYMDYY").Text,
                                                        Tab11.Controls_Renamed("NEAG04_cboKTKPLNEndYMDMM").Text,
                                                        Tab11.Controls_Renamed("NEAG04_cboKTKPLNEndYMDDD").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtHMNGNDGK").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtHMNGNDGK").Text) & "',"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHMNGNDStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboHMNGNDStrYMDYY").Text,
@@ -566,7 +566,7 @@ Partial Friend Class NEAG04
                                                        Tab12.Controls_Renamed("NEAG04_cboHMNGNDEndYMDMM").Text,
                                                        Tab12.Controls_Renamed("NEAG04_cboHMNGNDEndYMDDD").Text) & "',"
 
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtTNKGNDGK").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtTNKGNDGK").Text) & "',"
 
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboTNKGNDStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboTNKGNDStrYMDYY").Text,
@@ -600,7 +600,7 @@ Partial Friend Class NEAG04
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboGenSNSeiKBN").Text, 2) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboRiYoKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboRiYoKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtRiYoKYFRIT").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtRiYoKYFRIT").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboRiYoStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboRiYoStrYMDYY").Text,
                                                        Tab12.Controls_Renamed("NEAG04_cboRiYoStrYMDMM").Text,
@@ -611,7 +611,7 @@ Partial Friend Class NEAG04
                                                        Tab12.Controls_Renamed("NEAG04_cboRiYoEndYMDDD").Text) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHYJNKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHYJNKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab12.Controls_Renamed("NEAG04_txtHYJNFTNGK").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab12.Controls_Renamed("NEAG04_txtHYJNFTNGK").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboHYJNStrYMDGG").Text, 2),
                                                        Tab12.Controls_Renamed("NEAG04_cboHYJNStrYMDYY").Text,
                                                        Tab12.Controls_Renamed("NEAG04_cboHYJNStrYMDMM").Text,
@@ -626,12 +626,12 @@ Partial Friend Class NEAG04
                 strSql = strSql & "'" & NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokKaisaKbn").Text, 2) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokGenTai").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokGenTai").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokUniKoGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokUniJunGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokJurTokGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokJurRouGenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokTatoGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokUniKoGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokUniJunGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokJurTokGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokJurRouGenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokTatoGenGak").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboTokStrYMDGG").Text, 2),
                                                        Tab13.Controls_Renamed("NEAG04_cboTokStrYMDYY").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboTokStrYMDMM").Text,
@@ -640,7 +640,7 @@ Partial Friend Class NEAG04
                                                        Tab13.Controls_Renamed("NEAG04_cboTokEndYMDYY").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboTokEndYMDMM").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboTokEndYMDDD").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtFukuKeigenRt").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtFukuKeigenRt").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab13.Controls_Renamed("NEAG04_cboFukuStrYMDGG").Text, 2),
                                                        Tab13.Controls_Renamed("NEAG04_cboFukuStrYMDYY").Text,
                                                        Tab13.Controls_Renamed("NEAG04_cboFukuStrYMDMM").Text,
@@ -653,11 +653,11 @@ Partial Friend Class NEAG04
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboSyokiboKyotakuServiceRiyo").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab12.Controls_Renamed("NEAG04_cboSyokiboKyotakuServiceRiyo").Text, 2) & "',"
 
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKOKIHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKOKIHIHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKNPHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKNPHIHKNNo").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtKNPKJNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKOKIHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKOKIHIHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKNPHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKNPHIHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtKNPKJNNo").Text) & "',"
 
                 strSql = strSql & "'0',"
                 If g_N9004Tbl(0).strTblTransDate = "" Then
@@ -684,12 +684,12 @@ Partial Friend Class NEAG04
                                                        Tab14.Controls_Renamed("NEAG04_cboYobouEndYMDYY").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboYobouEndYMDMM").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboYobouEndYMDDD").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGakTan").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSin2GenGak").Text) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab13.Controls_Renamed("NEAG04_txtTokSin3GenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSyokugenGakTan").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSin2GenGak").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab13.Controls_Renamed("NEAG04_txtTokSin3GenGak").Text) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab14.Controls_Renamed("NEAG04_cboTokureiKBN").Text, 1) & "',"
                 strSql = strSql & "'" & NEA_GetValue(Tab14.Controls_Renamed("NEAG04_cboTokureiKBN").Text, 2) & "',"
-                strSql = strSql & "'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtSisetuHKNNo").Text) & "',"
+                strSql = strSql & "'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtSisetuHKNNo").Text) & "',"
                 strSql = strSql & "'" & NEAG04_GetTYMD(NEA_GetValue(Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDGG").Text, 2),
                                                        Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDYY").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDMM").Text,
@@ -714,7 +714,7 @@ Partial Friend Class NEAG04
                                                        Tab14.Controls_Renamed("NEAG04_cboSanwariEndYMDYY").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboSanwariEndYMDMM").Text,
                                                        Tab14.Controls_Renamed("NEAG04_cboSanwariEndYMDDD").Text) & "'"
-                strSql = strSql & ",'" & NEAG04_SqlStr(Tab14.Controls_Renamed("NEAG04_txtPostCode3Bit").Text & Tab14.Controls_Renamed("NEAG04_txtPostCode4Bit").Text) & "'"
+                strSql = strSql & ",'" & NEAG04_SqlText(Tab14.Controls_Renamed("NEAG04_txtPostCode3Bit").Text & Tab14.Controls_Renamed("NEAG04_txtPostCode4Bit").Text) & "'"
 
                 strSql = strSql & ")"
 
@@ -754,7 +754,7 @@ Err_Renamed:
 
     End Sub
 
-    Private Function NEAG04_SqlStr(ByVal strValue As String) As String
+    Private Function NEAG04_SqlText(ByVal strValue As String) As String
         Return Microsoft.VisualBasic.Replace(strValue, "'", "''")
     End Function
 End Class

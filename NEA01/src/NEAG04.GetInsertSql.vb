@@ -83,19 +83,19 @@ Partial Friend Class NEAG04
 			'N9004_KISAIHKNNO 
 			strValue = Me.NEAG04_txtKiSaiHKNNo.Text
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblKiSaiHKNNo) = False Then blnMsgShowFlag = True
-			strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+			strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 
 			'N9004_HIHKNNO
 			strValue = Me.NEAG04_txtHiHKNNo.Text
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblHiHKNNo) = False Then blnMsgShowFlag = True
-			strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+			strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 
 			'N9004_HIHKNKANA
 			strValue = Me.Tab11.Controls_Renamed("NEAG04_txtHiHKNKaNa").Text
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblHiHKNKaNa) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_BIRTHDAY
@@ -135,7 +135,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblRJNSiCyoSNNo) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_RJNJUKYUNO
@@ -143,7 +143,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblRJNJuKyuNo) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_SNSEISBT , N9004_SNSEISBTNM,
@@ -220,7 +220,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblSienJGYSyoNo) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_SIENJGYSYONAME
@@ -247,7 +247,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblHMNGNDGK.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_HMNGNDSTRYMD
@@ -271,7 +271,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblTNKGNDGK.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_TNKGNDSTRYMD
@@ -353,7 +353,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblRiYoKYFRIT.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_RIYOSTRYMD
@@ -386,7 +386,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblHYJNFTNGK.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_HYJNSTRYMD
@@ -437,7 +437,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblTokSyokugenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_TOKUNIKOGENGAK
@@ -445,7 +445,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblTokUniKoGenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_TOKUNIJUNGENGAK
@@ -453,7 +453,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblTokUniJunGenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_TOKJURTOKGENGAK
@@ -461,7 +461,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblTokJurTokGenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_TOKJURROUGENGAK
@@ -469,7 +469,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblTokJurRouGenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_TOKTATOGENGAK
@@ -477,7 +477,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblTokTatoGenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_TOKSTRYMD
@@ -501,7 +501,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(String.Format("{0:0.0}", CDec(g_tblJikyuTbl.tblFukuKeigenRt) / 10)) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_FUKUSTRYMD
@@ -535,7 +535,7 @@ Partial Friend Class NEAG04
             If strValue.Trim().Equals(g_tblJikyuTbl.tblOKIHKNNo) Then
                 strSqlBuffer = strSqlBuffer & "'',"
             Else
-                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
             End If
 
             'N9004_KOKIHIHKNNO
@@ -543,7 +543,7 @@ Partial Friend Class NEAG04
             If strValue.Trim().Equals(g_tblJikyuTbl.tblKOKIHIHKNNo) Then
                 strSqlBuffer = strSqlBuffer & "'',"
             Else
-                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
             End If
 
             'N9004_KNPHKNNO
@@ -551,7 +551,7 @@ Partial Friend Class NEAG04
             If strValue.Trim().Equals(g_tblJikyuTbl.tblKNPHKNNo) Then
                 strSqlBuffer = strSqlBuffer & "'',"
             Else
-                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
             End If
 
             'N9004_KNPHIHKNNO
@@ -559,7 +559,7 @@ Partial Friend Class NEAG04
             If strValue.Trim().Equals(g_tblJikyuTbl.tblKNPHIHKNNo) Then
                 strSqlBuffer = strSqlBuffer & "'',"
             Else
-                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
             End If
 
             'N9004_KNPKJNNO
@@ -567,7 +567,7 @@ Partial Friend Class NEAG04
             If strValue.Trim().Equals(g_tblJikyuTbl.tblKNPKJNNo) Then
                 strSqlBuffer = strSqlBuffer & "'',"
             Else
-                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
             End If
 
             'N9004_TRANSKBN
@@ -626,7 +626,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblSin1GenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_SIN2GENGAK
@@ -634,7 +634,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblSin2GenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
 			'N9004_SIN3GENGAK 
@@ -642,7 +642,7 @@ Partial Friend Class NEAG04
 			If strValue.Trim().Equals(g_tblJikyuTbl.tblSin3GenGak.ToString()) Then
 				strSqlBuffer = strSqlBuffer & "'',"
 			Else
-				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+				strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
 			End If
 
             ''N9004_TOKUREITSKBN,N9004_TOKUREITSKBNNM
@@ -659,7 +659,7 @@ Partial Friend Class NEAG04
             If strValue.Trim().Equals(g_tblJikyuTbl.tblSisetuHKNNo) Then
                 strSqlBuffer = strSqlBuffer & "'',"
             Else
-                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "',"
+                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "',"
             End If
 			'N9004_TOKUREISTRYMD
 			strValue = NEAG04_GetTYMD(NEA_GetValue(Me.Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDGG").Text, 2), Me.Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDYY").Text, Me.Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDMM").Text, Me.Tab14.Controls_Renamed("NEAG04_cboTokureiStrYMDDD").Text)
@@ -715,7 +715,7 @@ Partial Friend Class NEAG04
             If strValue.Trim().Equals(g_tblJikyuTbl.tblPostCode) Then
                 strSqlBuffer = strSqlBuffer & "'')"
             Else
-                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlStr(strValue) & "')"
+                strSqlBuffer = strSqlBuffer & "'" & NEAG04_SqlText(strValue) & "')"
             End If
 
             NEAG04_GetInsertSQL = strSqlBuffer
