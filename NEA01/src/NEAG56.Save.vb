@@ -14,8 +14,9 @@ Partial Public Class NEAG56
     ''' <summary>
     ''' Saves the change entry for m_strHonkenId to N9011_HIHGSIDOTBL once the input check passes. A
     ''' new entry is only inserted. Otherwise the stored entry keyed by m_strTblCreateDate is
-    ''' deleted and a fresh row is inserted. Every failure shows a message and leaves this form
-    ''' open; only full success closes it and shows NEAG00 again.
+    ''' deleted and a fresh row is inserted, both in one transaction, so a failure of either leaves
+    ''' the stored entry as it was. Every failure shows a message and leaves this form open; only
+    ''' full success closes it and shows NEAG00 again.
     ''' </summary>
     Private Sub NEAG56_cmdExec_Click() Handles NEAG56_cmdExec.Click
 
@@ -27,6 +28,7 @@ Partial Public Class NEAG56
         Dim blnRet As Boolean                           '関数戻り値
         Dim strColor As String                          '色指定用
         Dim strValue As String
+        Dim blnTrans As Boolean                         'トランザクション中
         lngRtn = 0
         strErrInfo = String.Empty
         datLogTime = Nothing
@@ -322,15 +324,12 @@ Partial Public Class NEAG56
                 ' The replacement row gets datLogTime as its creation date, which is a key
                 ' different from the old one. Without this delete, the old row would stay beside
                 ' the new one.
-                blnRet = NEA_RequestQuery(strUpDate, lngRtn, strErrInfo)
-
-                '処理の失敗
-                If blnRet = False Then
-                    MessageBox.Show("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & strErrInfo, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Me.Cursor = Cursors.Default  'マウスカーソルを元に戻す
-                    ' A failed delete returns before the insert, so no new row is written.
-                    Exit Sub
-                End If
+                ' The delete and the insert below run in one transaction: a failing statement (or
+                ' anything else that throws before the commit) goes to the Catch, which rolls it
+                ' back and leaves the stored entry as it was.
+                g_objADOCn.BeginTrans()
+                blnTrans = True
+                g_objADOCn.Execute(strUpDate)
 
                 'ヘッダー履歴_該当者管理テーブルに更新する場合
                 strSQL = "INSERT INTO N9011_HIHGSIDOTBL(N9011_FUKUSJMSNO,N9011_CREDATE," & _
@@ -543,14 +542,9 @@ Partial Public Class NEAG56
                 strSQL = strSQL & "NULL" & ")"
 
                 'SQL文実行
-                blnRet = NEA_RequestQuery(strSQL, lngRtn, strErrInfo)
-
-                '処理の失敗
-                If blnRet = False Then
-                    MessageBox.Show("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & strErrInfo, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                    Me.Cursor = Cursors.Default  'マウスカーソルを元に戻す
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL)
+                g_objADOCn.CommitTrans()
+                blnTrans = False
 
             End If
 
@@ -566,6 +560,11 @@ Partial Public Class NEAG56
             ' describe ex.
             strErrInfo = "NEAG56(NEAG56_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf _
                     & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+            ' A save that failed between BeginTrans and CommitTrans undoes its delete.
+            If blnTrans Then
+                blnTrans = False
+                g_objADOCn.RollbackTrans()
+            End If
             Me.Cursor = Cursors.Default  'マウスカーソルを元に戻す
             MessageBox.Show(strErrInfo, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
         End Try
