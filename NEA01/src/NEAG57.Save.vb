@@ -27,6 +27,7 @@ Partial Public Class NEAG57
 
         Dim ret As Boolean
         Dim strCtlName As String
+        Dim blnTrans As Boolean
 
         Try
         ' Each early exit below resets the cursor before leaving.
@@ -446,13 +447,12 @@ Partial Public Class NEAG57
             strSQL = strSQL & "N9012_CREDATE = #" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
 
             'DELETE 文の実行
-            ret = NEA_RequestQuery(strSQL, RecCnt, strMsg)
-            ' If the delete fails, the handler stops before building the insert.
-            If ret = False Then
-                MessageBox.Show("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & strMsg, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Cursor = Cursors.Default
-                Exit Sub
-            End If
+            ' The delete and the insert below run in one transaction: a failing statement (or
+            ' anything else that throws before the commit) goes to the Catch, which rolls it back
+            ' and leaves the stored record as it was.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
+            g_objADOCn.Execute(strSQL)
 
             '登録するための情報編集処理
             strSQL_INS = "INSERT INTO N9012_HIHGSTSTBL" _
@@ -797,13 +797,9 @@ Partial Public Class NEAG57
             strSQL_INS = strSQL_INS & "NULL)"
 
             'INSERT 文の実行
-            ret = NEA_RequestQuery(strSQL_INS, RecCnt, strMsg)
-            ' Same handling as the new-row insert failure.
-            If ret = False Then
-                MessageBox.Show("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & strMsg, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Exclamation)
-                Me.Cursor = Cursors.Default
-                Exit Sub
-            End If
+            g_objADOCn.Execute(strSQL_INS)
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
         Me.Cursor = Cursors.Default
@@ -824,6 +820,11 @@ Partial Public Class NEAG57
         strMsg = "NEAG57(NEAG57_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf _
                 & vbCrLf & " Code=" & CStr(Err.Number) _
                 & vbCrLf & " Reason=" & Err.Description
+        ' A rewrite that failed between BeginTrans and CommitTrans undoes its delete.
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
 
         Me.Cursor = Cursors.Default
         MessageBox.Show(strMsg, Me.Text, MessageBoxButtons.OK, MessageBoxIcon.Error)
