@@ -4,10 +4,8 @@ Imports System.Reflection
 ' The recipient correction notice (NEAG04 with tabs Tab11..Tab14), filled from the ledger search
 ' (NEAG41 -> NEAG42 -> NEAG43 over HCAJukyuusha and VALNENIXJukyuusha) and saved from NEAG00.
 Public Class RecipientCorrectionTests
-    <Fact>
-    Public Sub LedgerSearchFillsTheTabsAndTheChangedFieldIsSaved()
-        Dim shown As String = Nothing
-        Dim colour As Color
+    ' A new notice on R1C5C1 filled by the ledger search of 0000000001 (NEAG41 -> NEAG43); onNotice gets NEAG04 then.
+    Shared Sub LedgerNotice(onNotice As Action(Of Form))
         Ui.Run(Sub()
                    Nea.LogOn(Nea.Insurer, Sub(main)
                        Dim tv = DirectCast(Ui.Ctl(main, "tvTreeView"), TreeView)
@@ -20,19 +18,28 @@ Public Class RecipientCorrectionTests
                            End Sub)
                            Ui.OnShown("NEAG43", Sub(l) Ui.Click(l, "NEAG43_cmdSearch"))
                            Ui.Click(f, "NEAG04_cmdSearch")
-                           shown = String.Join("|", {"NEAG04_txtHiHKNKaNa", "NEAG04_cboSKAKGetYMDGG", "NEAG04_cboYoKaiGKBN",
-                                                     "NEAG04_txtHMNGNDGK", "NEAG04_txtPostCode3Bit"}.Select(Function(n) Ui.Ctl(f, n).Text))
-                           Dim tato = Ui.Ctl(f, "NEAG04_txtTokTatoGenGak")
-                           tato.Text = "500"
-                           GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tato, {EventArgs.Empty})
-                           colour = tato.ForeColor
-                           DirectCast(Ui.Ctl(f, "NEAG04_optSyuuSei"), RadioButton).Checked = True
-                           Ui.Click(f, "NEAG04_cmdExec")
+                           onNotice(f)
                        End Sub)
                        Ui.Click(main, "_tbToolbar_Button1")
                        Ui.Answer(DialogResult.Yes) : main.Close()
                    End Sub)
                End Sub)
+    End Sub
+
+    <Fact>
+    Public Sub LedgerSearchFillsTheTabsAndTheChangedFieldIsSaved()
+        Dim shown As String = Nothing
+        Dim colour As Color
+        LedgerNotice(Sub(f)
+                         shown = String.Join("|", {"NEAG04_txtHiHKNKaNa", "NEAG04_cboSKAKGetYMDGG", "NEAG04_cboYoKaiGKBN",
+                                                   "NEAG04_txtHMNGNDGK", "NEAG04_txtPostCode3Bit"}.Select(Function(n) Ui.Ctl(f, n).Text))
+                         Dim tato = Ui.Ctl(f, "NEAG04_txtTokTatoGenGak")
+                         tato.Text = "500"
+                         GetType(Control).GetMethod("OnLostFocus", BindingFlags.NonPublic Or BindingFlags.Instance).Invoke(tato, {EventArgs.Empty})
+                         colour = tato.ForeColor
+                         DirectCast(Ui.Ctl(f, "NEAG04_optSyuuSei"), RadioButton).Checked = True
+                         Ui.Click(f, "NEAG04_cmdExec")
+                     End Sub)
         Assert.Equal("ﾔﾏﾀﾞ ﾀﾛｳ|4:平成|22:要介護２|19705|100", shown)
         Assert.Equal(Color.Blue, colour)
         Assert.Equal("0000131011|2|0000000001|20240901|500|", Nea.Sql("N_EntryDB",
@@ -91,5 +98,18 @@ Public Class RecipientCorrectionTests
                    End Sub)
                End Sub)
         Assert.Equal("0000000002|ｵ'ﾆｰﾙ ｼﾞﾛｳ", Nea.Sql("N_EntryDB", "SELECT N9004_HIHKNNO||'|'||N9004_HIHKNKANA FROM N9004_TEISEITBL"))
+    End Sub
+
+    ' After the ledger search (制度情報区分 3) the notice is saved through NEAG04_GetInsertSQL: a 被保険者氏名ｶﾅ
+    ' changed to one with an apostrophe is saved as typed.
+    <Fact>
+    Public Sub LedgerSearchSavesAChangedKanaNameWithAnApostrophe()
+        LedgerNotice(Sub(f)
+                         Ui.Ctl(f, "NEAG04_txtHiHKNKaNa").Text = "ｵ'ﾆｰﾙ ﾀﾛｳ"
+                         DirectCast(Ui.Ctl(f, "NEAG04_optSyuuSei"), RadioButton).Checked = True
+                         Ui.Click(f, "NEAG04_cmdExec")
+                         If Not f.IsDisposed AndAlso f.Visible Then Ui.Click(f, "NEAG04_cmdEnd")
+                     End Sub)
+        Assert.Equal("0000000001|ｵ'ﾆｰﾙ ﾀﾛｳ", Nea.Sql("N_EntryDB", "SELECT N9004_HIHKNNO||'|'||N9004_HIHKNKANA FROM N9004_TEISEITBL"))
     End Sub
 End Class
