@@ -12,6 +12,7 @@ Partial Friend Class NEAG04
         Dim blnResult As Boolean
 
         Dim dtmNowDate As Date
+        Dim blnTrans As Boolean
 
         strSetFocusItem = ""
         strErrMessage = ""
@@ -454,6 +455,10 @@ Partial Friend Class NEAG04
             End If
         Else
             If (m_strTranskbn = "0") Then
+                ' The delete and the insert run in one transaction: a failing statement goes to
+                ' Err_Renamed, which rolls it back and leaves the stored notice as it was.
+                g_objADOCn.BeginTrans()
+                blnTrans = True
                 '②定精ＴＢＬ削除 
                 '　（条件：被保険者番号、レコード作成年月日）
                 strSql = "delete from N9004_TEISEITBL where "
@@ -462,17 +467,7 @@ Partial Friend Class NEAG04
                 strSql = strSql + " and N9004_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
 
                 '定精ＴＢＬ削除
-                If (NEA_RequestQuery(strSql, lngErrNumber, strErrMessage) = False) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf _
-                         & vbCrLf _
-                         & " Code=" & CStr(lngErrNumber) & vbCrLf _
-                         & " Reason=" & strErrMessage _
-                         , MsgBoxStyle.Exclamation, Me.Text)
-
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-
-                End If
+                g_objADOCn.Execute(strSql)
 
                 ' ①定精ＴＢＬへの登録（INSERT文）
                 strSql = "insert into N9004_TEISEITBL (N9004_HOKENSYANO,N9004_CREDATE,N9004_RECSEQ,N9004_IDOYMD,N9004_IDOJIYU,N9004_IDOJIYUNM,N9004_TEISEIYMD,N9004_TEISEIKBN,N9004_KISAIHKNNO,N9004_HIHKNNO,N9004_HIHKNKANA,N9004_BIRTHDAY,N9004_SEX,N9004_SKAKGETYMD,N9004_SKAKLOSYMD,N9004_RJNSICYOSNNO,N9004_RJNJUKYUNO,N9004_SNSEISBT,N9004_SNSEISBTNM,N9004_HNSNSEIKBN,N9004_HNSNSEIKBNNM,N9004_SNSEIYMD,N9004_MYOKAIGKBN,N9004_MYOKAIGKBNNM,N9004_YOKAIGKBN,N9004_YOKAIGKBNNM,N9004_NYUKOSTRYMD,N9004_NYUKOENDYMD,N9004_SAKUSEIKBN,N9004_SAKUSEIKBNNM,N9004_SIENJGYSYONO,N9004_SIENJGYSYONAME,N9004_KTKPLNSTRYMD,N9004_KTKPLNENDYMD,N9004_HMNGNDGK,N9004_HMNGNDSTRYMD,N9004_HMNGNDENDYMD,N9004_TNKGNDGK,N9004_TNKGNDSTRYMD,N9004_TNKGNDENDYMD,N9004_KOHIFTJGNUM,N9004_SKNSTRYMD,N9004_SKNENDYMD,N9004_KYFDWNSTRYMD,N9004_KYFDWNENDYMD,N9004_GENSNSEIKBN,N9004_GENSNSEIKBNNM,N9004_RIYOKBN,N9004_RIYOKBNNM,N9004_RIYOKYFRIT,N9004_RIYOSTRYMD,N9004_RIYOENDYMD,N9004_HYJNKBN,N9004_HYJNKBNNM,N9004_NFTNGK,N9004_HYJNSTRYMD,N9004_HYJNENDYMD,N9004_TOKSINCHUKBN,N9004_TOKSINCHUKBNNM,N9004_TOKKAISAKBN,N9004_TOKKAISAKBNNM,N9004_TOKGENTAI,N9004_TOKGENTAINM,N9004_TOKSYOKUGENGAK,N9004_TOKUNIKOGENGAK,N9004_TOKUNIJUNGENGAK,N9004_TOKJURTOKGENGAK,N9004_TOKJURROUGENGAK,N9004_TOKTATOGENGAK,N9004_TOKSTRYMD,N9004_TOKENDYMD,N9004_FUKUKEIGENRT,N9004_FUKUSTRYMD,N9004_FUKUENDYMD,N9004_SKBFKIGSVCUSE,N9004_SKBFKIGSVCUSENM,N9004_KOKIHKNNO,N9004_KOKIHIHKNNO,N9004_KNPHKNNO,N9004_KNPHIHKNNO,N9004_KNPKJNNO,N9004_TRANSKBN,N9004_TRANSDATE,N9004_SINSAYM,N9004_MEDIAKBN,N9004_SYSUSERID,N9004_SYSREGDATE,N9004_SYSUPDDATE,N9004_DUMMY,N9004_YOBOUKBN,N9004_YOBOUKBNNM,N9004_YOBOUSTRYMD,N9004_YOBOUENDYMD,N9004_TOKSYOKUGENGAKTAN,N9004_SIN2GENGAK,N9004_SIN3GENGAK,N9004_TOKUREITSKBN,N9004_TOKUREITSKBNNM,N9004_SISETUSZHKNNO,N9004_TOKUREISTRYMD,N9004_TOKUREIENDYMD,N9004_NIWARISTRYMD,N9004_NIWARIENDYMD,N9004_SANWARISTRYMD,N9004_SANWARIENDYMD,N9004_POSTCODE) values ("
@@ -719,17 +714,9 @@ Partial Friend Class NEAG04
                 strSql = strSql & ")"
 
                 'Insert SQL実行
-                If (NEA_RequestQuery(strSql, lngErrNumber, strErrMessage) = False) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf _
-                         & vbCrLf _
-                         & " Code=" & CStr(lngErrNumber) & vbCrLf _
-                         & " Reason=" & strErrMessage _
-                         , MsgBoxStyle.Exclamation, Me.Text)
-
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-
-                End If
+                g_objADOCn.Execute(strSql)
+                g_objADOCn.CommitTrans()
+                blnTrans = False
 
             End If
         End If
@@ -749,6 +736,10 @@ Err_Renamed:
                          & vbCrLf _
                          & " Code=" & CStr(Err.Number) & vbCrLf _
                          & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
         MsgBox(strErrMessage, MsgBoxStyle.Critical, Me.Text)
 
