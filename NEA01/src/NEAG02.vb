@@ -533,6 +533,7 @@ GetGMousiERR:
 
         Dim iRet As Short
         Dim strCreateDate As Date
+        Dim blnTrans As Boolean
 
         'エラーメッセージの初期化
         strErrMSG = ""
@@ -748,7 +749,11 @@ GetGMousiERR:
         Else
             '作成日を更新日として書き込み、作成日は再取得
 
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' ExecErr, which rolls it back and leaves the stored set as it was.
             If m_strTranskbn = "0" Then
+                NEA_Comn.g_objADOCn.BeginTrans()
+                blnTrans = True
                 strTsuuichi = "delete from N9003_KAGOTBL where "
 
                 '保険者番号
@@ -759,14 +764,7 @@ GetGMousiERR:
 
 
                 'SQL文の実行
-                blnRet = NEA_Comn.NEA_RequestQuery(strTsuuichi, errCode, strErrMSG)
-                If Not blnRet Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & errCode & vbCrLf & " Reason=" & strErrMSG, MsgBoxStyle.Exclamation, Me.Text)
-
-
-                    Me.Cursor = Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                NEA_Comn.g_objADOCn.Execute(strTsuuichi)
 
                 For i = 1 To NEAG02_vaSp.Sheets(0).RowCount
                     ' Rewinds on every row, so each inserted row copies N9003_TRANSKBN and
@@ -840,15 +838,11 @@ GetGMousiERR:
                     strTsuuichi = strTsuuichi & "null)"
 
                     'SQL文の実行
-                    blnRet = NEA_Comn.NEA_RequestQuery(strTsuuichi, errCode, strErrMSG)
-                    If Not blnRet Then
-                        MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & errCode & vbCrLf & " Reason=" & strErrMSG, MsgBoxStyle.Exclamation, Me.Text)
-
-                        Me.Cursor = Windows.Forms.Cursors.Default
-                        Exit Sub
-                    End If
+                    NEA_Comn.g_objADOCn.Execute(strTsuuichi)
 
                 Next
+                NEA_Comn.g_objADOCn.CommitTrans()
+                blnTrans = False
 
 
             End If
@@ -871,6 +865,10 @@ ExecErr:
         strErrMSG = "NEAG02(NEAG02_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf _
                   & " Code=" & Err.Number & vbCrLf _
                   & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            NEA_Comn.g_objADOCn.RollbackTrans()
+        End If
 
         MsgBox(strErrMSG, MsgBoxStyle.Critical, Me.Text)
         Me.Cursor = Windows.Forms.Cursors.Default
