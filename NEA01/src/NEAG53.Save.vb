@@ -48,6 +48,7 @@ Partial Friend Class NEAG53
         Dim strYOKAIG3JSKBNNM As String = String.Empty
         Dim strYOKAIG4JSKBNCD As String = String.Empty
         Dim dteNowDatetime As Date
+        Dim blnTrans As Boolean
 
         Dim rs As New ADODB.Recordset
         Dim shlRtn As Short
@@ -580,10 +581,15 @@ Partial Friend Class NEAG53
         ' データの置き換え
         If m_strTranskbn = "0" Then
             ' With "0" the stored version is replaced. Its rows are deleted by create date, then
-            ' the grid rows are inserted with some columns carried over from m_retNEAG53info.
+            ' the grid rows are inserted with some columns carried over from m_retNEAG53info. The
+            ' delete and the inserts run in one transaction: a failing statement or a value the
+            ' insert loop cannot convert goes to FORMAT_ERR, which rolls it back and leaves the
+            ' stored version as it was.
             If Not String.Equals(m_strTblCreateDate, "") Then
                 Dim strSQL As String
 
+                g_objADOCn.BeginTrans()
+                blnTrans = True
                 strSQL = "delete from N9008_SGSARVTSTBL where "
                 strSQL = strSQL & "N9008_HOKENSYANO='" & Replace(m_strHonkenId, "'", "''") & "'"
                 ' Only the rows of the stored version are removed, matched by insurer and by the
@@ -591,12 +597,7 @@ Partial Friend Class NEAG53
                 ' timestamp as their CREDATE, so after this save the stored create date no longer
                 ' matches them.
                 strSQL = strSQL & " and N9008_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
-                ' An error in the delete exits before any insert runs.
-                If NEA_RequestQuery(strSQL, iRtn, strRtnMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRtn & vbCrLf & " Reason=" & strRtnMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL)
 
                 'データのインサート
                 Dim strInsertSql As String
@@ -609,7 +610,7 @@ Partial Friend Class NEAG53
                     ' MoveFirst is called for every grid row, so every inserted row takes
                     ' IDOJIYUU, TRANSKBN, SYSUSERID, SYSREGDATE and DUMMY from the first stored
                     ' record. The recordset must hold at least one record, or MoveFirst raises an
-                    ' error and control goes to FORMAT_ERR.
+                    ' error and control goes to FORMAT_ERR, which rolls back the delete.
                     m_retNEAG53info.MoveFirst()
 
                     strInsertSql = "insert into N9008_SGSARVTSTBL " &
@@ -925,13 +926,11 @@ Partial Friend Class NEAG53
                         End If
                     End If
 
-                    If NEA_RequestQuery(strInsertSql, iRtn, strRtnMsg) = False Then
-                        MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRtn & vbCrLf & " Reason=" & strRtnMsg, MsgBoxStyle.Exclamation, Me.Text)
-                        Cursor = System.Windows.Forms.Cursors.Default
-                        Exit Sub
-                    End If
+                    g_objADOCn.Execute(strInsertSql)
 
                 Next
+                g_objADOCn.CommitTrans()
+                blnTrans = False
             End If
 
         End If
@@ -949,11 +948,16 @@ Partial Friend Class NEAG53
         ' Keeps the normal path from running into the error handler.
         Exit Sub
 ' Any runtime error after On Error GoTo lands here, including ADO errors and failed CInt
-' conversions. The message shows Err.Number and Err.Description, and the handler ends.
+' conversions. The message shows Err.Number and Err.Description, and the handler ends. An error
+' inside the replace's transaction rolls it back first.
 FORMAT_ERR:
         strRtnMsg = "NEAG53(NEAG53_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf _
                 & vbCrLf & " Code=" & Err.Number _
                 & vbCrLf & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         Cursor = System.Windows.Forms.Cursors.Default
         MsgBox(strRtnMsg, MsgBoxStyle.Critical, Me.Text)
     End Sub

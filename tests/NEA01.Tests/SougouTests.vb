@@ -76,6 +76,33 @@ Public Class SougouTests
         Assert.Equal("20240501|20240502|A2|200", Nea.Sql("N_EntryDB", "SELECT N9008_IDOYMD||'|'||N9008_TEISEIYMD||'|'||N9008_SVCESRCD||'|'||N9008_TANNISU FROM N9008_SGSARVTSTBL WHERE N9008_RECSEQ='0002'"))
     End Sub
 
+    ' データ修正 whose row 2 has 訂正年月日 typed with 目 for 日: the row checks read era, year, month and day
+    ' by position and let it through, the insert loop's date conversion refuses it after the stored
+    ' notice was deleted and row 1 written. The save ends in an error and the stored notice stays whole.
+    <Fact>
+    Public Sub Neag53_EditThatFailsOnALaterRowKeepsTheStoredNotice()
+        Dim stored = Function() Nea.Sql("N_EntryDB", "SELECT group_concat(v) FROM (SELECT N9008_CREDATE||'|'||N9008_RECSEQ||'|'||N9008_TEISEIYMD||'|'||N9008_SVCEKOCD AS v FROM N9008_SGSARVTSTBL ORDER BY N9008_RECSEQ)")
+        Dim before As String = Nothing
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Ui.OnShown("NEAG53", Sub(f)
+                                                              Slip.FillTwo(f, Row53(0), Row53(1))
+                                                              Slip.Exec(f)
+                                                          End Sub)
+                                     Slip.NewEntry(main, "R1C8C1")
+                                     before = stored()
+                                     Ui.OnShown("NEAG53", Sub(f)
+                                                              Slip.Sheet(f).Cells(1, 1).Text = "5:令和06年05月02目"
+                                                              Slip.Exec(f)
+                                                              Ui.Click(f, "NEAG53_cmdEnd")
+                                                          End Sub)
+                                     Slip.Edit(main, 0)
+                                 End Sub))
+        Assert.Equal(1, Ui.Messages.Count)
+        Assert.StartsWith("NEAG53(NEAG53_cmdExec_Click関数)でエラーが発生しました。", Ui.Messages(0).Text)
+        Assert.Contains("|0002|20240502|2222", before)
+        Assert.Equal(before, stored())
+    End Sub
+
     <Fact>
     Public Sub Neag51_RowChecksStopTheSave()
         Slip.AssertChecks("R1C6C1", "NEAG51", Row51, "N9007_SGKAGOTBL", {
