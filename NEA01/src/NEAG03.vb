@@ -506,6 +506,7 @@ ErrorHandler:
 		Dim iRet As Integer
 		Dim strColNum As String
 		Dim btn As Short
+		Dim blnTrans As Boolean
 		
 		strErrMessage = ""
 		strColNum = ""
@@ -688,16 +689,16 @@ ErrorHandler:
             Next 
         Else
             ' The set is reinserted under the new datSysDate, so its creation date changes on
-            ' every save. Callers holding the old value will no longer find it.
+            ' every save. Callers holding the old value will no longer find it. The delete and the
+            ' inserts run in one transaction: a failing statement goes to ErrorHandler, which
+            ' rolls it back and leaves the stored set as it was.
             If m_strTranskbn = "0" Then
+                g_objADOCn.BeginTrans()
+                blnTrans = True
                 'データベース「N9002_SAISINTBL」からレコードを削除する
                 SQLWork = "delete from N9002_SAISINTBL where "
                 SQLWork = SQLWork & "N9002_HOKENSYANO='" & m_strHonkenId & "'" & " and N9002_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
-                If Not (NEA_RequestQuery(SQLWork, iRet, strErrMessage)) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(SQLWork)
 
                 ' データベース「N9002_SAISINTBL」にレコードを追加する
                 For i = 1 To NEAG03_vaSp.Sheets(0).RowCount
@@ -766,12 +767,10 @@ ErrorHandler:
                     SQLWork = SQLWork & "#" & datSysDate & "#" & ","
                     'ダミー項目
                     SQLWork = SQLWork & "'')"
-                    If Not (NEA_RequestQuery(SQLWork, iRet, strErrMessage)) Then
-                        MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Exclamation, Me.Text)
-                        Me.Cursor = System.Windows.Forms.Cursors.Default
-                        Exit Sub
-                    End If
+                    g_objADOCn.Execute(SQLWork)
                 Next 
+                g_objADOCn.CommitTrans()
+                blnTrans = False
             End If
         End If
         ' "NEAG03" is appended on every successful save, so repeated saves append it again.
@@ -782,6 +781,10 @@ ErrorHandler:
         Exit Sub
 ErrorHandler: 
         strErrMessage = "NEAG03(NEAG03_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         Me.Cursor = System.Windows.Forms.Cursors.Default
         MsgBox(strErrMessage, MsgBoxStyle.Critical, Me.Text)
     End Sub
