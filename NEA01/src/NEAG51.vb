@@ -447,6 +447,7 @@ ErrorHandler:
         Dim strMousitateYmd As String = String.Empty      '申立年月日
         Dim retNEAG51info As New ADODB.Recordset
         Dim intRet As Short
+        Dim blnTrans As Boolean
 
 
         On Error GoTo ErrorHandler
@@ -624,7 +625,11 @@ ErrorHandler:
             Next
         Else
             '新規でない場合------------------------------------------------------'
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' ErrorHandler, which rolls it back and leaves the stored request as it was.
             If m_strTranskbn = "0" Then
+                g_objADOCn.BeginTrans()
+                blnTrans = True
                 'DELETE文作成-------------------------------------------------------------
                 strSQLD = "DELETE FROM N9007_SGKAGOTBL WHERE "
                 strSQLD = strSQLD & " N9007_HOKENSYANO= '" & m_strHonkenId & "'"
@@ -635,12 +640,7 @@ ErrorHandler:
                 strSQLD = strSQLD & " AND N9007_CREDATE= #" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
 
                 'SQL文の実行-----------------------------------------------------------------
-                If NEA_RequestQuery(strSQLD, lngErrCode, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    '処理中カーソルを元に戻す
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQLD)
                 For Rec As Integer = 1 To NEAG51_vaSp.Sheets(0).RowCount
                     ' MoveFirst runs on every pass, so every row gets N9007_SYSREGDATE of the
                     ' first restored record, including rows added during editing. The original
@@ -693,13 +693,10 @@ ErrorHandler:
                     strSQLI = strSQLI & "null)"
 
                     'SQL文の実行-----------------------------------------------------------------
-                    If NEA_RequestQuery(strSQLI, lngErrCode, strErrMsg) = False Then
-                        MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                        '処理中カーソルを元に戻す
-                        Me.Cursor = Cursors.Default
-                        Exit Sub
-                    End If
+                    g_objADOCn.Execute(strSQLI)
                 Next Rec
+                g_objADOCn.CommitTrans()
+                blnTrans = False
             End If
         End If
         'フラグをON----------------------------------
@@ -719,6 +716,10 @@ ErrorHandler:
 ErrorHandler:
         strErrMsg = "NEAG51(NEAG51_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf _
                        & " Code=" & Err.Number & vbCrLf & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         MsgBox(strErrMsg, MsgBoxStyle.Critical, Me.Text)
         'カーソルを通常に戻す
         Me.Cursor = Cursors.Default
