@@ -69,6 +69,7 @@ Partial Friend Class NEAG52
 		Dim strUserID As String
 
 		Dim dtmSysCurrTime As DateTime
+		Dim blnTrans As Boolean
 
 		errmsg = ""
 
@@ -253,8 +254,12 @@ Partial Friend Class NEAG52
 		If m_strTranskbn = "0" Then
 			' The delete-and-copy path runs only with a known create date; an empty
 			' m_strTblCreateDate falls to the insert-only branch further down. With an empty grid
-			' the delete still runs and nothing is inserted.
+			' the delete still runs and nothing is inserted. The delete and the inserts run in one
+			' transaction: a failing statement goes to ErrorHandle, which rolls it back and leaves
+			' the stored set as it was.
 			If Not String.Equals(m_strTblCreateDate, "") Then
+				NEA_Comn.g_objADOCn.BeginTrans()
+				blnTrans = True
 				strExecutionQuery3 = "delete from N9006_SGSARVIDOTBL where "
 
 				strExecutionQuery3 = strExecutionQuery3 & "N9006_HOKENSYANO='" & m_strHonkenId & "'"
@@ -264,15 +269,7 @@ Partial Friend Class NEAG52
 				strExecutionQuery3 = strExecutionQuery3 & " and N9006_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
 
 				'SQL実行
-				If NEA_Comn.NEA_RequestQuery(strExecutionQuery3, nRet, errmsg) = False Then
-					' If the delete fails, no insert runs and the stored set is left as it was.
-					MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-						   & " Code=" & nRet & vbCrLf _
-						   & " Reason=" & errmsg _
-						   , MsgBoxStyle.Exclamation, Text)
-					Me.Cursor = Cursors.Default
-					Exit Sub
-				End If
+				NEA_Comn.g_objADOCn.Execute(strExecutionQuery3)
 
 
 				'インサート
@@ -283,8 +280,8 @@ Partial Friend Class NEAG52
 
 					' The recordset is rewound for every row, so each inserted row copies its
 					' bookkeeping fields from the first record only. If the recordset is empty,
-					' MoveFirst raises an error, which reaches ErrorHandle after the delete above
-					' has already run.
+					' MoveFirst raises an error, which reaches ErrorHandle and rolls back the
+					' delete above.
 					m_retNEAG52info.MoveFirst()
 
 					' This list names 56 columns. The values appended below must also reach 56, in
@@ -656,19 +653,13 @@ Partial Friend Class NEAG52
 						End If
 					End If
 
-					' Each row is sent as its own statement. A failure shows the code and reason,
-					' then stops before the remaining rows. The delete and any rows already
-					' inserted are not undone here.
-					If NEA_Comn.NEA_RequestQuery(strExecutionQuery, nRet, errmsg) = False Then
-						MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-							   & " Code=" & nRet & vbCrLf _
-							   & " Reason=" & errmsg _
-							   , MsgBoxStyle.Exclamation, Text)
-						Me.Cursor = Cursors.Default
-						Exit Sub
-					End If
+					' Each row is sent as its own statement inside the transaction. A failure
+					' goes to ErrorHandle, which undoes the delete and the rows already inserted.
+					NEA_Comn.g_objADOCn.Execute(strExecutionQuery)
 
 				Next row
+				NEA_Comn.g_objADOCn.CommitTrans()
+				blnTrans = False
 
 			End If
 		End If
@@ -1413,11 +1404,16 @@ Partial Friend Class NEAG52
 		Exit Sub
 
 ' Every runtime error in the method lands here, including CInt failures and ADO errors. The form
-' stays open, and statements already executed are not undone here.
+' stays open. Inside the replace of a dated set the transaction is rolled back; statements the
+' other paths already executed are not undone here.
 ErrorHandle:
 		errmsg = "NEAG52(NEAG52_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf _
 				 & " Code=" & Err.Number & vbCrLf _
 				 & " Reason=" & Err.Description
+		If blnTrans Then
+			blnTrans = False
+			NEA_Comn.g_objADOCn.RollbackTrans()
+		End If
 		Me.Cursor = Cursors.Default
 		MsgBox(errmsg, MsgBoxStyle.Critical, Text)
 
