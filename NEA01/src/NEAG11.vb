@@ -418,6 +418,7 @@ NEAG11_cmdEnd_Click_err:
         Dim rs As New ADODB.Recordset
 
         Dim ColName As String = ""
+        Dim blnTrans As Boolean
 
         On Error GoTo NEAG11_cmdExec_Click_err
 
@@ -572,8 +573,12 @@ NEAG11_cmdEnd_Click_err:
             '過去情報から入力した場合、過去の情報を削除する(新規の処理の場合削除済み)
         Else
             ' Only "0" rewrites a batch. With a create date set and any other value, nothing is
-            ' written before the form closes.
+            ' written before the form closes. The delete and the inserts run in one transaction:
+            ' a failing statement goes to NEAG11_cmdExec_Click_err, which rolls it back and leaves
+            ' the stored batch as it was.
             If m_strTranskbn = "0" Then
+                g_objADOCn.BeginTrans()
+                blnTrans = True
                 '既存の情報を削除
                 '保険者IDを指定
                 SVR_Rec = "delete from N9005_CMSARVTBL where "
@@ -583,11 +588,7 @@ NEAG11_cmdEnd_Click_err:
                 '作成日を指定
                 SVR_Rec = SVR_Rec & " and N9005_CREDATE=#" & NEAG00.FormatDate(m_strTblCreateDate, "yyyy/MM/dd HH:mm:ss") & "#"
 
-                If NEA_RequestQuery(SVR_Rec, ErrCount, svsMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & ErrCount & vbCrLf & " Reason=" & svsMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(SVR_Rec)
 
                 '表示されているデータを再度登録する
                 For i As Integer = 1 To NEAG11_vaSp.Sheets(0).RowCount
@@ -653,13 +654,10 @@ NEAG11_cmdEnd_Click_err:
                     strSqlCmd = strSqlCmd & "#" & CDate(bi) & "#,"
                     strSqlCmd = strSqlCmd & "'')"
 
-                    If NEA_RequestQuery(strSqlCmd, ErrCount, svsMsg) = False Then
-                        MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & ErrCount & vbCrLf & " Reason=" & svsMsg, MsgBoxStyle.Exclamation, Me.Text)
-                        'マウスポインタを通常にする
-                        Me.Cursor = Windows.Forms.Cursors.Default
-                        Exit Sub
-                    End If
+                    g_objADOCn.Execute(strSqlCmd)
                 Next
+                g_objADOCn.CommitTrans()
+                blnTrans = False
             End If
         End If
 
@@ -678,6 +676,10 @@ NEAG11_cmdExec_Click_err:
             & vbCrLf _
             & " Code=" & Err.Number & vbCrLf _
             & " Reason=" & Err.Description
+        If blnTrans Then
+            blnTrans = False
+            g_objADOCn.RollbackTrans()
+        End If
         Me.Cursor = Windows.Forms.Cursors.Default
         MsgBox(svsMsg, MsgBoxStyle.Critical, Me.Text)
 
