@@ -381,7 +381,7 @@ Err_Renamed:
 
         With NEAG52_vaSp.Sheets(0)
             'サービス種類時
-            If .ActiveColumnIndex = 1 Then
+            If .ActiveColumnIndex = 3 Then
 
                 ' Every key press in any column increments iCount, so on a cell that already has
                 ' text only odd-numbered presses get past here. An empty cell takes every press.
@@ -402,20 +402,20 @@ Err_Renamed:
                 ' the handler shows the message.
                 For CodeCount = 0 To UBound(arrSvcesr)
                     If Strings.Left(strCode, 2) = Strings.Left(arrSvcesr(CodeCount), 2) Then
-                        .Cells(.ActiveRowIndex, 1).Text = arrSvcesr(CodeCount)
+                        .Cells(.ActiveRowIndex, 3).Text = arrSvcesr(CodeCount)
                         Flag = True
                     End If
                 Next
 
                 If Flag = False Then
-                    .Cells(.ActiveRowIndex, 1).Text = .Cells(.ActiveRowIndex, 1).Text
+                    .Cells(.ActiveRowIndex, 3).Text = .Cells(.ActiveRowIndex, 3).Text
                 End If
             End If
         End With
 
         With NEAG52_vaSp.Sheets(0)
             '異動区分時
-            If .ActiveColumnIndex = 3 Then
+            If .ActiveColumnIndex = 1 Then
 
                 If Len(strCode) > 1 Then
                     strCode = Strings.Right(strCode, 1)
@@ -423,17 +423,19 @@ Err_Renamed:
 
                 strCode = strCode & eventArgs.KeyChar
 
-                ' Matched on one character against arrIdokbn. The last matching entry wins here
-                ' too.
+                ' The buffer keeps at most one earlier key before the new one; its last character,
+                ' the key just typed, is matched against the first character of each arrIdokbn
+                ' entry. Keys 2, 3 give "2", "23", which match on 2, then 3. The last matching
+                ' entry wins here too.
                 For CodeCount = 0 To UBound(arrIdokbn)
-                    If Strings.Left(strCode, 1) = Strings.Left(arrIdokbn(CodeCount), 1) Then
-                        .Cells(.ActiveRowIndex, 3).Text = arrIdokbn(CodeCount)
+                    If Strings.Right(strCode, 1) = Strings.Left(arrIdokbn(CodeCount), 1) Then
+                        .Cells(.ActiveRowIndex, 1).Text = arrIdokbn(CodeCount)
                         Flag = True
                     End If
                 Next
 
                 If Flag = False Then
-                    .Cells(.ActiveRowIndex, 3).Text = .Cells(.ActiveRowIndex, 3).Text
+                    .Cells(.ActiveRowIndex, 1).Text = .Cells(.ActiveRowIndex, 1).Text
                 End If
             End If
         End With

@@ -69,6 +69,22 @@ Public Class SougouTests
         Assert.Equal("20240501|A2|202405|202503|200|訪問型独自", Nea.Sql("N_EntryDB", "SELECT N9006_IDOYMD||'|'||N9006_SVCESRCD||'|'||N9006_TEKIYOUSTRYM||'|'||N9006_TEKIYOUENDYM||'|'||N9006_TANNISU||'|'||N9006_SVCENM FROM N9006_SGSARVIDOTBL WHERE N9006_RECSEQ='0002'"))
     End Sub
 
+    ' Code keys on a new slip: 2 then 3 in 異動区分 (column 1, clicked first) give the change category of
+    ' the key just typed, 3:終了; Enter twice, then A 6 in サービス種類 (column 3) give service type A6.
+    <Fact>
+    Public Sub Neag52_CodeKeysFillChangeCategoryAndServiceType()
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Ui.OnShown("NEAG52", Sub(f)
+                                                              Slip.Fill(f, 0, Row52(1).Select(Function(v, c) If(c = 1 OrElse c = 3, Nothing, v)).ToArray())
+                                                              Ui.Keys(Ui.Ctl(f, "NEAG52_vaSp"), Slip.CellPoint(f, 0, 1), "2 3 Return Return A 6 alt+g")
+                                                          End Sub)
+                                     Slip.NewEntry(main, "R1C7C1")
+                                     Assert.Equal(1, Slip.ListCount(main))
+                                 End Sub))
+        Assert.Empty(Ui.Messages)
+        Assert.Equal("3|終了|A6|通所型サービス（独自）", Nea.Sql("N_EntryDB", "SELECT N9006_IDOKBNCD||'|'||N9006_IDOKBNNM||'|'||N9006_SVCESRCD||'|'||N9006_SVCESRNM FROM N9006_SGSARVIDOTBL"))
+    End Sub
+
     <Fact>
     Public Sub Neag53_SavesNewNoticeAndEditReplacesIt()
         Ui.Run(Sub() NewThenEdit("R1C8C1", "NEAG53", Row53, 5, "3333", "SJSCTEI.csv", Csv53))
