@@ -288,8 +288,8 @@ ErrorHandler:
 		With NEAG53_vaSp.Sheets(0)
 			If .ActiveColumnIndex = 2 Then
 				' The buffer keeps at most one earlier key before the new one, and matching uses
-				' its first character. For example, keys 3, 5, 7 give "3", "35", "57", which match
-				' on 3, 3, then 5.
+				' its last character, the key just typed. For example, keys 3, 5, 7 give "3", "35",
+				' "57", which match on 3, 5, then 7.
 				If Len(strCode) > 1 Then
 					strCode = Microsoft.VisualBasic.Right(strCode, 1)
 				End If
@@ -297,7 +297,7 @@ ErrorHandler:
 				' The lookup arrays must be filled before keys reach these columns; LBound on an
 				' unassigned array raises an error that the handler reports.
 				For i As Integer = LBound(arrTeiseikbn) To UBound(arrTeiseikbn)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrTeiseikbn(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrTeiseikbn(i), 1) Then
 						' The loop does not stop at a match, so when several entries share the
 						' prefix the last one wins.
 						.Cells(.ActiveRowIndex, 2).Text = arrTeiseikbn(i)
@@ -395,7 +395,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrSikyugd) To UBound(arrSikyugd)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrSikyugd(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrSikyugd(i), 1) Then
 						.Cells(.ActiveRowIndex, 13).Text = arrSikyugd(i)
 						bCheck = True
 					End If
@@ -415,7 +415,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 16).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -434,7 +434,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 17).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -453,7 +453,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 18).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -472,7 +472,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 19).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -491,7 +491,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 20).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -510,7 +510,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 21).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -529,7 +529,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 22).Text = arrJissiKBN(i)
 						bCheck = True
 					End If
@@ -548,7 +548,7 @@ ErrorHandler:
 				End If
 				strCode = strCode & eventArgs.KeyChar
 				For i As Integer = LBound(arrJissiKBN) To UBound(arrJissiKBN)
-					If Microsoft.VisualBasic.Left(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
+					If Microsoft.VisualBasic.Right(strCode, 1) = Microsoft.VisualBasic.Left(arrJissiKBN(i), 1) Then
 						.Cells(.ActiveRowIndex, 23).Text = arrJissiKBN(i)
 						bCheck = True
 					End If

@@ -85,6 +85,19 @@ Public Class SougouTests
         Assert.Equal("3|終了|A6|通所型サービス（独自）", Nea.Sql("N_EntryDB", "SELECT N9006_IDOKBNCD||'|'||N9006_IDOKBNNM||'|'||N9006_SVCESRCD||'|'||N9006_SVCESRNM FROM N9006_SGSARVIDOTBL"))
     End Sub
 
+    ' Keys 2 then 3 in 訂正区分 (column 2) give the correction kind of the key just typed, 3:削除.
+    <Fact>
+    Public Sub Neag53_CodeKeysFillTheCorrectionKindOfTheLastKey()
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Ui.OnShown("NEAG53", Sub(f)
+                                                              Slip.Fill(f, 0, Row53(0).Select(Function(v, c) If(c = 2, Nothing, v)).ToArray())
+                                                              Ui.Keys(Ui.Ctl(f, "NEAG53_vaSp"), Slip.CellPoint(f, 0, 2), "2 3 Return alt+g")
+                                                          End Sub)
+                                     Slip.NewEntry(main, "R1C8C1")
+                                 End Sub))
+        Assert.Equal("3|削除", Nea.Sql("N_EntryDB", "SELECT N9008_TEISEIKBNCD||'|'||N9008_TEISEIKBNNM FROM N9008_SGSARVTSTBL"))
+    End Sub
+
     <Fact>
     Public Sub Neag53_SavesNewNoticeAndEditReplacesIt()
         Ui.Run(Sub() NewThenEdit("R1C8C1", "NEAG53", Row53, 5, "3333", "SJSCTEI.csv", Csv53))
