@@ -969,14 +969,14 @@ NEAG11_vaSp_LeaveCell_err:
 
         With NEAG11_vaSp.Sheets(0)
             If .ActiveColumnIndex = 3 Then
-                ' Change kinds are matched on one character: only the first character of the
-                ' buffer is compared with the first character of each entry.
+                ' Change kinds are matched on one character: the last character of the buffer,
+                ' the key just typed, is compared with the first character of each entry.
                 If Len(strCode) > 1 Then strCode = Strings.Right(strCode, 1)
                 strCode = strCode & eventArgs.KeyChar
 
                 For i = 0 To UBound(arrIdokbn)
                     ' There is no Exit For here either, so the last matching entry wins.
-                    If Strings.Left(strCode, 1) = Strings.Left(arrIdokbn(i), 1) Then
+                    If Strings.Right(strCode, 1) = Strings.Left(arrIdokbn(i), 1) Then
                         .Cells(.ActiveRowIndex, 3).Text = arrIdokbn(i)
                         Flg = True
                     End If

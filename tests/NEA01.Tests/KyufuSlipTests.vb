@@ -103,6 +103,19 @@ Public Class KyufuSlipTests
                      Rows("N9005_CMSARVTBL", "N9005_RECSEQ||'|'||N9005_IDOYMD||'|'||N9005_SVCESRCD||'|'||N9005_SVCEKOCD||'|'||N9005_IDOKBNCD||'|'||N9005_IDOSTRYMD||'|'||ifnull(N9005_IDOENDYMD,'')||'|'||ifnull(N9005_TANNISU,'')"))
     End Sub
 
+    ' Keys 2 then 3 in 異動区分 (column 3) give the change kind of the key just typed, 3:終了.
+    <Fact>
+    Public Sub Neag11_CodeKeysFillTheChangeKindOfTheLastKey()
+        Ui.Run(Sub() Slip.OnMain(Sub(main)
+                                     Ui.OnShown("NEAG11", Sub(f)
+                                                              Slip.Fill(f, 0, Row11(1).Select(Function(v, c) If(c = 3, Nothing, v)).ToArray())
+                                                              Ui.Keys(Ui.Ctl(f, "NEAG11_vaSp"), Slip.CellPoint(f, 0, 3), "2 3 alt+g")
+                                                          End Sub)
+                                     Slip.NewEntry(main, "R1C4C1")
+                                 End Sub))
+        Assert.Equal("3|終了", Rows("N9005_CMSARVTBL", "N9005_IDOKBNCD||'|'||N9005_IDOKBNNM"))
+    End Sub
+
     ' A sent batch comes back as entered data: the batch slips replace the entered batch after asking,
     ' 給付管理票 (one slip per person) adds a slip without asking.
     <Fact>
