@@ -15,7 +15,7 @@ Partial Friend Class NEAG53
     ''' </summary>
     Private Sub NEAG53_cmdExec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles NEAG53_cmdExec.Click
 
-        Dim iRtn As Integer, strRtnMsg As String
+        Dim strRtnMsg As String
 
         Dim blnCheckRtn As Boolean
 
@@ -221,19 +221,18 @@ Partial Friend Class NEAG53
             'データのインサート
             Dim strSQL As String
 
-            ' This delete runs only after every row passed the check. An error in it exits before
-            ' any insert runs.
+            ' This delete runs only after every row passed the check. The delete and the inserts
+            ' run in one transaction: a failing statement or a value the insert loop cannot convert
+            ' goes to FORMAT_ERR, which rolls it back and leaves the entered rows as they were.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             If m_strTranskbn = "1" Then
                 ' 削除
                 strSQL = "delete from N9008_SGSARVTSTBL where "
                 strSQL = strSQL & "N9008_HOKENSYANO='" & Replace(m_strHonkenId, "'", "''") & "'"
                 strSQL = strSQL & " and N9008_TRANSKBN= '0'"
 
-                If NEA_RequestQuery(strSQL, iRtn, strRtnMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRtn & vbCrLf & " Reason=" & strRtnMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL)
             End If
 
             Dim strInsertSql As String
@@ -566,15 +565,13 @@ Partial Friend Class NEAG53
                     End If
                 End If
 
-                ' An insert error stops the loop at this row. The form stays open and the menu is
-                ' not shown.
-                If NEA_RequestQuery(strInsertSql, iRtn, strRtnMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRtn & vbCrLf & " Reason=" & strRtnMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                ' An insert error stops the loop at this row and rolls back the delete and the rows
+                ' before it. The form stays open and the menu is not shown.
+                g_objADOCn.Execute(strInsertSql)
 
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
 
         End If
 
@@ -949,7 +946,7 @@ Partial Friend Class NEAG53
         Exit Sub
 ' Any runtime error after On Error GoTo lands here, including ADO errors and failed CInt
 ' conversions. The message shows Err.Number and Err.Description, and the handler ends. An error
-' inside the replace's transaction rolls it back first.
+' inside the insert's or the replace's transaction rolls it back first.
 FORMAT_ERR:
         strRtnMsg = "NEAG53(NEAG53_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf _
                 & vbCrLf & " Code=" & Err.Number _

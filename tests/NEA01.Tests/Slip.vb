@@ -86,9 +86,10 @@ Public NotInheritable Class Slip
 
     ''' <summary>A sent batch taken back: enters rows, marks them sent (as CSV作成 does, batch date sent),
     ''' enters the rows again in the other order, then データ修正 on the newest sent batch and 実行 (Yes to
-    ''' replacing the entered slip). recKbn: the kind of a 原案作成委託料 slip.</summary>
+    ''' replacing the entered slip). recKbn: the kind of a 原案作成委託料 slip. onEdit: what is done on the reopened
+    ''' batch instead of Yes and 実行.</summary>
     Public Shared Sub SentBack(main As Form, node As String, menu As String, opt As String, form As String, rows As String()(),
-                               table As String, sent As String, Optional recKbn As String = Nothing)
+                               table As String, sent As String, Optional recKbn As String = Nothing, Optional onEdit As Action(Of Form) = Nothing)
         Dim p = table.Substring(0, 5)
         NewVia(main, node, menu, opt, form, Sub(f)
                                                 FillTwo(f, rows(0), rows(1))
@@ -103,10 +104,10 @@ Public NotInheritable Class Slip
                                                 Exec(f)
                                             End Sub)
         Slip.Node(main, node.Substring(0, 4) & "C2C1")
-        Ui.OnShown(form, Sub(f)
-                             Ui.Answer(DialogResult.Yes)
-                             Exec(f)
-                         End Sub)
+        Ui.OnShown(form, If(onEdit, Sub(f)
+                                        Ui.Answer(DialogResult.Yes)
+                                        Exec(f)
+                                    End Sub))
         Edit(main, 0)
     End Sub
 

@@ -132,6 +132,24 @@ Public Class SougouTests
         Assert.Equal(before, stored())
     End Sub
 
+    ' A sent batch reopened with データ修正 and saved over the entered notice (Yes to 置き換え), its row 2's
+    ' 訂正年月日 typed with 目 for 日: the insert loop refuses it after the entered notice was deleted and
+    ' row 1 written. The save ends in an error and the entered notice stays whole.
+    <Fact>
+    Public Sub Neag53_SentBatchResaveThatFailsOnALaterRowKeepsTheEnteredNotice()
+        Ui.Run(Sub() Slip.OnMain(Sub(main) Slip.SentBack(main, "R1C8C1", Nothing, Nothing, "NEAG53", Row53, "N9008_SGSARVTSTBL", "2024-05-01 10:00:00.000",
+                                                         onEdit:=Sub(f)
+                                                                     Slip.Sheet(f).Cells(1, 1).Text = "5:令和06年05月02目"
+                                                                     Ui.Answer(DialogResult.Yes)
+                                                                     Slip.Exec(f)
+                                                                     Ui.Click(f, "NEAG53_cmdEnd")
+                                                                 End Sub)))
+        Assert.Equal(2, Ui.Messages.Count)
+        Assert.Equal(Replace, Ui.Messages(0).Text)
+        Assert.StartsWith("NEAG53(NEAG53_cmdExec_Click関数)でエラーが発生しました。", Ui.Messages(1).Text)
+        Assert.Equal("2222,1111", Keys("N9008_SGSARVTSTBL", "N9008_SVCEKOCD", "0"))
+    End Sub
+
     <Fact>
     Public Sub Neag51_RowChecksStopTheSave()
         Slip.AssertChecks("R1C6C1", "NEAG51", Row51, "N9007_SGKAGOTBL", {
