@@ -514,7 +514,6 @@ GetGMousiERR:
 
     Private Sub NEAG02_cmdExec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles NEAG02_cmdExec.Click
         Dim strErrMSG As String
-        Dim errCode As Integer
 
         'データ更新用のADOセット
         Dim ropNEA01Cmn As New ADODB.Recordset()
@@ -647,10 +646,12 @@ GetGMousiERR:
         ' nothing but still closes the form below.
         If m_strTblCreateDate = "" Or m_strTranskbn = "1" Then
 
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' ExecErr, which rolls it back and leaves the entered set as it was.
+            NEA_Comn.g_objADOCn.BeginTrans()
+            blnTrans = True
             '更新区分「1:変更」の場合、同一保険者のデータを削除
             If m_strTranskbn = "1" Then
-                ' Each statement is sent on its own, so if an insert fails the delete and the
-                ' earlier inserts stay applied and the method exits.
                 strTsuuichi = "delete from N9003_KAGOTBL where "
 
                 '保険者番号
@@ -660,13 +661,7 @@ GetGMousiERR:
                 strTsuuichi = strTsuuichi & " and N9003_TRANSKBN= '0'"
 
                 'SQL文の実行
-                blnRet = NEA_Comn.NEA_RequestQuery(strTsuuichi, errCode, strErrMSG)
-                If Not blnRet Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & errCode & vbCrLf & " Reason=" & strErrMSG, MsgBoxStyle.Exclamation, Me.Text)
-
-                    Me.Cursor = Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                NEA_Comn.g_objADOCn.Execute(strTsuuichi)
 
             End If
 
@@ -735,16 +730,11 @@ GetGMousiERR:
                 strTsuuichi = strTsuuichi & "null)"
 
                 'SQL文の実行
-                blnRet = NEA_Comn.NEA_RequestQuery(strTsuuichi, errCode, strErrMSG)
-                If Not blnRet Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & errCode & vbCrLf & " Reason=" & strErrMSG, MsgBoxStyle.Exclamation, Me.Text)
-
-
-                    Me.Cursor = Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                NEA_Comn.g_objADOCn.Execute(strTsuuichi)
 
             Next
+            NEA_Comn.g_objADOCn.CommitTrans()
+            blnTrans = False
 
         Else
             '作成日を更新日として書き込み、作成日は再取得
