@@ -503,7 +503,6 @@ ErrorHandler:
 		Dim strSvcekocdChk As String
 		Dim strSaisinChk As String
 		Dim strTaniChk As String
-		Dim iRet As Integer
 		Dim strColNum As String
 		Dim btn As Short
 		Dim blnTrans As Boolean
@@ -605,17 +604,17 @@ ErrorHandler:
         ' unsent set ("0") is deleted by its creation date and then reinserted. With a creation
         ' date and any other send class, nothing is written, yet the form still closes below.
         If m_strTblCreateDate = "" Or m_strTranskbn = "1" Then
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' ErrorHandler, which rolls it back and leaves the unsent rows as they were.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             '再送信の場合、元々のデータを削除する
             If m_strTranskbn = "1" Then
                 'データベース「N9002_SAISINTBL」からレコードを削除する
                 SQLWork = "delete from N9002_SAISINTBL where "
                 SQLWork = SQLWork & "N9002_HOKENSYANO='" & m_strHonkenId & "'"
                 SQLWork = SQLWork & " and N9002_TRANSKBN= '0'"
-                If Not (NEA_RequestQuery(SQLWork, iRet, strErrMessage)) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(SQLWork)
             End If
             ' データベース「N9002_SAISINTBL」にレコードを追加する
             For i = 1 To NEAG03_vaSp.Sheets(0).RowCount
@@ -681,12 +680,10 @@ ErrorHandler:
                 SQLWork = SQLWork & "#" & datSysDate & "#,"
                 'ダミー項目
                 SQLWork = SQLWork & "'')"
-                If Not (NEA_RequestQuery(SQLWork, iRet, strErrMessage)) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMessage, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(SQLWork)
             Next 
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         Else
             ' The set is reinserted under the new datSysDate, so its creation date changes on
             ' every save. Callers holding the old value will no longer find it. The delete and the
