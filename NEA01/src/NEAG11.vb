@@ -398,7 +398,6 @@ NEAG11_cmdEnd_Click_err:
     Private Sub NEAG11_cmdExec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles NEAG11_cmdExec.Click
         'アップデートフラグ
         Dim U_rtn As Boolean
-        Dim ErrCount As Integer
         Dim strSqlCmd As String
         Dim svsMsg As String = ""
         Dim SVR_Rec As String
@@ -489,6 +488,10 @@ NEAG11_cmdEnd_Click_err:
 
         '新規の場合
         If m_strTblCreateDate = "" = True Or m_strTranskbn = "1" = True Then
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' NEAG11_cmdExec_Click_err, which rolls it back and leaves the unsent batch as it was.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             '新規の場合、既存のレコードを一括削除した上で登録する
             If m_strTranskbn = "1" Then
                 ' New rows are written with TRANSKBN '0', so this removes the earlier unsent batch
@@ -497,11 +500,7 @@ NEAG11_cmdEnd_Click_err:
                 SVR_Rec = SVR_Rec & "N9005_HOKENSYANO='" & Replace(m_strHonkenId, "'", "''") & "'"
                 SVR_Rec = SVR_Rec & " and N9005_TRANSKBN= '0'"
 
-                If NEA_RequestQuery(SVR_Rec, ErrCount, svsMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & ErrCount & vbCrLf & " Reason=" & svsMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(SVR_Rec)
 
             End If
 
@@ -563,12 +562,10 @@ NEAG11_cmdEnd_Click_err:
                 strSqlCmd = strSqlCmd & "#" & CDate(bi) & "#,"
                 strSqlCmd = strSqlCmd & "'')"
 
-                If NEA_RequestQuery(strSqlCmd, ErrCount, svsMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & ErrCount & vbCrLf & " Reason=" & svsMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSqlCmd)
             Next i
+            g_objADOCn.CommitTrans()
+            blnTrans = False
 
             '過去情報から入力した場合、過去の情報を削除する(新規の処理の場合削除済み)
         Else
