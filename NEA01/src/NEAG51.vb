@@ -427,7 +427,6 @@ ErrorHandler:
         '/* arg        : なし														    */
         '/* 備考       :																*/
         '/*==========================================================================*/
-        Dim lngErrCode As Integer = 0
         Dim strErrMsg As String = String.Empty
 
         Dim bHaranCheck As Boolean = False
@@ -549,6 +548,10 @@ ErrorHandler:
         '主処理実行-------------------------------------------------------------------
         If m_strTblCreateDate = "" Or m_strTranskbn = "1" Then
             '新規またはデータ取込時-----------------------------------------------'
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' ErrorHandler, which rolls it back and leaves the entered rows as they were.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             If m_strTranskbn = "1" Then
                 '取込データを消し込む
                 'DeleteSQL文作成-------------------------------------------------------------
@@ -558,12 +561,7 @@ ErrorHandler:
                 strSQLD = strSQLD & " N9007_HOKENSYANO= '" & m_strHonkenId & "'"
                 strSQLD = strSQLD & " AND N9007_TRANSKBN= '0'"
                 'SQL文の実行-----------------------------------------------------------------
-                If NEA_RequestQuery(strSQLD, lngErrCode, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    '処理中カーソルを元に戻す
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQLD)
             End If
             ' The loop is 1-based because GetMatrixValue and RECSEQ both count rows from 1.
             For i As Integer = 1 To NEAG51_vaSp.Sheets(0).RowCount
@@ -616,13 +614,10 @@ ErrorHandler:
                 'ダミー
                 strSQLI = strSQLI & "null)"
                 'SQL文の実行-----------------------------------------------------------------
-                If NEA_RequestQuery(strSQLI, lngErrCode, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & lngErrCode & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    '処理中カーソルを元に戻す
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQLI)
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         Else
             '新規でない場合------------------------------------------------------'
             ' The delete and the inserts run in one transaction: a failing statement goes to
