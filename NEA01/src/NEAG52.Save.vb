@@ -670,7 +670,10 @@ Partial Friend Class NEAG52
 
 			' Removes every TRANSKBN '0' row for this insurer, which is the set the prompt at the
 			' top asked about. With an empty grid this delete still runs and nothing is inserted
-			' afterwards.
+			' afterwards. The delete and the inserts run in one transaction: a failing statement
+			' goes to ErrorHandle, which rolls it back and leaves the entered rows as they were.
+			NEA_Comn.g_objADOCn.BeginTrans()
+			blnTrans = True
 			strExecutionQuery2 = "delete from N9006_SGSARVIDOTBL where "
 
 			' The check at the top matched on Mid(NEA_Comn.g_strHihknNo, 2, 10), but this delete
@@ -678,14 +681,7 @@ Partial Friend Class NEAG52
 			strExecutionQuery2 = strExecutionQuery2 & "N9006_HOKENSYANO='" & m_strHonkenId & "'"
 			strExecutionQuery2 = strExecutionQuery2 & " and N9006_TRANSKBN= '0'"
 
-			If NEA_Comn.NEA_RequestQuery(strExecutionQuery2, nRet, errmsg) = False Then
-				MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-					   & " Code=" & nRet & vbCrLf _
-					   & " Reason=" & errmsg _
-					   , MsgBoxStyle.Exclamation, Text)
-				Me.Cursor = Cursors.Default
-				Exit Sub
-			End If
+			NEA_Comn.g_objADOCn.Execute(strExecutionQuery2)
 
 			MaxRows = NEAG52_vaSp.Sheets(0).RowCount
 
@@ -1023,16 +1019,11 @@ Partial Friend Class NEAG52
 					End If
 				End If
 
-				If NEA_Comn.NEA_RequestQuery(strExecutionQuery, nRet, errmsg) = False Then
-					MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-						   & " Code=" & nRet & vbCrLf _
-						   & " Reason=" & errmsg _
-						   , MsgBoxStyle.Exclamation, Text)
-					Me.Cursor = Cursors.Default
-					Exit Sub
-				End If
+				NEA_Comn.g_objADOCn.Execute(strExecutionQuery)
 
 			Next
+			NEA_Comn.g_objADOCn.CommitTrans()
+			blnTrans = False
 
 		End If
 
@@ -1404,8 +1395,8 @@ Partial Friend Class NEAG52
 		Exit Sub
 
 ' Every runtime error in the method lands here, including CInt failures and ADO errors. The form
-' stays open. Inside the replace of a dated set the transaction is rolled back; statements the
-' other paths already executed are not undone here.
+' stays open. Inside the replace of a dated set or of the entered rows ("1") the transaction is
+' rolled back; statements the insert-only path already executed are not undone here.
 ErrorHandle:
 		errmsg = "NEAG52(NEAG52_cmdExec_Click関数)でエラーが発生しました。" & vbCrLf & vbCrLf _
 				 & " Code=" & Err.Number & vbCrLf _
