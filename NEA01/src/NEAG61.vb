@@ -431,7 +431,6 @@ ErrorHandler:
     ''' <param name="eventSender"></param>
     ''' <param name="eventArgs"></param>
     Private Sub NEAG61_cmdExec_Click(ByVal eventSender As Object, ByVal eventArgs As EventArgs) Handles NEAG61_cmdExec.Click
-        Dim iRet As Integer
         Dim strSql As String
         Dim strSvcesrcd As String = ""
         Dim retRoireki As New ADODB.Recordset
@@ -509,6 +508,10 @@ ErrorHandler:
         createDt = NEAG00.FormatDate(CStr(Now), "yyyy/MM/dd HH:mm:ss")
         ' 処理区分=更新のとき
         If m_strTranskbn = "1" OrElse String.Equals(m_strTblCreateDate, "") Then
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' ErrorHandler, which rolls it back and leaves the entered rows as they were.
+            NEA_Comn.g_objADOCn.BeginTrans()
+            blnTrans = True
             ' DBの入力にかかわらず過去作成された内容を削除。
             If m_strTranskbn = "1" Then
                 'N9014_GENIDOTBL (原案作成委託料異動連絡票（基本）情報 テーブル）
@@ -521,11 +524,7 @@ ErrorHandler:
                 strSql = strSql & " AND N9014_RECKBN= '1'"
                 strSql = strSql & " AND N9014_TRANSKBN= '0'"
 
-                If NEA_Comn.NEA_RequestQuery(strSql, iRet, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                NEA_Comn.g_objADOCn.Execute(strSql)
             End If
             ' Rows are written in grid order. The record sequence is the 1-based grid row
             ' formatted "0000" (row 3 gives "0003"), and Load orders by it, so the grid order
@@ -660,14 +659,12 @@ ErrorHandler:
                 'ダミー項目9桁;
                 strSql = strSql + "null)"
 
-                ' Stops at the first statement that fails. Statements already run, including the
-                ' delete, are not undone here.
-                If NEA_Comn.NEA_RequestQuery(strSql, iRet, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & iRet & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                ' Stops at the first statement that fails; ErrorHandler undoes the statements
+                ' already run, including the delete.
+                NEA_Comn.g_objADOCn.Execute(strSql)
             Next
+            NEA_Comn.g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
         ' Replaces the set that was loaded. It deletes only rows with the loaded create date, then
