@@ -405,7 +405,6 @@ NEAG62_cmdEnd_Click_Error:
 	Private Sub NEAG62_cmdExec_Click(ByVal eventSender As System.Object, ByVal eventArgs As System.EventArgs) Handles NEAG62_cmdExec.Click
 		
         Dim strSQL As String
-		Dim iRetcd As Integer
 		Dim iRecCnt As Integer
 		Dim strKomkuStr As String
 		Dim strErrMsg As String
@@ -493,18 +492,16 @@ NEAG62_cmdEnd_Click_Error:
 		'処理モード（DB）
 		'添付されていたレコードをテーブルにインサートする場合
         If m_strTranskbn = "1" OrElse String.Equals(m_strTblCreateDate, "") Then
+            ' The delete and the inserts run in one transaction: a failing statement goes to the
+            ' error label, which rolls it back and leaves the entered rows as they were.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             If m_strTranskbn = "1" Then
-                ' The delete and each insert are separate statements. When one fails the loop
-                ' stops, and whatever was already deleted or inserted stays as it is.
                 delSql = "DELETE FROM N9014_GENIDOTBL WHERE "
                 delSql = delSql & "N9014_HOKENSYANO='" & NEAG62_SqlText(m_strHonkenId) & "'"
                 delSql = delSql & " AND N9014_RECKBN= '" & NEAG62_SqlText(m_strRecKbn) & "'"
                 delSql = delSql & " AND N9014_TRANSKBN= '0'"
-                If Not NEA_RequestQuery(delSql, iRetcd, strErrMsg) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & CStr(iRetcd) & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(delSql)
             End If
             ' Rows are numbered from 1 in grid order, so RECSEQ is rewritten as 0001, 0002 and so
             ' on at every save, and deleted rows leave no gaps.
@@ -590,12 +587,10 @@ NEAG62_cmdEnd_Click_Error:
                 strSQL = strSQL & "#" & strKrkDate & "#,"
                 strSQL = strSQL & "null)"
 
-                If Not NEA_RequestQuery(strSQL, iRetcd, strErrMsg) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf & " Code=" & CStr(iRetcd) & vbCrLf & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = System.Windows.Forms.Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL)
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
         ' Editing a saved entry deletes the rows with its creation date and inserts the grid rows
