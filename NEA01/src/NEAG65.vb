@@ -490,7 +490,6 @@ ErrorHandler:
     End Sub
 
     Private Sub NEAG65_cmdExec_Click(eventSender As Object, eventArgs As EventArgs) Handles NEAG65_cmdExec.Click
-        Dim dbErrNumber As Integer
         Dim strErrMsg As String
         Dim rowIndex As Integer
         Dim columnIndex As Integer
@@ -601,16 +600,16 @@ ErrorHandler:
         If m_strTranskbn = "1" OrElse String.Equals(m_strTblCreateDate, "") Then
             ' Replace path: all unsent rows (transfer flag '0') of this insurer are deleted before
             ' the new set is inserted. This is the replacement the user confirmed at the start.
+            ' The delete and the inserts run in one transaction: a failing statement goes to
+            ' ErrorHandler, which rolls it back and leaves the unsent rows as they were.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             If m_strTranskbn = "1" Then
                 sql2 = "DELETE FROM N9015_GENTEITBL WHERE "
                 sql2 &= "N9015_HOKENSYANO='" & NEAG65_SqlText(m_strHonkenId) & "'"
                 sql2 &= " AND N9015_RECKBN= '1'"
                 sql2 &= " AND N9015_TRANSKBN= '0'"
-                If NEA_Comn.NEA_RequestQuery(sql2, dbErrNumber, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbNewLine & vbNewLine & " Code=" & dbErrNumber & vbNewLine & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Cursor = Cursors.[Default]
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(sql2)
             End If
             For rowIndex = 1 To NEAG65_vaSp.Sheets(0).RowCount
                 'INSERT原案作成委託料訂正連絡票（基本）情報
@@ -723,12 +722,10 @@ ErrorHandler:
                 ''31:ダミー
                 sql = sql & "null)"
 
-                If NEA_Comn.NEA_RequestQuery(sql, dbErrNumber, strErrMsg) = False Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbNewLine & vbNewLine & " Code=" & dbErrNumber & vbNewLine & " Reason=" & strErrMsg, MsgBoxStyle.Exclamation, Me.Text)
-                    Cursor = Cursors.[Default]
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(sql)
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
         End If
 
 
