@@ -435,7 +435,6 @@ Form_cmdEnd_err:
     End Sub
 
     Private Sub NEAG66_cmdExec_Click(eventSender As Object, eventArgs As EventArgs) Handles NEAG66_cmdExec.Click
-        Dim intMsgNo As Integer
         Dim strMessage As String = ""
         Dim i, j As Integer
         Dim strSQL_INSERT As String
@@ -524,22 +523,18 @@ Form_cmdEnd_err:
         updateDate = CDate(NEAG00.FormatDate(Now, "yyyy/MM/dd HH:mm:ss"))
         If m_strTranskbn = "1" OrElse String.Equals(m_strTblCreateDate, "") Then
             ' Replace mode deletes every untransferred ('0') row of this insurer and record kind,
-            ' not only the rows shown, before the new rows go in.
+            ' not only the rows shown, before the new rows go in. The delete and the inserts run in
+            ' one transaction: a failing statement goes to Form_cmdExec_err, which rolls it back
+            ' and leaves the untransferred rows as they were.
+            g_objADOCn.BeginTrans()
+            blnTrans = True
             If m_strTranskbn = "1" Then
                 '削除のSQL
                 strSQL_DELETE = "DELETE FROM N9015_GENTEITBL WHERE "
                 strSQL_DELETE = strSQL_DELETE & "N9015_HOKENSYANO='" & NEAG66_QuoteText(m_strHonkenId) & "'"
                 strSQL_DELETE = strSQL_DELETE & " AND N9015_RECKBN= '" & NEAG66_QuoteText(m_strRecKbn) & "'"
                 strSQL_DELETE = strSQL_DELETE & " AND N9015_TRANSKBN= '0'"
-                ' Each statement runs on its own. A failure exits here, and the delete and any
-                ' rows already inserted stay in the table.
-                If Not NEA_RequestQuery(strSQL_DELETE, intMsgNo, strMessage) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-                        & " Code=" & intMsgNo & vbCrLf _
-                        & " Reason=" & strMessage, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL_DELETE)
             End If
 
             For i = 1 To NEAG66_vaSp.Sheets(0).RowCount
@@ -645,14 +640,10 @@ Form_cmdEnd_err:
                 '更新回数
                 strSQL_INSERT = strSQL_INSERT & "null)"
 
-                If Not NEA_RequestQuery(strSQL_INSERT, intMsgNo, strMessage) Then
-                    MsgBox("SQL文の実行エラーが発生しました。" & vbCrLf & vbCrLf _
-                        & " Code=" & intMsgNo & vbCrLf _
-                        & " Reason=" & strMessage, MsgBoxStyle.Exclamation, Me.Text)
-                    Me.Cursor = Cursors.Default
-                    Exit Sub
-                End If
+                g_objADOCn.Execute(strSQL_INSERT)
             Next
+            g_objADOCn.CommitTrans()
+            blnTrans = False
 
 
         End If
